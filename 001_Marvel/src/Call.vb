@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shared dialogs. MessageOrID is first looked up in Definition.Store.MessageList: a known key
-''' shows that entry's Status text and can keep a preference, while any other string is shown as
+''' shows that entry's Message text and can keep a preference, while any other string is shown as
 ''' the message itself with preferences off.
 ''' </summary>
 Public Class [Call]
@@ -42,7 +42,7 @@ Public Class [Call]
 		End If
 		If MessageList.ContainsKey(MessageOrID) Then
 			With MessageList(MessageOrID)
-				Using ChoosForm As New ChooseForm(.Status, ChooseList, AllowPreference)
+				Using ChoosForm As New ChooseForm(.Message, ChooseList, AllowPreference)
 					' The dialog result is not inspected: the answer is whatever ComboBox1
 					' holds when the form closes. The same text becomes the preference when
 					' the form's StandardSplitContainer1.Preference is True.
@@ -88,12 +88,12 @@ Public Class [Call]
 		' Details must not be Nothing, since its Length is read on every path below. OKCancel
 		' never stores a preference.
 		If MessageList.ContainsKey(MessageOrID) AndAlso Details.Length > 0 Then
-			Using OKCancelForm As New OKCancelForm(MessageList(MessageOrID).Status, Details)
+			Using OKCancelForm As New OKCancelForm(MessageList(MessageOrID).Message, Details)
 				OKCancelForm.ShowDialog()
 				Return OKCancelForm.OK
 			End Using
 		ElseIf MessageList.ContainsKey(MessageOrID) Then
-			Using OKCancelForm As New OKCancelForm(MessageList(MessageOrID).Status)
+			Using OKCancelForm As New OKCancelForm(MessageList(MessageOrID).Message)
 				OKCancelForm.ShowDialog()
 				Return OKCancelForm.OK
 			End Using
@@ -257,7 +257,7 @@ Public Class [Call]
 		End If
 		' And evaluates both sides, so Details must not be Nothing even for a known ID.
 		If MessageList.ContainsKey(MessageOrID) And Details.Length > 0 Then
-			Using YesNoForm As New YesNoForm(MessageList(MessageOrID).Status, Details, AllowPreference)
+			Using YesNoForm As New YesNoForm(MessageList(MessageOrID).Message, Details, AllowPreference)
 				YesNoForm.ShowDialog()
 				If AllowPreference And YesNoForm.StandardSplitContainer1.Preference Then
 					MessageList(MessageOrID).Preference = YesNoForm.YesNo.ToString
@@ -265,7 +265,7 @@ Public Class [Call]
 				Return YesNoForm.YesNo
 			End Using
 		ElseIf MessageList.ContainsKey(MessageOrID) Then
-			Using YesNoForm As New YesNoForm(MessageList(MessageOrID).Status, AllowPreference)
+			Using YesNoForm As New YesNoForm(MessageList(MessageOrID).Message, AllowPreference)
 				YesNoForm.ShowDialog()
 				If AllowPreference And YesNoForm.StandardSplitContainer1.Preference Then
 					MessageList(MessageOrID).Preference = YesNoForm.YesNo.ToString

@@ -459,6 +459,7 @@ Public Class Definition
         Private _DeveloperHeight As Integer = 13
         Private _DeveloperWidth As Integer = 7
         Private _FieldType As [Enum].Field = [Enum].Field.Field
+        Private _Hidden As Boolean = False
         Private _LastChar As Char = Convert.ToChar(" ")
         Private _Line As Integer = 0
 
@@ -511,6 +512,15 @@ Public Class Definition
                           Or Value = [Enum].Field.Field _
                           Or Value = [Enum].Field.Fixed) Then _
                     Me._FieldType = Value
+            End Set
+        End Property
+        Public Property Hidden() As Boolean
+            Get
+                Return Me._Hidden
+            End Get
+            Set(ByVal Value As Boolean)
+                If IsBoolean(Value) Then _
+                    Me._Hidden = Value
             End Set
         End Property
         Public Property LastChar() As Char
@@ -609,6 +619,7 @@ Public Class Definition
                 Me.Column = .Column
                 Me.Developer = .Developer
                 Me.FieldType = .FieldType
+                Me.Hidden = .Hidden
                 Me.LastChar = .LastChar
                 Me.Line = .Line
             End With
@@ -624,6 +635,7 @@ Public Class Definition
                 Me.Column = .Column
                 Me.Developer = .Developer
                 Me.FieldType = .FieldType
+                Me.Hidden = .Hidden
                 Me.LastChar = .LastChar
                 Me.Line = .Line
             End With

@@ -1029,6 +1029,14 @@ Public Class Enhanced
     ''' </summary>
     Public Class TextBox
         Inherits Enhanced.Developer
+        ''' <summary>
+        ''' True for a field of the grid (text-based) view, whose box is placed by line and column.
+        ''' </summary>
+        Public ReadOnly Property Loading() As Boolean
+            Get
+                Return Definition.Store.Environment.DeveloperList(ID).Developer
+            End Get
+        End Property
         Public Sub New(ByVal [Control] As Control)
             MyBase.New([Control])
             With Definition.Store

@@ -5,105 +5,105 @@ Public Class Initialize
     ''' </summary>
     Shared Sub Start()
         With Store
-            .MessageList("00A01").Text = "The preferred view could not be loaded.  Marvel will load the text-based view, from which the form-based view can be loaded."
-            .MessageList("00A02").Text = "No environments have been defined.  Please install an expansion set or define a new environment.  Marvel cannot be started."
-            .MessageList("00A03").Text = "Marvel has discovered a shared configuration variable.  The duplicate variable has not been stored."
-            .MessageList("00A04").Text = "Marvel has discovered a broken variable reference.  The value has not been saved."
-            .MessageList("00A05").Text = "An environment could not be loaded.  Please reinstall the associated expansion set or contact your Marvel system administrator for more support."
-            .MessageList("00A06").Text = "A critical system file does not exist.  Please reinstall the associated expansion set or contact your Marvel system administrator for more support."
-            .MessageList("00A07").Text = "A critical system file appears to be corrupt.  Please reinstall the associated expansion set or contact your Marvel system administrator for more support."
-            .MessageList("00A08").Text = "Marvel has encountered an error while reading a value.  Default values will be used.  A copy of the original source file has been saved."
-            .MessageList("00A09").Text = "The file does not exist.  Default values will be used."
-            .MessageList("00A10").Text = "Marvel could not format the value.  The value has not been saved."
-            .MessageList("00A11").Text = "The working directory does not exist.  The parameter files cannot be loaded."
-            .MessageList("00A12").Text = "The working directory does not exist.  The parameter files cannot be saved."
-            .MessageList("00A13").Text = "An error has occured.  Marvel cannot create the directory."
-            .MessageList("00A14").Text = "The parameter files have been saved successfully."
-            .MessageList("00A15").Text = "The parameter file could not be opened."
-            .MessageList("00A16").Text = "A task was terminated prematurely.  Any files or processes associated with this task may be corrupt, and may cause Marvel to become unstable.  Consider starting a new instance the application, before closing this one and before saving your parameter files.  Your changes may be lost."
-            .MessageList("00A17").Text = "The parameter file appears to be corrupt.  Default values will be used."
-            .MessageList("00A18").Text = "Access to the file has been denied.  The file cannot be loaded or saved.  Ensure that the file is not being used by another application."
-            .MessageList("00A19").Text = "A section could not be found in the parameter file.  Default values will be used."
-            .MessageList("00A20").Text = "A system array has become corrupt and cannot be passed to the extension.  A process may not have terminated normally."
-            .MessageList("00A22").Text = "An extension process has not terminated normally.  Contact your Marvel administrator if this problem persists."
-            .MessageList("00A23").Text = "The parameter file could not be displayed.  Reinstall the environment extension or contact your Marvel administrator for more support."
-            .MessageList("00A24").Text = "An error occured while extracting the package.  Ensure the package has been properly compiled, and that it is compatible with Marvel."
-            .MessageList("00A25").Text = "[depreciated: was callwarnlist label]"
-            .MessageList("00A26").Text = "The parameter bound could not be extracted.  Associated values may not be retrievable."
-            .MessageList("00A27").Text = "The bound could not be expressed.  Associated fields may not exist."
-            .MessageList("00A28").Text = "The bound could not be created.  The maximum number of allowed bounds has been reached."
-            .MessageList("00A29").Text = "The value has been saved, but has not been defined.  Marvel may not be able to verify the value."
-            .MessageList("00A30").Text = "The lower bound of the parameter has been reached.  The bound cannot be removed."
-            .MessageList("00A31").Text = "Marvel could not populate the bound.  A manual bound operation may be required."
-            .MessageList("00A32").Text = "The parameter files are not defined and cannot be loaded.  Please reinstall or redefine the environment, or contact your Marvel administrator for more support."
-            .MessageList("00A33").Text = "The form could not be populated.  The file definition does not exist.  Contact your Marvel administrator if this problem persists."
-            .MessageList("00A34").Text = "Windows could not execute the program."
-            .MessageList("00A35").Text = "You must reopen this window for the changes to take effect."
-            .MessageList("00A37").Text = "The help file cannot be found."
-            .MessageList("00A38").Text = "No parameter files have been defined.  Please install an expansion set.  Marvel cannot start."
-            .MessageList("00A39").Text = "No files were selected.  Choose which files to open or close the main window to close Marvel."
-            .MessageList("00A40").Text = "[depreciated: was preferences label]"
-            .MessageList("00A41").Text = "[depreciated: was preferences label]"
-            .MessageList("00A42").Text = "[depreciated: was paracheck preferences label]"
-            .MessageList("00A43").Text = "[depreciated: was optimize preferencese label]"
-            .MessageList("00A44").Text = "Browse to the directory where the files exist, or select a directory from the drop-down list."
-            .MessageList("00A45").Text = "The working directory has not been chosen or does not exist.  The files cannot be loaded."
-            .MessageList("00A46").Text = "Marvel cannot call an extension.  There is an error in the definition of the file.  Reinstall the extension or contact your Marvel administrator for more support."
-            .MessageList("00A47").Text = "Marvel cannot find an extension.  Ensure that the extension has been correctly installed and that the file exists, or remove the file from the extension list.  This process may not terminate normally."
-            .MessageList("00A48").Text = "The form-based view can only be supported by an extension.  The active environment is not an extension and does not support the form-based view."
-            .MessageList("00A49").Text = "Marvel must update your existing preferences file to an updated format.  Your preferences will not be reset."
-            .MessageList("00A50").Text = "Marvel must update your existing environment file to an updated format."
-            .MessageList("00A51").Text = "Marvel must update your existing session file to an updated format.  Your settings will not be reset."
-            .MessageList("00A52").Text = "You may delete the old session file.  A new one has been created in the same directory.  The old session file will not be used the next time Marvel is run."
-            .MessageList("00A53").Text = "The working directory could not be recovered.  You will be prompted to select the working directory."
-            .MessageList("00A54").Text = "You may delete the restored session file."
-            .MessageList("00A55").Text = "No files have been defined for this environment.  Consider reinstalling the extension or redefining the environment.  Marvel cannot load the working directory."
-            .MessageList("00A56").Text = "No files have been defined for this environment.  Consider reinstalling the extension or redefining the environment.  Marvel cannot save the working directory."
-            .MessageList("00A57").Text = "The working directory does not exist.  This process may not terminate normally."
-            .MessageList("00A58").Text = "Your directory history has been cleared."
-            .MessageList("00A59").Text = "ParaCheck has been reset."
-            .MessageList("00A60").Text = "The session cannot be completely restored.  The file dictionary of one of the components could not be found.  Consider replacing the invalid keys in the session file with ones that are supported by this environment, and reloading the file."
-            .MessageList("00A61").Text = "This environment does not support any view-styles supported by Marvel.  Reinstall the environment's extension or contact your Marvel administrator for more support.  Marvel cannot be started."
-            .MessageList("00A62").Text = "Marvel is trying to save a file using an outdated format.  The ASCII format is no longer supported.  Reconfigure the file to use the updated XML syntax.  The file cannot be saved."
-            .MessageList("00A63").Text = "Marvel is trying to load a file using an outdated format.  The ASCII format is no longer supported.  Reconfigure the file to use the updated XML syntax.  The file cannot be loaded."
-            .MessageList("00B01").Text = "Marvel has discovered a parameter file that may not be compatible with the active environment.  Would you like to continue loading the file?"
-            .MessageList("00B02").Text = "Would you like to load your last session of Marvel?"
-            .MessageList("00B05").Text = "Marvel was not shut down successfully.  Would you like to attempt a recovery of the lost session?"
-            .MessageList("00B06").Text = "The restored session file will be deleted.  Would you like to save the file to an alternate directory?"
-            .MessageList("00B08").Text = "Do you wish to close Marvel?"
-            .MessageList("00B09").Text = "The directory does not exist.  Would you like to create the directory?"
-            .MessageList("00B10").Text = "Would you like to remove the directory from the directory history?"
-            .MessageList("00B11").Text = "Would you like to load the sample files into the selected directory?  Click No to create a sample directory on your desktop."
-            .MessageList("00B13").Text = "Closing this window may damage any files and processes associated with the active task.  Marvel may become unstable.  Do you wish to continue?"
-            .MessageList("00B14").Text = "Would you like to save this session?  Saving your session will preserve your backup values and any default values that you have set."
-            .MessageList("00B15").Text = "The bound will be permanently removed and cannot be restored, even by calling a restore process.  Do you wish to continue?"
-            .MessageList("00B16").Text = "The process has completed.  Would you like to open the working directory?"
-            .MessageList("00B17").Text = "Do you wish to restart Marvel?"
-            .MessageList("00B18").Text = "This file may be incompatible with this version of Marvel.  Would you like to continue loading this file?"
+            .MessageList("00A01").Message = "The preferred view could not be loaded.  Marvel will load the text-based view, from which the form-based view can be loaded."
+            .MessageList("00A02").Message = "No environments have been defined.  Please install an expansion set or define a new environment.  Marvel cannot be started."
+            .MessageList("00A03").Message = "Marvel has discovered a shared configuration variable.  The duplicate variable has not been stored."
+            .MessageList("00A04").Message = "Marvel has discovered a broken variable reference.  The value has not been saved."
+            .MessageList("00A05").Message = "An environment could not be loaded.  Please reinstall the associated expansion set or contact your Marvel system administrator for more support."
+            .MessageList("00A06").Message = "A critical system file does not exist.  Please reinstall the associated expansion set or contact your Marvel system administrator for more support."
+            .MessageList("00A07").Message = "A critical system file appears to be corrupt.  Please reinstall the associated expansion set or contact your Marvel system administrator for more support."
+            .MessageList("00A08").Message = "Marvel has encountered an error while reading a value.  Default values will be used.  A copy of the original source file has been saved."
+            .MessageList("00A09").Message = "The file does not exist.  Default values will be used."
+            .MessageList("00A10").Message = "Marvel could not format the value.  The value has not been saved."
+            .MessageList("00A11").Message = "The working directory does not exist.  The parameter files cannot be loaded."
+            .MessageList("00A12").Message = "The working directory does not exist.  The parameter files cannot be saved."
+            .MessageList("00A13").Message = "An error has occured.  Marvel cannot create the directory."
+            .MessageList("00A14").Message = "The parameter files have been saved successfully."
+            .MessageList("00A15").Message = "The parameter file could not be opened."
+            .MessageList("00A16").Message = "A task was terminated prematurely.  Any files or processes associated with this task may be corrupt, and may cause Marvel to become unstable.  Consider starting a new instance the application, before closing this one and before saving your parameter files.  Your changes may be lost."
+            .MessageList("00A17").Message = "The parameter file appears to be corrupt.  Default values will be used."
+            .MessageList("00A18").Message = "Access to the file has been denied.  The file cannot be loaded or saved.  Ensure that the file is not being used by another application."
+            .MessageList("00A19").Message = "A section could not be found in the parameter file.  Default values will be used."
+            .MessageList("00A20").Message = "A system array has become corrupt and cannot be passed to the extension.  A process may not have terminated normally."
+            .MessageList("00A22").Message = "An extension process has not terminated normally.  Contact your Marvel administrator if this problem persists."
+            .MessageList("00A23").Message = "The parameter file could not be displayed.  Reinstall the environment extension or contact your Marvel administrator for more support."
+            .MessageList("00A24").Message = "An error occured while extracting the package.  Ensure the package has been properly compiled, and that it is compatible with Marvel."
+            .MessageList("00A25").Message = "[depreciated: was callwarnlist label]"
+            .MessageList("00A26").Message = "The parameter bound could not be extracted.  Associated values may not be retrievable."
+            .MessageList("00A27").Message = "The bound could not be expressed.  Associated fields may not exist."
+            .MessageList("00A28").Message = "The bound could not be created.  The maximum number of allowed bounds has been reached."
+            .MessageList("00A29").Message = "The value has been saved, but has not been defined.  Marvel may not be able to verify the value."
+            .MessageList("00A30").Message = "The lower bound of the parameter has been reached.  The bound cannot be removed."
+            .MessageList("00A31").Message = "Marvel could not populate the bound.  A manual bound operation may be required."
+            .MessageList("00A32").Message = "The parameter files are not defined and cannot be loaded.  Please reinstall or redefine the environment, or contact your Marvel administrator for more support."
+            .MessageList("00A33").Message = "The form could not be populated.  The file definition does not exist.  Contact your Marvel administrator if this problem persists."
+            .MessageList("00A34").Message = "Windows could not execute the program."
+            .MessageList("00A35").Message = "You must reopen this window for the changes to take effect."
+            .MessageList("00A37").Message = "The help file cannot be found."
+            .MessageList("00A38").Message = "No parameter files have been defined.  Please install an expansion set.  Marvel cannot start."
+            .MessageList("00A39").Message = "No files were selected.  Choose which files to open or close the main window to close Marvel."
+            .MessageList("00A40").Message = "[depreciated: was preferences label]"
+            .MessageList("00A41").Message = "[depreciated: was preferences label]"
+            .MessageList("00A42").Message = "[depreciated: was paracheck preferences label]"
+            .MessageList("00A43").Message = "[depreciated: was optimize preferencese label]"
+            .MessageList("00A44").Message = "Browse to the directory where the files exist, or select a directory from the drop-down list."
+            .MessageList("00A45").Message = "The working directory has not been chosen or does not exist.  The files cannot be loaded."
+            .MessageList("00A46").Message = "Marvel cannot call an extension.  There is an error in the definition of the file.  Reinstall the extension or contact your Marvel administrator for more support."
+            .MessageList("00A47").Message = "Marvel cannot find an extension.  Ensure that the extension has been correctly installed and that the file exists, or remove the file from the extension list.  This process may not terminate normally."
+            .MessageList("00A48").Message = "The form-based view can only be supported by an extension.  The active environment is not an extension and does not support the form-based view."
+            .MessageList("00A49").Message = "Marvel must update your existing preferences file to an updated format.  Your preferences will not be reset."
+            .MessageList("00A50").Message = "Marvel must update your existing environment file to an updated format."
+            .MessageList("00A51").Message = "Marvel must update your existing session file to an updated format.  Your settings will not be reset."
+            .MessageList("00A52").Message = "You may delete the old session file.  A new one has been created in the same directory.  The old session file will not be used the next time Marvel is run."
+            .MessageList("00A53").Message = "The working directory could not be recovered.  You will be prompted to select the working directory."
+            .MessageList("00A54").Message = "You may delete the restored session file."
+            .MessageList("00A55").Message = "No files have been defined for this environment.  Consider reinstalling the extension or redefining the environment.  Marvel cannot load the working directory."
+            .MessageList("00A56").Message = "No files have been defined for this environment.  Consider reinstalling the extension or redefining the environment.  Marvel cannot save the working directory."
+            .MessageList("00A57").Message = "The working directory does not exist.  This process may not terminate normally."
+            .MessageList("00A58").Message = "Your directory history has been cleared."
+            .MessageList("00A59").Message = "ParaCheck has been reset."
+            .MessageList("00A60").Message = "The session cannot be completely restored.  The file dictionary of one of the components could not be found.  Consider replacing the invalid keys in the session file with ones that are supported by this environment, and reloading the file."
+            .MessageList("00A61").Message = "This environment does not support any view-styles supported by Marvel.  Reinstall the environment's extension or contact your Marvel administrator for more support.  Marvel cannot be started."
+            .MessageList("00A62").Message = "Marvel is trying to save a file using an outdated format.  The ASCII format is no longer supported.  Reconfigure the file to use the updated XML syntax.  The file cannot be saved."
+            .MessageList("00A63").Message = "Marvel is trying to load a file using an outdated format.  The ASCII format is no longer supported.  Reconfigure the file to use the updated XML syntax.  The file cannot be loaded."
+            .MessageList("00B01").Message = "Marvel has discovered a parameter file that may not be compatible with the active environment.  Would you like to continue loading the file?"
+            .MessageList("00B02").Message = "Would you like to load your last session of Marvel?"
+            .MessageList("00B05").Message = "Marvel was not shut down successfully.  Would you like to attempt a recovery of the lost session?"
+            .MessageList("00B06").Message = "The restored session file will be deleted.  Would you like to save the file to an alternate directory?"
+            .MessageList("00B08").Message = "Do you wish to close Marvel?"
+            .MessageList("00B09").Message = "The directory does not exist.  Would you like to create the directory?"
+            .MessageList("00B10").Message = "Would you like to remove the directory from the directory history?"
+            .MessageList("00B11").Message = "Would you like to load the sample files into the selected directory?  Click No to create a sample directory on your desktop."
+            .MessageList("00B13").Message = "Closing this window may damage any files and processes associated with the active task.  Marvel may become unstable.  Do you wish to continue?"
+            .MessageList("00B14").Message = "Would you like to save this session?  Saving your session will preserve your backup values and any default values that you have set."
+            .MessageList("00B15").Message = "The bound will be permanently removed and cannot be restored, even by calling a restore process.  Do you wish to continue?"
+            .MessageList("00B16").Message = "The process has completed.  Would you like to open the working directory?"
+            .MessageList("00B17").Message = "Do you wish to restart Marvel?"
+            .MessageList("00B18").Message = "This file may be incompatible with this version of Marvel.  Would you like to continue loading this file?"
             ' vbCrLf twice puts a blank line before the closing question.
-            .MessageList("00B19").Text = "An environment that no longer exists was used to create this session.  If you choose to continue loading this session, you will be prompted to select a new environment from a drop-down list.  The same or a similar environment may be listed under a different name." & vbCrLf & vbCrLf & "Would you like to continue loading this session?"
-            .MessageList("00C01").Text = "Please wait while Marvel is configured..."
-            .MessageList("00C02").Text = "Please wait while another process is completed..."
-            .MessageList("00C03").Text = "Please wait while Marvel loads the files..."
-            .MessageList("00C04").Text = "Please wait while the parameter files are saved..."
-            .MessageList("00C05").Text = "Please wait while Marvel saves your configuration..."
-            .MessageList("00C06").Text = "Please wait while sample files are loaded..."
-            .MessageList("00C07").Text = "Please wait while the parameter files are verified..."
-            .MessageList("00C08").Text = "Please wait while Marvel loads your environment..."
-            .MessageList("00C09").Text = "Please wait while the session is loaded, this may take a few minutes..."
-            .MessageList("00C10").Text = "Please wait while the session is saved..."
-            .MessageList("00C11").Text = "Please wait while Marvel builds the file forms..."
-            .MessageList("00C12").Text = "Please wait while Marvel executes the process..."
-            .MessageList("00C13").Text = "Please wait while Marvel builds the environment..."
-            .MessageList("00C14").Text = "Please wait while Marvel saves the environment..."
-            .MessageList("00D01").Text = "Please select the modelling environment that you will use in this session."
-            .MessageList("00D02").Text = "Please select the view-style that you will use in this session."
-            .MessageList("00D03").Text = "Please select the parameter bound to remove."
-            .MessageList("00D04").Text = "Please select which backup value to restore."
-            .MessageList("00D05").Text = "Please select which Grid Output Point to display."
-            .MessageList("00D06").Text = "Please select which Grouped Response Unit (GRU) to display."
-            .MessageList("00E01").Text = "Please check the files you wish to load."
-            .MessageList("00F01").Text = "Browse to the directory where the parameter files will be saved."
+            .MessageList("00B19").Message = "An environment that no longer exists was used to create this session.  If you choose to continue loading this session, you will be prompted to select a new environment from a drop-down list.  The same or a similar environment may be listed under a different name." & vbCrLf & vbCrLf & "Would you like to continue loading this session?"
+            .MessageList("00C01").Message = "Please wait while Marvel is configured..."
+            .MessageList("00C02").Message = "Please wait while another process is completed..."
+            .MessageList("00C03").Message = "Please wait while Marvel loads the files..."
+            .MessageList("00C04").Message = "Please wait while the parameter files are saved..."
+            .MessageList("00C05").Message = "Please wait while Marvel saves your configuration..."
+            .MessageList("00C06").Message = "Please wait while sample files are loaded..."
+            .MessageList("00C07").Message = "Please wait while the parameter files are verified..."
+            .MessageList("00C08").Message = "Please wait while Marvel loads your environment..."
+            .MessageList("00C09").Message = "Please wait while the session is loaded, this may take a few minutes..."
+            .MessageList("00C10").Message = "Please wait while the session is saved..."
+            .MessageList("00C11").Message = "Please wait while Marvel builds the file forms..."
+            .MessageList("00C12").Message = "Please wait while Marvel executes the process..."
+            .MessageList("00C13").Message = "Please wait while Marvel builds the environment..."
+            .MessageList("00C14").Message = "Please wait while Marvel saves the environment..."
+            .MessageList("00D01").Message = "Please select the modelling environment that you will use in this session."
+            .MessageList("00D02").Message = "Please select the view-style that you will use in this session."
+            .MessageList("00D03").Message = "Please select the parameter bound to remove."
+            .MessageList("00D04").Message = "Please select which backup value to restore."
+            .MessageList("00D05").Message = "Please select which Grid Output Point to display."
+            .MessageList("00D06").Message = "Please select which Grouped Response Unit (GRU) to display."
+            .MessageList("00E01").Message = "Please check the files you wish to load."
+            .MessageList("00F01").Message = "Browse to the directory where the parameter files will be saved."
         End With
     End Sub 'Start
 End Class
@@ -123,8 +123,7 @@ Public Class Value
             ' visited.
             For count = .BackupValue.Count - 1 To 0 Step -1
                 If Not IsString(.BackupValue(count)) OrElse .BackupValue(count) = .Value Then
-                    .BackupValue.Remove(.BackupValue(count))
-                    count -= 1
+                    .BackupValue.RemoveAt(count)
                 End If
             Next
             ' The current value always becomes index 0, so index 1 holds the previous value that
@@ -278,12 +277,15 @@ increment:      If IsNumeric(_value) And _value.Length > maxlength Then
 
                 If Store.Verify Then Verify(VerifyList(ID), Value)
 
+                ' A record with no registered control has no handlers to ask.
+                If Store.Controls(.ControlType).ContainsKey(ID) Then
                 Select Case .ControlType
                     Case [Enum].Control.ComboBox
                         CType(Store.Controls.Item(.ControlType).Item(ID), EnhancedComboBox).PerformCheck(VerifyList)
                     Case [Enum].Control.TextBox
                         CType(Store.Controls.Item(.ControlType).Item(ID), EnhancedTextBox).PerformCheck(VerifyList)
                 End Select
+                End If
 
                 ' ShowWarning is passed through so Clean can decide what the caller gets to see.
                 VerifyList.Clean(.ShowWarning)
@@ -423,12 +425,12 @@ increment:      If IsNumeric(_value) And _value.Length > maxlength Then
             Dim Notify As String = "The existing default value will be replaced."
 
             With Store.Environment.DeveloperList(ID)
-                ' A declined prompt makes that ElseIf false, so the following branches are still
-                ' tested.
+                ' The last two branches only fill an empty default, so a declined prompt replaces
+                ' nothing.
                 If .DefaultValue.Length > 0 And Value.Length > 0 AndAlso [Call].OKCancel(Notify, "{" & Value & "} will replace {" & .DefaultValue & "} as the new default value.") Then : .DefaultValue = Value
                 ElseIf Value.Length = 0 AndAlso [Call].OKCancel(Notify, "Warning: {nothing} or {null} will be set as the new default value.") Then : .DefaultValue = Value
-                ElseIf .AllowNothing And Value.Length > 0 AndAlso [Call].OKCancel(Notify, "{" & Value & "} will replace {nothing} or {null} as the new default value.") Then : .DefaultValue = Value
-                ElseIf Not .AllowNothing And .Value.Length > 0 Then : .DefaultValue = Value
+                ElseIf .DefaultValue.Length = 0 And .AllowNothing And Value.Length > 0 AndAlso [Call].OKCancel(Notify, "{" & Value & "} will replace {nothing} or {null} as the new default value.") Then : .DefaultValue = Value
+                ElseIf .DefaultValue.Length = 0 And Not .AllowNothing And .Value.Length > 0 Then : .DefaultValue = Value
                 End If
             End With
         End Sub 'Set

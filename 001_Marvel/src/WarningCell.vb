@@ -9,8 +9,8 @@ Partial Public Class WarningCell
         With Definition.Store.MessageList
             ' A stored message with an empty body keeps the designer text. An unknown non-empty
             ' code is shown as the message itself.
-            If .ContainsKey(MessageOrID) AndAlso .Item(MessageOrID).Body.Length > 0 Then
-                MarginedLabel2.Text = .Item(MessageOrID).Body.Replace("  ", " ")
+            If .ContainsKey(MessageOrID) AndAlso .Item(MessageOrID).Message.Length > 0 Then
+                MarginedLabel2.Text = .Item(MessageOrID).Message.Replace("  ", " ")
             ElseIf Not .ContainsKey(MessageOrID) And MessageOrID.Length > 0 Then
                 MarginedLabel2.Text = MessageOrID.Replace("  ", " ")
             End If

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 <System.ComponentModel.ToolboxItem(False)> _
-Partial Class VerifyManyCell
+Partial Class VerifyCell
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -24,14 +24,14 @@ Partial Class VerifyManyCell
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VerifyManyCell))
-        Me.VerticalStackPanel1 = New ParaMESH.VerticalStackPanel()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(VerifyCell))
+        Me.VerticalStackPanel1 = New Marvel.VerticalStackPanel()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
-        Me.MarginedLabel1 = New ParaMESH.MarginedLabel()
-        Me.EnhancedTextBox1 = New ParaMESH.EnhancedTextBox()
-        Me.EnhancedComboBox1 = New ParaMESH.EnhancedComboBox()
-        Me.MarginedLabel2 = New ParaMESH.MarginedLabel()
-        Me.EnhancedCheckbox1 = New ParaMESH.EnhancedCheckbox()
+        Me.MarginedLabel1 = New Marvel.MarginedLabel()
+        Me.EnhancedTextBox1 = New Marvel.EnhancedTextBox()
+        Me.EnhancedComboBox1 = New Marvel.EnhancedComboBox()
+        Me.MarginedLabel2 = New Marvel.MarginedLabel()
+        Me.CheckBox1 = New Marvel.EnhancedCheckBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.ErrorProvider2 = New System.Windows.Forms.ErrorProvider(Me.components)
@@ -69,7 +69,7 @@ Partial Class VerifyManyCell
         Me.TableLayoutPanel1.Controls.Add(Me.EnhancedTextBox1, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.EnhancedComboBox1, 1, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.MarginedLabel2, 1, 2)
-        Me.TableLayoutPanel1.Controls.Add(Me.EnhancedCheckbox1, 2, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.CheckBox1, 2, 0)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 11)
         Me.TableLayoutPanel1.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
@@ -129,20 +129,20 @@ Partial Class VerifyManyCell
         Me.MarginedLabel2.Size = New System.Drawing.Size(296, 13)
         Me.MarginedLabel2.TabIndex = 3
         '
-        'EnhancedCheckbox1
+        'CheckBox1
         '
-        Me.EnhancedCheckbox1.AutoSize = true
-        Me.EnhancedCheckbox1.CheckAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.EnhancedCheckbox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.EnhancedCheckbox1.Location = New System.Drawing.Point(405, 5)
-        Me.EnhancedCheckbox1.Margin = New System.Windows.Forms.Padding(5, 5, 0, 5)
-        Me.EnhancedCheckbox1.Name = "EnhancedCheckbox1"
-        Me.TableLayoutPanel1.SetRowSpan(Me.EnhancedCheckbox1, 3)
-        Me.EnhancedCheckbox1.Size = New System.Drawing.Size(95, 56)
-        Me.EnhancedCheckbox1.TabIndex = 4
-        Me.EnhancedCheckbox1.Text = "Check this box to ignore this error."
-        Me.EnhancedCheckbox1.TextAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.EnhancedCheckbox1.UseVisualStyleBackColor = true
+        Me.CheckBox1.AutoSize = true
+        Me.CheckBox1.CheckAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.CheckBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CheckBox1.Location = New System.Drawing.Point(405, 5)
+        Me.CheckBox1.Margin = New System.Windows.Forms.Padding(5, 5, 0, 5)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.TableLayoutPanel1.SetRowSpan(Me.CheckBox1, 3)
+        Me.CheckBox1.Size = New System.Drawing.Size(95, 56)
+        Me.CheckBox1.TabIndex = 4
+        Me.CheckBox1.Text = "Check this box to ignore this error."
+        Me.CheckBox1.TextAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.CheckBox1.UseVisualStyleBackColor = true
         '
         'Panel1
         '
@@ -165,14 +165,14 @@ Partial Class VerifyManyCell
         Me.ErrorProvider2.ContainerControl = Me
         Me.ErrorProvider2.Icon = CType(resources.GetObject("ErrorProvider2.Icon"),System.Drawing.Icon)
         '
-        'VerifyManyCell
+        'VerifyCell
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = true
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Controls.Add(Me.VerticalStackPanel1)
-        Me.Name = "VerifyManyCell"
+        Me.Name = "VerifyCell"
         Me.Size = New System.Drawing.Size(500, 80)
         Me.VerticalStackPanel1.ResumeLayout(false)
         Me.VerticalStackPanel1.PerformLayout
@@ -190,7 +190,7 @@ End Sub
     Friend WithEvents EnhancedTextBox1 As EnhancedTextBox
     Friend WithEvents EnhancedComboBox1 As EnhancedComboBox
     Friend WithEvents MarginedLabel2 As MarginedLabel
-    Friend WithEvents EnhancedCheckbox1 As EnhancedCheckbox
+    Friend WithEvents CheckBox1 As EnhancedCheckBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
     Friend WithEvents ErrorProvider2 As System.Windows.Forms.ErrorProvider
