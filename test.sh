@@ -4,4 +4,5 @@ set -e
 cd "$(dirname "$0")"
 dotnet build ParaMESH.slnx
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll
+# One test class at a time: WinForms tests on parallel threads disturb each other under Mono.
+xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none

@@ -37,6 +37,7 @@ Public Class VerticalSplitContainer
             ' A Nothing value is ignored and the previous text is kept, while an empty string is
             ' stored.
             If Not IsNothing(value) Then _Button1Text = value
+            _Button1.Text = _Button1Text
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -47,6 +48,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As Boolean)
             If Not IsNothing(value) Then _Button1Visible = value
+            _Button1.Visible = _Button1Visible
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -57,6 +59,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As String)
             If Not IsNothing(value) Then _Button2Text = value
+            _Button2.Text = _Button2Text
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -67,6 +70,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As Boolean)
             If Not IsNothing(value) Then _Button2Visible = value
+            _Button2.Visible = _Button2Visible
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -77,6 +81,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As String)
             If Not IsNothing(value) Then _Button3Text = value
+            _Button3.Text = _Button3Text
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -87,6 +92,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As Boolean)
             If Not IsNothing(value) Then _Button3Visible = value
+            _Button3.Visible = _Button3Visible
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -97,6 +103,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As String)
             If Not IsNothing(value) Then _Button4Text = value
+            _Button4.Text = _Button4Text
         End Set
     End Property
     <System.ComponentModel.Category("Custom Buttons"), _
@@ -107,6 +114,7 @@ Public Class VerticalSplitContainer
         End Get
         Set(ByVal value As Boolean)
             If Not IsNothing(value) Then _Button4Visible = value
+            _Button4.Visible = _Button4Visible
         End Set
     End Property
     ''' <summary>
@@ -182,26 +190,26 @@ Public Class VerticalSplitContainer
 
             With _Button1
                 .Dock = Windows.Forms.DockStyle.Fill
-                .Text = "Button1"
-                .Visible = False
+                .Text = _Button1Text
+                .Visible = _Button1Visible
                 AddHandler .Click, AddressOf Button1_Click
             End With
             With _Button2
                 .Dock = Windows.Forms.DockStyle.Fill
-                .Text = "Button2"
-                .Visible = False
+                .Text = _Button2Text
+                .Visible = _Button2Visible
                 AddHandler .Click, AddressOf Button2_Click
             End With
             With _Button3
                 .Dock = Windows.Forms.DockStyle.Fill
-                .Text = "Button3"
-                .Visible = False
+                .Text = _Button3Text
+                .Visible = _Button3Visible
                 AddHandler .Click, AddressOf Button3_Click
             End With
             With _Button4
                 .Dock = Windows.Forms.DockStyle.Fill
-                .Text = "Button4"
-                .Visible = False
+                .Text = _Button4Text
+                .Visible = _Button4Visible
                 AddHandler .Click, AddressOf Button4_Click
             End With
 
