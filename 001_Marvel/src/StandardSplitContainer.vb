@@ -346,6 +346,8 @@ Public Class StandardSplitContainer
                 ' If Close leaves the form visible (for example because closing was cancelled), it
                 ' is hidden anyway.
                 If .Visible = True Then .Hide()
+                ' Under Mono, hiding a modal form leaves its owner disabled.
+                If .Modal AndAlso Not IsNothing(.Owner) Then .Owner.Enabled = True
             End With
         End If
     End Sub

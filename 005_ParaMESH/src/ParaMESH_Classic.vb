@@ -60,7 +60,7 @@ Partial Public Class ParaMESH_Classic
         Cmd_DeleteGRU.Enabled = False
 
         ' The Help button follows the stored ShowHelp setting.
-        If Definitions.Store.ShowHelp = True Then Cmd_Help.Enabled = True Else Cmd_Help.Enabled = False
+        If Definition.Store.ShowHelp = True Then Cmd_Help.Enabled = True Else Cmd_Help.Enabled = False
 
         With Grd_GRUSummary
             .Rows.Clear() : .Enabled = False

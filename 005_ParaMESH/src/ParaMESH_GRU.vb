@@ -82,7 +82,7 @@ Public Class ParaMESH_GRU
     End Sub
 
     Private Sub Cmd_Help_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_Help.Click
-        If Definitions.Store.ShowHelp Then
+        If Definition.Store.ShowHelp Then
             My.Forms.ParaMESH_Help.Show()
         End If
         ' Disabled after one press even when ShowHelp is off, so the help form opens at most once.
@@ -94,11 +94,11 @@ Public Class ParaMESH_GRU
 #Region "Behaviour"
 
     ''' <summary>
-    ''' Sets Help from Definitions.Store.ShowHelp on each call, so a later call undoes the disabling
+    ''' Sets Help from Definition.Store.ShowHelp on each call, so a later call undoes the disabling
     ''' done in Cmd_Help_Click.
     ''' </summary>
     Public Sub Populate()
-        If Definitions.Store.ShowHelp Then
+        If Definition.Store.ShowHelp Then
             Me.Cmd_Help.Enabled = True
         Else
             Me.Cmd_Help.Enabled = False

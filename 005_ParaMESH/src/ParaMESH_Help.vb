@@ -4,14 +4,14 @@ Partial Public Class ParaMESH_Help
     Private Sub ParaMESH_Help_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' Runs on every close, including the title-bar button, so the help can be offered again.
-        Definitions.Store.ShowHelp = True
+        Definition.Store.ShowHelp = True
 
     End Sub
 
     Private Sub HelpForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         ' Cleared once the window is visible, so the flag stays false only while it is open.
-        Definitions.Store.ShowHelp = False
+        Definition.Store.ShowHelp = False
 
     End Sub
 

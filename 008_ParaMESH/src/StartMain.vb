@@ -2,13 +2,14 @@ Imports System.IO
 Imports System.Net
 
 Module StartMain
+    ' _Store: InternetCache is "" under Mono, then the temp path; on Windows the rooted InternetCache wins
     Private _
-        _Address As String = "http://www.paramesh.example/paramesh/update",
+        _Address As String = My.Settings.Address,
         _Client As String = "",
         _ParaMESH As String = "core/ParaMESH_IO.exe",
         _Server As String = "",
         _Start As String = "ParaMESH_Start.txt",
-        _Store As String = Environment.GetFolderPath(Environment.SpecialFolder.InternetCache) & "\ParaMESH_Update.exe",
+        _Store As String = Path.Combine(Path.GetTempPath(), Environment.GetFolderPath(Environment.SpecialFolder.InternetCache), "ParaMESH_Update.exe"),
         _Success As Boolean = True,
         _Wait As WaitForm = New WaitForm()
     Public _

@@ -18,6 +18,7 @@ Public Class WaitForm
                 .FileName = e.Argument.ToString()
             End With
             .Start()
+            .WaitForExit()
         End With
     End Sub
 

@@ -46,7 +46,7 @@ Partial Class MyApplication
                 End If
             ElseIf File.Exists(Instruction.RestoreFile) AndAlso [Call].YesNo("00B06") Then
                 Operation.Restore.Move(MainForm)
-            ElseIf (File.Exists(S.Directory & "\session.txt") Or File.Exists(S.Directory & "\" & Instruction.SessionFile)) AndAlso
+            ElseIf (File.Exists(Path.Combine(S.Directory, "session.txt")) Or File.Exists(Path.Combine(S.Directory, Instruction.SessionFile))) AndAlso
                 [Call].YesNo("00B02", "Path: " & S.Directory, True) Then
                 Operation.Session.Load(MainForm)
             Else
@@ -104,7 +104,7 @@ Partial Class MyApplication
             'Final Startup Actions With View
             Select Case Definition.Store.View
                 Case ViewStyle.Classic
-                    [Interface].Call.Environment.ShowForm(S.Environment)
+                    Marvel.[Interface].Call.Environment.ShowForm(S.Environment)
                     S.Start = False                         'Form Handles the User Interaction
                 Case ViewStyle.Developer
                     ' Replacing MainForm during Startup makes the developer form the window the

@@ -1,4 +1,4 @@
-Namespace ParaMESH
+Namespace Marvel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AboutForm
     Inherits System.Windows.Forms.Form
@@ -24,18 +24,18 @@ Partial Class AboutForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AboutForm))
-        Me.StandardSplitContainer1 = New ParaMESH.StandardSplitContainer()
-        Me.VerticalStackPanel1 = New ParaMESH.VerticalStackPanel()
-        Me.MarginedLabel8 = New ParaMESH.MarginedLabel()
-        Me.MarginedLabel7 = New ParaMESH.MarginedLabel()
+        Me.StandardSplitContainer1 = New Marvel.StandardSplitContainer()
+        Me.VerticalStackPanel1 = New Marvel.VerticalStackPanel()
+        Me.MarginedLabel8 = New Marvel.MarginedLabel()
+        Me.MarginedLabel7 = New Marvel.MarginedLabel()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
-        Me.MarginedLabel5 = New ParaMESH.MarginedLabel()
-        Me.MarginedLabel6 = New ParaMESH.MarginedLabel()
+        Me.MarginedLabel5 = New Marvel.MarginedLabel()
+        Me.MarginedLabel6 = New Marvel.MarginedLabel()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
-        Me.MarginedLabel1 = New ParaMESH.MarginedLabel()
-        Me.MarginedLabel2 = New ParaMESH.MarginedLabel()
-        Me.MarginedLabel3 = New ParaMESH.MarginedLabel()
-        Me.MarginedLabel4 = New ParaMESH.MarginedLabel()
+        Me.MarginedLabel1 = New Marvel.MarginedLabel()
+        Me.MarginedLabel2 = New Marvel.MarginedLabel()
+        Me.MarginedLabel3 = New Marvel.MarginedLabel()
+        Me.MarginedLabel4 = New Marvel.MarginedLabel()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.StandardSplitContainer1.Panel1.SuspendLayout()
         Me.StandardSplitContainer1.SuspendLayout()
@@ -201,7 +201,7 @@ Partial Class AboutForm
         'PictureBox1
         '
         Me.PictureBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.PictureBox1.Image = My.Resources.Resources.ParaMESH_IMG
+        Me.PictureBox1.Image = Global.My.Resources.Resources.ParaMESH_IMG
         Me.PictureBox1.Location = New System.Drawing.Point(197, 10)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(262, 60)
@@ -235,18 +235,18 @@ Partial Class AboutForm
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents StandardSplitContainer1 As ParaMESH.StandardSplitContainer
-    Friend WithEvents VerticalStackPanel1 As ParaMESH.VerticalStackPanel
+    Friend WithEvents StandardSplitContainer1 As Marvel.StandardSplitContainer
+    Friend WithEvents VerticalStackPanel1 As Marvel.VerticalStackPanel
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents MarginedLabel5 As ParaMESH.MarginedLabel
-    Friend WithEvents MarginedLabel6 As ParaMESH.MarginedLabel
+    Friend WithEvents MarginedLabel5 As Marvel.MarginedLabel
+    Friend WithEvents MarginedLabel6 As Marvel.MarginedLabel
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents MarginedLabel1 As ParaMESH.MarginedLabel
-    Friend WithEvents MarginedLabel2 As ParaMESH.MarginedLabel
-    Friend WithEvents MarginedLabel3 As ParaMESH.MarginedLabel
-    Friend WithEvents MarginedLabel4 As ParaMESH.MarginedLabel
-    Friend WithEvents MarginedLabel7 As ParaMESH.MarginedLabel
-    Friend WithEvents MarginedLabel8 As ParaMESH.MarginedLabel
+    Friend WithEvents MarginedLabel1 As Marvel.MarginedLabel
+    Friend WithEvents MarginedLabel2 As Marvel.MarginedLabel
+    Friend WithEvents MarginedLabel3 As Marvel.MarginedLabel
+    Friend WithEvents MarginedLabel4 As Marvel.MarginedLabel
+    Friend WithEvents MarginedLabel7 As Marvel.MarginedLabel
+    Friend WithEvents MarginedLabel8 As Marvel.MarginedLabel
 End Class
 End Namespace

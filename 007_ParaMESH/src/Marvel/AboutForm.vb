@@ -1,4 +1,4 @@
-Namespace ParaMESH
+Namespace Marvel
 Public Class AboutForm
 
     Private Sub AboutForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -10,17 +10,17 @@ Public Class AboutForm
     End Sub
 
     Private Sub AboutForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Dim x As Definitions.Setting = Definitions.Store
+        Dim x As Definition.Setting = Definition.Store
         ' Empty configured values keep the designer defaults.
-        If (x.DisplayName.Length > 0) Then
-            Me.MarginedLabel2.Text = x.DisplayName
+        If (x.Name.Length > 0) Then
+            Me.MarginedLabel2.Text = x.Name
         End If
-        If (x.Admin.Length > 0) Then
-            Me.MarginedLabel4.Text = x.Admin
+        If (x.Administrator.Length > 0) Then
+            Me.MarginedLabel4.Text = x.Administrator
         End If
         x = Nothing
-        If (Instructions.ConfigFile.Length > 0) Then
-            Me.MarginedLabel6.Text = Instructions.ConfigFile
+        If (Instruction.ConfigFile.Length > 0) Then
+            Me.MarginedLabel6.Text = Instruction.ConfigFile
         End If
     End Sub
 

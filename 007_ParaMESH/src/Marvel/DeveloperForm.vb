@@ -163,8 +163,8 @@ Public Class DeveloperForm
 
                     ' Only fields marked for the developer view get a box on the panel.
                     If E.DeveloperList.ContainsKey(DevName) AndAlso E.DeveloperList.Item(DevName).Developer Then
-                        DirectCast(Definition.Store.Controls([Enum].Control.Box, DevName), EnhancedTextBox).ID(True) = DevName
-                        SSC0.Controls.Add(Definition.Store.Controls([Enum].Control.Box, DevName))
+                        DirectCast(Definition.Store.Controls([Enum].Control.TextBox, DevName), EnhancedTextBox).ID(True) = DevName
+                        SSC0.Controls.Add(Definition.Store.Controls([Enum].Control.TextBox, DevName))
                     End If
                 End If
 

@@ -190,7 +190,7 @@ Partial Class DirectoryForm
         Me.EnhancedComboBox2.Name = "EnhancedComboBox2"
         Me.EnhancedComboBox2.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox2.TabIndex = 1
-        Me.EnhancedComboBox2.VariableType = Marvel.Enum.Type.Environment
+        Me.EnhancedComboBox2.VariableType = Marvel.Enum.Type.String
         '
         'EnhancedCheckbox2
         '
@@ -238,7 +238,7 @@ Partial Class DirectoryForm
         Me.EnhancedComboBox1.Name = "EnhancedComboBox1"
         Me.EnhancedComboBox1.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox1.TabIndex = 0
-        Me.EnhancedComboBox1.VariableType = Marvel.Enum.Type.Environment
+        Me.EnhancedComboBox1.VariableType = Marvel.Enum.Type.String
         Me.EnhancedComboBox1.Verify = False
         '
         'Button1

@@ -83,6 +83,8 @@ Public Class DirectoryForm
 
     Private Sub MarginedLabel3_Click() Handles MarginedLabel3.Click
         Me.Hide()
+        ' Under Mono, hiding a modal form leaves its owner disabled.
+        If Me.Modal AndAlso Not IsNothing(Me.Owner) Then Me.Owner.Enabled = True
     End Sub
 
     Private Sub EnhancedCheckbox2_CheckedChanged() Handles EnhancedCheckbox2.CheckedChanged

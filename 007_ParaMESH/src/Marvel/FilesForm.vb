@@ -74,6 +74,8 @@ Public Class FilesForm
             Else
                 [Call].Warning("00A38")
                 Me.Hide()
+                ' Under Mono, hiding a modal form leaves its owner disabled.
+                If Me.Modal AndAlso Not IsNothing(Me.Owner) Then Me.Owner.Enabled = True
             End If
         End With
     End Sub

@@ -426,7 +426,7 @@ Namespace Marvel
                                                                     Case Is = "CONTINUOUS"
                                                                         Environment.ParameterList(FieldID).Range.Type = [Enum].Range.Continuous
                                                                     Case Is = "DISCONTINUOUS"
-                                                                        Environment.ParameterList(FieldID).Range.Type = [Enum].Range.Discontinuous
+                                                                        Environment.ParameterList(FieldID).Range.Type = [Enum].Range.Discrete
                                                                     Case Is = "GREATERTHANOREQUALTO"
                                                                         Environment.ParameterList(FieldID).Range.Type = [Enum].Range.GreaterThanOrEqualTo
                                                                     Case Is = "LESSTHANOREQUALTO"
@@ -443,11 +443,11 @@ Namespace Marvel
                                                                 ' looks for "REAL".
                                                                 Select Case Value.ToUpper
                                                                     Case Is = "BOOLEAN"
-                                                                        CType(Environment.DeveloperList(FieldID), Marvel.Definition.Parameter).Type = [Enum].Type.Bool
+                                                                        CType(Environment.DeveloperList(FieldID), Marvel.Definition.Parameter).Type = [Enum].Type.Boolean
                                                                     Case Is = "CHAR"
                                                                         CType(Environment.DeveloperList(FieldID), Marvel.Definition.Parameter).Type = [Enum].Type.[Char]
                                                                     Case Is = "INTEGER"
-                                                                        Environment.ParameterList(FieldID).Type = [Enum].Type.Int
+                                                                        Environment.ParameterList(FieldID).Type = [Enum].Type.Integer
                                                                     Case Is = "DOUBLE"
                                                                         Environment.ParameterList(FieldID).Type = [Enum].Type.Real
                                                                     Case Is = "STRING"
@@ -729,7 +729,7 @@ Namespace Marvel
                                                                         Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Range.Type = [Enum].Range.Continuous
                                                                     Case .GetAttribute("rangeSet").ToUpper.Contains("DISCONTINUOUS") OrElse _
                                                                         .GetAttribute("rangeSet").ToUpper.Contains("DISCRETE")
-                                                                        Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Range.Type = [Enum].Range.Discontinuous
+                                                                        Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Range.Type = [Enum].Range.Discrete
                                                                     Case .GetAttribute("rangeSet").ToUpper.Contains("GREATERTHANOREQUALTO")
                                                                         Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Range.Type = [Enum].Range.GreaterThanOrEqualTo
                                                                     Case .GetAttribute("rangeSet").ToUpper.Contains("LESSTHANOREQUALTO")
@@ -750,11 +750,11 @@ Namespace Marvel
                                                             If .HasAttribute("type") Then
                                                                 Select Case True
                                                                     Case .GetAttribute("type").ToUpper.Contains("BOOLEAN")
-                                                                        Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Type = [Enum].Type.Bool
+                                                                        Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Type = [Enum].Type.Boolean
                                                                     Case .GetAttribute("type").ToUpper.Contains("CHAR")
                                                                         Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Type = [Enum].Type.[Char]
                                                                     Case .GetAttribute("type").ToUpper.Contains("INTEGER")
-                                                                        Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Type = [Enum].Type.Int
+                                                                        Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Type = [Enum].Type.Integer
                                                                     Case .GetAttribute("type").ToUpper.Contains("REAL")
                                                                         Store.EnvironmentList(EnvironmentID).ParameterList(.GetAttribute("id")).Type = [Enum].Type.Real
                                                                     Case .GetAttribute("type").ToUpper.Contains("STRING")

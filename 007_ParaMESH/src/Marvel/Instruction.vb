@@ -509,8 +509,8 @@ Namespace Marvel
                 Instruction.Error.Reset()
                 ' The XML session in the working directory is used when it exists. Otherwise the
                 ' legacy session.txt is converted.
-                If System.IO.File.Exists(Definition.Store.Directory + "\" + Instruction.SessionFile) Then
-                    IO.XML.Session.Read(Definition.Store.Directory + "\" + Instruction.SessionFile)
+                If System.IO.File.Exists(System.IO.Path.Combine(Definition.Store.Directory, Instruction.SessionFile)) Then
+                    IO.XML.Session.Read(System.IO.Path.Combine(Definition.Store.Directory, Instruction.SessionFile))
                 Else
                     Call Warning("00A51", "Directory: " + Definition.Store.Directory)  'Session file was updated or does not exist.
                     ' The legacy text session is read and then written straight back as
@@ -533,7 +533,7 @@ Namespace Marvel
                 Instruction.Error.Show()
             End Sub
             Public Shared Sub Write()
-                IO.XML.Session.Write(Definition.Store.Directory + "\" + Instruction.SessionFile)
+                IO.XML.Session.Write(System.IO.Path.Combine(Definition.Store.Directory, Instruction.SessionFile))
             End Sub
         End Class
     End Class

@@ -26,7 +26,7 @@ Public Class ParameterForm
             ' A type with no matching Case leaves the combo on its designer default of "String".
             Select Case .Type
                 Case [Enum].Type.Boolean : EnhancedComboBox1.Text = "Boolean"
-                Case [Enum].Type.Character : EnhancedComboBox1.Text = "Char"
+                Case [Enum].Type.Char : EnhancedComboBox1.Text = "Char"
                 Case [Enum].Type.Integer : EnhancedComboBox1.Text = "Integer"
                 Case [Enum].Type.Real : EnhancedComboBox1.Text = "Real"
                 Case [Enum].Type.String : EnhancedComboBox1.Text = "String"
@@ -43,9 +43,9 @@ Public Class ParameterForm
                 Select Case .Type()
                     Case [Enum].Range.Continuous : EnhancedComboBox2.Text = "Continuous"
                     Case [Enum].Range.Discrete : EnhancedComboBox2.Text = "Discrete"
-                    Case [Enum].Range.GreaterThanOrEqual : EnhancedComboBox2.Text = "Greater Than or Equal To"
-                    Case [Enum].Range.LessThanOrEqual : EnhancedComboBox2.Text = "Less Than or Equal To"
-                    Case [Enum].Range.None : EnhancedComboBox2.Text = "No Range Set"
+                    Case [Enum].Range.GreaterThanOrEqualTo : EnhancedComboBox2.Text = "Greater Than or Equal To"
+                    Case [Enum].Range.LessThanOrEqualTo : EnhancedComboBox2.Text = "Less Than or Equal To"
+                    Case [Enum].Range.NoRangeSet : EnhancedComboBox2.Text = "No Range Set"
                 End Select
             End With
             EnhancedTextBox3.Text = .DefaultValue
@@ -83,7 +83,7 @@ Public Class ParameterForm
         ' Field.Type unchanged.
         Select Case EnhancedComboBox1.Text.ToLower()
             Case "boolean" : Field.Type = [Enum].Type.Boolean
-            Case "char" : Field.Type = [Enum].Type.Character
+            Case "char" : Field.Type = [Enum].Type.Char
             Case "integer" : Field.Type = [Enum].Type.Integer
             Case "real" : Field.Type = [Enum].Type.Real
             Case "string" : Field.Type = [Enum].Type.String
@@ -120,9 +120,9 @@ Public Class ParameterForm
             Select Case EnhancedComboBox2.Text.ToLower()
                 Case "continuous" : .Type = [Enum].Range.Continuous
                 Case "discrete" : .Type = [Enum].Range.Discrete
-                Case "greater than or equal to" : .Type = [Enum].Range.GreaterThanOrEqual
-                Case "less than or equal to" : .Type = [Enum].Range.LessThanOrEqual
-                Case "no range set" : .Type = [Enum].Range.None
+                Case "greater than or equal to" : .Type = [Enum].Range.GreaterThanOrEqualTo
+                Case "less than or equal to" : .Type = [Enum].Range.LessThanOrEqualTo
+                Case "no range set" : .Type = [Enum].Range.NoRangeSet
             End Select
         End With
     End Sub
@@ -134,7 +134,7 @@ Public Class ParameterForm
     ''' <summary>
     ''' The warning is added every time this check runs, whatever value is entered.
     ''' </summary>
-    Private Sub EnhancedTextBox7_ParaCheck(ByRef VerifyList As Definition.Verify.List) Handles EnhancedTextBox7.ParaCheck
+    Private Sub EnhancedTextBox7_ParaCheck(ByRef VerifyList As Definition.Verify.List) Handles EnhancedTextBox7.Check
         VerifyList(_ID).ErrorList.Add(New Definition.Verify.Error("The field length will change the way the file is rendered and saved.  Change this value with caution or consider restoring the value.", [Enum].Error.Warning))
     End Sub
 

@@ -192,7 +192,7 @@ Partial Class PreferenceForm
         Me.EnhancedComboBox1.Name = "EnhancedComboBox1"
         Me.EnhancedComboBox1.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox1.TabIndex = 1
-        Me.EnhancedComboBox1.VariableType = [Enum].Type.string_variable
+        Me.EnhancedComboBox1.VariableType = [Enum].Type.String
         Me.EnhancedComboBox1.Verify = False
         '
         'MarginedLabel9

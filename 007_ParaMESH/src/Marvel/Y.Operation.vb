@@ -3,8 +3,8 @@ Namespace Marvel
 Public Class Operation
 
     ''' <summary>
-    ''' Asks to confirm only when a working folder is set and Save is on. Otherwise the function
-    ''' falls through and returns the Boolean default, False.
+    ''' Asks to confirm only when a working folder is set and Save is on. Otherwise there is
+    ''' nothing to lose, and closing goes ahead.
     ''' </summary>
     Public Shared Function CloseApplication() As Boolean
         With Definition.Store
@@ -12,6 +12,7 @@ Public Class Operation
                 Return [Call].YesNo("00B08")
             End If
         End With
+        Return True
     End Function
     Public Shared Sub CloseApplication(ByVal Form As Windows.Forms.Form, ByVal Restart As Boolean)
         Using Wait As New WaitForm(Definition.Store.MessageList.Item("00C05").Message)
@@ -30,8 +31,8 @@ Public Class Operation
             End With
         End Using
         If Restart AndAlso [Call].YesNo("00B17", False) Then
-            ' Clearing Save makes CloseApplication() return False, so the save prompt is not
-            ' raised again while the application restarts.
+            ' Clearing Save makes CloseApplication() return True without asking, so the save
+            ' prompt is not raised again while the application restarts.
             Definition.Store.Save = False
             Windows.Forms.Application.Restart()
         End If
@@ -308,7 +309,7 @@ JUMP:
             Using BrowseDirectory As New DirectoryForm(False)
                 With BrowseDirectory.Ext_BrowseDirectory
                     .Description = "Browse to the directory where recovered session should be saved.  An existing session file will be overwritten."
-                    .RootFolder = Environment.SpecialFolder.Desktop
+                    .RootFolder = System.Environment.SpecialFolder.Desktop
                     .ShowDialog(Form)
                     If System.IO.Directory.Exists(.SelectedPath) Then
                         File.Move(Instruction.RestoreFile, .SelectedPath & "\" & Instruction.RestoreFile)

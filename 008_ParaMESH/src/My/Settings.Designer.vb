@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.paramesh.example/paramesh/update")> _
+        Public ReadOnly Property Address() As String
+            Get
+                Return CType(Me("Address"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -50,6 +50,16 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Icon.
+        '''</summary>
+        Friend ReadOnly Property ParaMESH_ICO() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("ParaMESH_ICO", resourceCulture)
+                Return CType(obj, System.Drawing.Icon)
+            End Get
+        End Property
     End Module
 End Namespace
 
@@ -79,9 +89,9 @@ Namespace My
     Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-        Friend ReadOnly Property Settings() As Global.My.MySettings
+        Friend ReadOnly Property Settings() As Global.ParaMESH.My.MySettings
             Get
-                Return Global.My.MySettings.Default
+                Return Global.ParaMESH.My.MySettings.Default
             End Get
         End Property
     End Module

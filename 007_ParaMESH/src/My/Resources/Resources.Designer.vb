@@ -41,5 +41,15 @@ Namespace My.Resources
                 resourceCulture = value
             End Set
         End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property ParaMESH_IMG() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("ParaMESH_IMG", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace
