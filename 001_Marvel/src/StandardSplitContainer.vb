@@ -248,6 +248,9 @@ Public Class StandardSplitContainer
     Sub New()
         '  Assign control properties.
         With _Checkbox1
+            ' Sized to its one line of text; under Mono an unsized box makes its row too tall
+            ' for Panel2, which pushes the buttons out of sight.
+            .AutoSize = True
             .Dock = DockStyle.Fill
         End With
         With _Label1
