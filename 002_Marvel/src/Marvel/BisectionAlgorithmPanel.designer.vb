@@ -82,7 +82,7 @@ Partial Class BisectionAlgorithmPanel
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox1.TabIndex = 1
         Me.EnhancedTextBox1.Text = "0.000001"
-        Me.EnhancedTextBox1.VariableType = [Enum].Type.DOUBLE
+        Me.EnhancedTextBox1.VariableType = [Enum].Type.Real
         '
         'MarginedLabel2
         '

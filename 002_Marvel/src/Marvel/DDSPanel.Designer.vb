@@ -61,7 +61,7 @@ Partial Class DDSPanel
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(140, 20)
         Me.EnhancedTextBox1.TabIndex = 7
         Me.EnhancedTextBox1.Text = "100"
-        Me.EnhancedTextBox1.VariableType = [Enum].Type.LongInt
+        Me.EnhancedTextBox1.VariableType = [Enum].Type.[Integer]
         '
         'MarginedLabel2
         '
@@ -88,7 +88,7 @@ Partial Class DDSPanel
         Me.EnhancedTextBox2.Size = New System.Drawing.Size(140, 20)
         Me.EnhancedTextBox2.TabIndex = 9
         Me.EnhancedTextBox2.Text = "0.5"
-        Me.EnhancedTextBox2.VariableType = [Enum].Type.Float
+        Me.EnhancedTextBox2.VariableType = [Enum].Type.Real
         '
         'VerticalStackPanel1
         '

@@ -1,5 +1,5 @@
 Imports Marvel.Definition
-Imports OSTRICH
+Imports Marvel.OSTRICH
 
 Namespace Marvel
 Public Class DDSPanel
@@ -58,7 +58,7 @@ Public Class DDSPanel
     ''' reads, so edits persist after the panel loses focus.
     ''' </summary>
     Private Sub DDSPanel_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
-        With Definition.Store
+        With Definition.Store.Environment
             OSTRICH.Store.DeveloperList("DDS.MaxIterations").Reset(.DeveloperList(EnhancedTextBox1.ID))
             OSTRICH.Store.DeveloperList("DDS.PerturbationValue").Reset(.DeveloperList(EnhancedTextBox2.ID))
             OSTRICH.Store.DeveloperList("DDS.UseInitialParamValues").Reset(.DeveloperList(EnhancedRadioButton1.ID))

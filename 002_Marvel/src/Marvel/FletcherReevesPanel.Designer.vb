@@ -77,7 +77,7 @@ Partial Class FletcherReevesPanel
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox1.TabIndex = 1
         Me.EnhancedTextBox1.Text = "0.000001"
-        Me.EnhancedTextBox1.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox1.VariableType = [Enum].Type.Real
         '
         'MarginedLabel2
         '

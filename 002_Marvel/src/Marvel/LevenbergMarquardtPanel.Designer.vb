@@ -142,7 +142,7 @@ Partial Class LevenbergMarquardtPanel
         Me.EnhancedTextBox9.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox9.TabIndex = 3
         Me.EnhancedTextBox9.Text = "0.01"
-        Me.EnhancedTextBox9.VariableType = Global.Marvel.Enum.Type.Percentage
+        Me.EnhancedTextBox9.VariableType = Global.Marvel.Enum.Type.Real
         '
         'MarginedLabel9
         '
@@ -177,7 +177,7 @@ Partial Class LevenbergMarquardtPanel
         Me.EnhancedTextBox8.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox8.TabIndex = 1
         Me.EnhancedTextBox8.Text = "0.3"
-        Me.EnhancedTextBox8.VariableType = Global.Marvel.Enum.Type.Percentage
+        Me.EnhancedTextBox8.VariableType = Global.Marvel.Enum.Type.Real
         '
         'TableLayoutPanel5
         '
@@ -220,7 +220,7 @@ Partial Class LevenbergMarquardtPanel
         Me.EnhancedTextBox7.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox7.TabIndex = 1
         Me.EnhancedTextBox7.Text = "1.1"
-        Me.EnhancedTextBox7.VariableType = Global.Marvel.Enum.Type.Percentage
+        Me.EnhancedTextBox7.VariableType = Global.Marvel.Enum.Type.Real
         '
         'EnhancedCheckbox1
         '
@@ -315,7 +315,7 @@ Partial Class LevenbergMarquardtPanel
         Me.EnhancedTextBox6.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox6.TabIndex = 1
         Me.EnhancedTextBox6.Text = "0.1"
-        Me.EnhancedTextBox6.VariableType = Global.Marvel.Enum.Type.Percentage
+        Me.EnhancedTextBox6.VariableType = Global.Marvel.Enum.Type.Real
         '
         'MarginedLabel6
         '
@@ -400,7 +400,7 @@ Partial Class LevenbergMarquardtPanel
         Me.EnhancedTextBox4.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox4.TabIndex = 3
         Me.EnhancedTextBox4.Text = "10"
-        Me.EnhancedTextBox4.VariableType = Global.Marvel.Enum.Type.Percentage
+        Me.EnhancedTextBox4.VariableType = Global.Marvel.Enum.Type.Real
         '
         'TableLayoutPanel1
         '
@@ -448,7 +448,7 @@ Partial Class LevenbergMarquardtPanel
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox1.TabIndex = 1
         Me.EnhancedTextBox1.Text = "0.0001"
-        Me.EnhancedTextBox1.VariableType = Global.Marvel.Enum.Type.Percentage
+        Me.EnhancedTextBox1.VariableType = Global.Marvel.Enum.Type.Real
         '
         'MarginedLabel2
         '

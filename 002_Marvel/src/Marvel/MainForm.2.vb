@@ -40,7 +40,7 @@ Partial Public Class MainForm
                 OSTRICH.Store.FilePairList(Fl.FileName).Template = File.FileName
 
                 ' Writes the *.tpl file
-                IO.XML.Field.Write(Definition.Store.Directory & "\" & File.FileName, File)
+                IO.XML.Field.Write(System.IO.Path.Combine(Definition.Store.Directory, File.FileName), File)
             End If
         Next
 
@@ -51,7 +51,7 @@ Partial Public Class MainForm
         ' writing or OstInTXT are not caught here.
         Try
             ' start the MODEL/OSTRICH process
-            System.IO.File.Copy(OSTRICH.OstrichPath, Definition.Store.Directory & "\Ostrich.exe", True)
+            System.IO.File.Copy(OSTRICH.OstrichPath, System.IO.Path.Combine(Definition.Store.Directory, "Ostrich.exe"), True)
 
             Dim p As New Process
             With p.StartInfo
@@ -121,9 +121,11 @@ Partial Public Class MainForm
                 For Each Row As DataGridViewRow In .SelectedRows
                     Dim ID As Object = .Item("Parameter_ID", Row.Index).Value
 
-                    ' Parameters stay in ParamList; removing a row only clears Optimize. The entry
-                    ' and its values survive and can be listed again.
+                    ' Parameters stay in ParamList; removing a row only clears Optimize, in both
+                    ' stores as ParameterForm does, so the template keeps the field's value. The
+                    ' entry and its values survive and can be listed again.
                     If OSTRICH.Store.ParamList.ContainsKey(ID.ToString) Then OSTRICH.Store.ParamList(ID.ToString).Optimize = False
+                    Definition.Store.Environment.DeveloperList(ID.ToString).Optimize = False
                     .Rows.Remove(Row)
                 Next
             End If
@@ -131,7 +133,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Using frm As New ParameterForm(Choose("OST03", GetFieldList))
+        Using frm As New ParameterForm([Call].Choose("OST03", GetFieldList))
             frm.ShowDialog()
         End Using
 

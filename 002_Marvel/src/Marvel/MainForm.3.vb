@@ -168,7 +168,7 @@ Partial Public Class MainForm
 
 #Region "EnhancedTextbox Handlers"
 
-    Private Sub EnhancedTextbox2_Validated()
+    Private Sub EnhancedTextbox2_Validated() Handles EnhancedTextBox2.Validated
         OSTRICH.Store.ModelExecutable = EnhancedTextBox2.Text
     End Sub
 
@@ -279,7 +279,7 @@ Partial Public Class MainForm
         For Each File As Definition.File In Definition.Store.EnvironmentList(Definition.Store.EnvironmentID).FileList.Values
             For Each Name As String In File.Map.Values
                 Dim Field As Definition.Developer = Definition.Store.Environment.DeveloperList(Name)
-                If Field.FieldType = [Enum].Field.Variable Then
+                If Field.FieldType = [Enum].Field.Field Then
                     ' The cast to Definition.Parameter follows the FieldType check, so only
                     ' entries marked Variable are cast.
                     If CType(Field, Definition.Parameter).Name.Length > 0 Then List.Add(CType(Field, Definition.Parameter).Name & " (" & Name & ")") Else List.Add("<UnknownName> (" & Name & ")")
@@ -361,7 +361,7 @@ Partial Public Class MainForm
 
         With Definition.Store
             'If Directory contains .OST file, ask user whether to load or revert to Default
-            If IO.File.Exists(.Directory & "\" & OSTRICH.Store.OstInTXT) AndAlso [Call].YesNo("OST07", "Working Directory: " & .Directory) Then
+            If System.IO.File.Exists(System.IO.Path.Combine(.Directory, OSTRICH.Store.OstInTXT)) AndAlso [Call].YesNo("OST07", "Working Directory: " & .Directory) Then
                 OSTRICH.Read.OstInTXT()
             End If
         End With

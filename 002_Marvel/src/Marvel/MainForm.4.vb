@@ -1,4 +1,4 @@
-Imports Marvel.Model
+Imports Marvel.OSTRICH
 Imports System.Windows.Forms.DataVisualization.Charting
 
 Namespace Marvel
@@ -44,8 +44,8 @@ Partial Public Class MainForm
         Env = Definition.Store
         ' Running needs both Ostrich programs and the model executable under the session
         ' directory.
-        RunExistence = IO.File.Exists(OstrichPath) And IO.File.Exists(VisualOstrichPath) AndAlso IO.File.Exists(Env.Directory & "\" & Store.ModelExecutable)
-        OutputExistence = IO.File.Exists(Env.Directory & "\" & Store.OstInTXT)
+        RunExistence = System.IO.File.Exists(OstrichPath) And System.IO.File.Exists(VisualOstrichPath) AndAlso System.IO.File.Exists(System.IO.Path.Combine(Env.Directory, Store.ModelExecutable))
+        OutputExistence = System.IO.File.Exists(System.IO.Path.Combine(Env.Directory, Store.OstInTXT))
         If RunExistence Then ToolStripButton2.Enabled = True Else ToolStripButton2.Enabled = False
         If OutputExistence Then ToolStripButton3.Enabled = True Else ToolStripButton3.Enabled = False
         Env = Nothing

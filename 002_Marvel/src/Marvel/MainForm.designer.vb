@@ -590,7 +590,7 @@ Partial Class MainForm
         Me.EnhancedTextBox4.Name = "EnhancedTextBox4"
         Me.EnhancedTextBox4.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox4.TabIndex = 3
-        Me.EnhancedTextBox4.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox4.VariableType = [Enum].Type.Real
         '
         'EnhancedTextBox2
         '
@@ -680,7 +680,7 @@ Partial Class MainForm
         Me.EnhancedComboBox4.MaximumSize = New System.Drawing.Size(300, 0)
         Me.EnhancedComboBox4.Name = "EnhancedComboBox4"
         Me.EnhancedComboBox4.Range = "Forward:Central (Best-Fit):Central (Outside):Central (Parabolic)"
-        Me.EnhancedComboBox4.RangeType = [Enum].Range.[Default]
+        Me.EnhancedComboBox4.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox4.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox4.TabIndex = 1
         Me.EnhancedComboBox4.Text = "Forward"
@@ -711,7 +711,7 @@ Partial Class MainForm
         Me.EnhancedComboBox5.Name = "EnhancedComboBox5"
         Me.EnhancedComboBox5.Range = "Absolute Step Size:Compute ‘Optimal’ Step Size:Relative to Parameter Range:Relati"& _ 
             "ve to Parameter Value"
-        Me.EnhancedComboBox5.RangeType = [Enum].Range.[Default]
+        Me.EnhancedComboBox5.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox5.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox5.TabIndex = 3
         Me.EnhancedComboBox5.Text = "Relative to Parameter Value"
@@ -741,7 +741,7 @@ Partial Class MainForm
         Me.EnhancedTextBox10.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox10.TabIndex = 5
         Me.EnhancedTextBox10.Text = "0.01"
-        Me.EnhancedTextBox10.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox10.VariableType = [Enum].Type.Real
         '
         'EnhancedCheckbox9
         '
@@ -1046,7 +1046,7 @@ Partial Class MainForm
         Me.EnhancedComboBox3.MaximumSize = New System.Drawing.Size(300, 0)
         Me.EnhancedComboBox3.Name = "EnhancedComboBox3"
         Me.EnhancedComboBox3.Range = "Weighted Sum of Squared Error (WSSE)"
-        Me.EnhancedComboBox3.RangeType = [Enum].Range.[Default]
+        Me.EnhancedComboBox3.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox3.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox3.TabIndex = 1
         Me.EnhancedComboBox3.Text = "Weighted Sum of Squared Error (WSSE)"
@@ -1121,7 +1121,7 @@ Partial Class MainForm
         Me.EnhancedComboBox1.MaximumSize = New System.Drawing.Size(300, 0)
         Me.EnhancedComboBox1.Name = "EnhancedComboBox1"
         Me.EnhancedComboBox1.Range = resources.GetString("EnhancedComboBox1.Range")
-        Me.EnhancedComboBox1.RangeType = [Enum].Range.[Default]
+        Me.EnhancedComboBox1.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox1.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox1.TabIndex = 1
         Me.EnhancedComboBox1.Text = "GML - Gauss-Marquardt-Levenberg"
@@ -1394,7 +1394,7 @@ Partial Class MainForm
         Me.EnhancedTextBox1.ReadOnly = true
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox1.TabIndex = 1
-        Me.EnhancedTextBox1.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox1.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox1.Verify = false
         '
         'MarginedLabel28
@@ -1422,7 +1422,7 @@ Partial Class MainForm
         Me.EnhancedTextBox11.ReadOnly = true
         Me.EnhancedTextBox11.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox11.TabIndex = 3
-        Me.EnhancedTextBox11.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox11.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox11.Verify = false
         '
         'TableLayoutPanel11
@@ -1482,7 +1482,7 @@ Partial Class MainForm
         Me.EnhancedTextBox8.ReadOnly = true
         Me.EnhancedTextBox8.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox8.TabIndex = 3
-        Me.EnhancedTextBox8.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox8.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox8.Verify = false
         '
         'EnhancedTextBox9
@@ -1501,7 +1501,7 @@ Partial Class MainForm
         Me.EnhancedTextBox9.ReadOnly = true
         Me.EnhancedTextBox9.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox9.TabIndex = 1
-        Me.EnhancedTextBox9.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox9.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox9.Verify = false
         '
         'MarginedLabel15
@@ -1569,7 +1569,7 @@ Partial Class MainForm
         Me.EnhancedTextBox6.ReadOnly = true
         Me.EnhancedTextBox6.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox6.TabIndex = 1
-        Me.EnhancedTextBox6.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox6.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox6.Verify = false
         '
         'MarginedLabel14
@@ -1597,7 +1597,7 @@ Partial Class MainForm
         Me.EnhancedTextBox7.ReadOnly = true
         Me.EnhancedTextBox7.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox7.TabIndex = 3
-        Me.EnhancedTextBox7.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox7.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox7.Verify = false
         '
         'ToggleGroupBox8
@@ -1869,7 +1869,7 @@ Partial Class MainForm
         Me.EnhancedTextBox5.ReadOnly = true
         Me.EnhancedTextBox5.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox5.TabIndex = 1
-        Me.EnhancedTextBox5.VariableType = [Enum].Type.[Double]
+        Me.EnhancedTextBox5.VariableType = [Enum].Type.Real
         Me.EnhancedTextBox5.Verify = false
         '
         'MarginedLabel10

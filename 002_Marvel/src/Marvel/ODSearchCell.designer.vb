@@ -80,7 +80,7 @@ Partial Class ODSearchCell
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(140, 20)
         Me.EnhancedTextBox1.TabIndex = 1
         Me.EnhancedTextBox1.Text = "0.0001"
-        Me.EnhancedTextBox1.VariableType = Marvel.[Enum].Type.Calibration
+        Me.EnhancedTextBox1.VariableType = Marvel.[Enum].Type.Real
         '
         'MarginedLabel3
         '
@@ -110,11 +110,11 @@ Partial Class ODSearchCell
         Me.EnhancedComboBox1.MaximumSize = New System.Drawing.Size(300, 0)
         Me.EnhancedComboBox1.Name = "EnhancedComboBox1"
         Me.EnhancedComboBox1.Range = "Brent:Golden Section"
-        Me.EnhancedComboBox1.RangeType = Marvel.[Enum].Range.Ranged
+        Me.EnhancedComboBox1.RangeType = Marvel.[Enum].Range.Discrete
         Me.EnhancedComboBox1.Size = New System.Drawing.Size(140, 21)
         Me.EnhancedComboBox1.TabIndex = 3
         Me.EnhancedComboBox1.Text = "Brent"
-        Me.EnhancedComboBox1.VariableType = Marvel.[Enum].Type.Options
+        Me.EnhancedComboBox1.VariableType = Marvel.[Enum].Type.[String]
         '
         'VerticalStackPanel1
         '

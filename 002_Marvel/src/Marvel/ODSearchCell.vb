@@ -31,11 +31,11 @@ Public Class ODSearchCell
     End Sub
 
 #Region "Control Property Setters"
-    Private Sub EnhancedComboBox2_Validated()
+    Private Sub EnhancedComboBox2_Validated() Handles EnhancedComboBox1.Validated
         OSTRICH.Store.Algorithm.OdSearch.OdSearchMethod = GetMethodCode(EnhancedComboBox1.Text)
     End Sub
 
-    Private Sub EnhancedTextBox1_Validated()
+    Private Sub EnhancedTextBox1_Validated() Handles EnhancedTextBox1.Validated
         With Me.EnhancedTextBox1
             ' Non-numeric text leaves the stored convergence value unchanged.
             If IsNumeric(.Text) Then OSTRICH.Store.Algorithm.OdSearch.OdSearchConvergeVal = Convert.ToDouble(.Text)

@@ -7,12 +7,12 @@ Public Class OSTRICH
     ''' </summary>
     Public Shared ReadOnly Property OstrichPath() As String
         Get
-            Return IO.Path.GetFullPath("..\ostrich\Ostrich.exe")
+            Return System.IO.Path.GetFullPath(System.IO.Path.Combine("..", "ostrich", "Ostrich.exe"))
         End Get
     End Property
     Public Shared ReadOnly Property VisualOstrichPath() As String
         Get
-            Return IO.Path.GetFullPath("..\ostrich\VisualOstrich.exe")
+            Return System.IO.Path.GetFullPath(System.IO.Path.Combine("..", "ostrich", "VisualOstrich.exe"))
         End Get
     End Property
     ''' <summary>
@@ -1350,7 +1350,7 @@ Public Class OSTRICH
         ''' </summary>
         Public Shared Sub OstInTXT()
             _File = New List(Of String)
-            Using TextReader As New System.IO.StreamReader(Definition.Store.Directory + "\" + Store.OstInTXT)
+            Using TextReader As New System.IO.StreamReader(System.IO.Path.Combine(Definition.Store.Directory, Store.OstInTXT))
                 With TextReader
                     Do While .Peek > -1
                         _File.Add(.ReadLine)
@@ -1760,11 +1760,11 @@ Public Class OSTRICH
         Public Shared Sub OstOutputTXT()
             ' With no result file only OutputExists changes, and result values already in Store
             ' stay as they were.
-            If Not IO.File.Exists(Definition.Store.Directory + "\" + Store.OstOutputTXT) Then
+            If Not System.IO.File.Exists(System.IO.Path.Combine(Definition.Store.Directory, Store.OstOutputTXT)) Then
                 Store.OutputExists = False
             Else
                 _File = New List(Of String)
-                Using TextReader As New System.IO.StreamReader(Definition.Store.Directory + "\" + Store.OstOutputTXT)
+                Using TextReader As New System.IO.StreamReader(System.IO.Path.Combine(Definition.Store.Directory, Store.OstOutputTXT))
                     With TextReader
                         Do While .Peek > -1
                             _File.Add(.ReadLine)
@@ -2187,6 +2187,8 @@ Public Class OSTRICH
                     ' Lines are written through the keyed indexer, so a key must also be in the
                     ' environment's DeveloperList for its stored values to reach the file.
                     For Each Key As String In Store.ParamList.Keys
+                        ' A removed parameter (Optimize cleared) stays in the list but is not written.
+                        If Not Store.ParamList(Key).Optimize Then Continue For
                         _Line = Key & Store.Delimiter
                         ' "random" replaces the start value when InitRandom is set, matching what
                         ' Read accepts.
@@ -2282,7 +2284,7 @@ Public Class OSTRICH
             End With
 
             ' The file is overwritten completely, and nothing from the previous file is kept.
-            Using TextWriter As New System.IO.StreamWriter(Definition.Store.Directory + "\" + Store.OstInTXT)
+            Using TextWriter As New System.IO.StreamWriter(System.IO.Path.Combine(Definition.Store.Directory, Store.OstInTXT))
                 With TextWriter
                     For Each Line As String In _File
                         .WriteLine(Line)

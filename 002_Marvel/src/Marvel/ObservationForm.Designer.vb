@@ -166,7 +166,7 @@ Partial Class ObservationForm
         Me.EnhancedTextBox1.Name = "EnhancedTextBox1"
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(300, 20)
         Me.EnhancedTextBox1.TabIndex = 4
-        Me.EnhancedTextBox1.VariableType = [Enum].Type.CHAR
+        Me.EnhancedTextBox1.VariableType = [Enum].Type.[String]
         '
         'EnhancedTextBox2
         '

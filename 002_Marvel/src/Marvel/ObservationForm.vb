@@ -12,14 +12,14 @@ Public Class ObservationForm
             If .ShowDialog() = DialogResult.OK Then
                 ' Files outside the store directory keep a full path, which fails the existence
                 ' check and leaves Parse and Preview disabled.
-                EnhancedTextBox3.Text = IO.Path.GetFullPath(.FileName).Replace(Definition.Store.Directory & "\", "")
+                EnhancedTextBox3.Text = System.IO.Path.GetFullPath(.FileName).Replace(Definition.Store.Directory & System.IO.Path.DirectorySeparatorChar, "")
             End If
         End With
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
-            Process.Start(Definition.Store.Directory & "\" & EnhancedTextBox3.Text)
+            Process.Start(System.IO.Path.Combine(Definition.Store.Directory, EnhancedTextBox3.Text))
         Catch ex As Exception
             Call Warning("OST06")
             Button1.Enabled = False
@@ -41,8 +41,8 @@ Public Class ObservationForm
     End Sub
 
     Private Sub EnhancedTextBox3_TextChanged() Handles EnhancedTextBox3.TextChanged
-        Button1.Enabled = IO.File.Exists(Definition.Store.Directory & "\" & EnhancedTextBox3.Text)
-        Button3.Enabled = IO.File.Exists(Definition.Store.Directory & "\" & EnhancedTextBox3.Text)
+        Button1.Enabled = System.IO.File.Exists(System.IO.Path.Combine(Definition.Store.Directory, EnhancedTextBox3.Text))
+        Button3.Enabled = System.IO.File.Exists(System.IO.Path.Combine(Definition.Store.Directory, EnhancedTextBox3.Text))
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -51,7 +51,7 @@ Public Class ObservationForm
         FileArray = New List(Of String)
 
         'Read The File
-        Using SR = New IO.StreamReader(Definition.Store.Directory & "\" & EnhancedTextBox3.Text)
+        Using SR = New System.IO.StreamReader(System.IO.Path.Combine(Definition.Store.Directory, EnhancedTextBox3.Text))
             Dim Line As String = ""
             With SR
                 While .Peek() > -1
@@ -65,10 +65,10 @@ Public Class ObservationForm
                         Line &= " "
                     Else
                         ' The token must be non-empty because Text(0) is read for every character.
-                        ' A token is kept only after at least two characters and when the previous
+                        ' A token is kept only after at least one character and when the previous
                         ' character is not a token, so runs of separators collapse and leading
                         ' separators are dropped.
-                        If Str = EnhancedTextBox2.Text(0) AndAlso Line.Length > 1 AndAlso Line(Line.Length - 1) <> EnhancedTextBox2.Text(0) Then
+                        If Str = EnhancedTextBox2.Text(0) AndAlso Line.Length > 0 AndAlso Line(Line.Length - 1) <> EnhancedTextBox2.Text(0) Then
                         ElseIf Not (Not (Str = EnhancedTextBox2.Text) And Not (Str = ControlChars.Cr Or Str = ControlChars.CrLf Or Str = ControlChars.Lf)) Then
                             Continue While
                         End If

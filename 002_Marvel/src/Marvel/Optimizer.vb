@@ -1,5 +1,5 @@
 Imports System.Xml
-Imports Definition
+Imports Marvel.Definition
 
 Namespace Marvel
     ''' <summary>

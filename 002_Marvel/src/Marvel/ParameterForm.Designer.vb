@@ -186,7 +186,7 @@ Partial Class ParameterForm
         Me.EnhancedComboBox2.Name = "EnhancedComboBox2"
         Me.EnhancedComboBox2.Range = "No Transformation (None):Natural Logarithmic Transform (Ln):Log Base 10 Transform" & _
             " (Log10)"
-        Me.EnhancedComboBox2.RangeType = [Enum].Range.RangeList
+        Me.EnhancedComboBox2.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox2.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox2.TabIndex = 1
         Me.EnhancedComboBox2.Text = "No Transformation (None)"
@@ -217,7 +217,7 @@ Partial Class ParameterForm
         Me.EnhancedComboBox3.Name = "EnhancedComboBox3"
         Me.EnhancedComboBox3.Range = "No Transformation (None):Natural Logarithmic Transform (Ln):Log Base 10 Transform" & _
             " (Log10)"
-        Me.EnhancedComboBox3.RangeType = [Enum].Range.RangeList
+        Me.EnhancedComboBox3.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox3.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox3.TabIndex = 3
         Me.EnhancedComboBox3.Text = "No Transformation (None)"
@@ -291,7 +291,7 @@ Partial Class ParameterForm
         Me.EnhancedTextBox3.Name = "EnhancedTextBox3"
         Me.EnhancedTextBox3.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox3.TabIndex = 3
-        Me.EnhancedTextBox3.VariableType = [Enum].Type.Double
+        Me.EnhancedTextBox3.VariableType = [Enum].Type.Real
         '
         'EnhancedTextBox4
         '
@@ -305,7 +305,7 @@ Partial Class ParameterForm
         Me.EnhancedTextBox4.Name = "EnhancedTextBox4"
         Me.EnhancedTextBox4.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox4.TabIndex = 5
-        Me.EnhancedTextBox4.VariableType = [Enum].Type.Double
+        Me.EnhancedTextBox4.VariableType = [Enum].Type.Real
         '
         'MarginedLabel6
         '
@@ -385,7 +385,7 @@ Partial Class ParameterForm
         Me.EnhancedComboBox1.Name = "EnhancedComboBox1"
         Me.EnhancedComboBox1.Range = "No Transformation (None):Natural Logarithmic Transform (Ln):Log Base 10 Transform" & _
             " (Log10)"
-        Me.EnhancedComboBox1.RangeType = [Enum].Range.RangeList
+        Me.EnhancedComboBox1.RangeType = [Enum].Range.Discrete
         Me.EnhancedComboBox1.Size = New System.Drawing.Size(300, 21)
         Me.EnhancedComboBox1.TabIndex = 1
         Me.EnhancedComboBox1.Text = "No Transformation (None)"
@@ -431,7 +431,7 @@ Partial Class ParameterForm
         Me.EnhancedTextBox2.Name = "EnhancedTextBox2"
         Me.EnhancedTextBox2.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox2.TabIndex = 1
-        Me.EnhancedTextBox2.VariableType = [Enum].Type.Double
+        Me.EnhancedTextBox2.VariableType = [Enum].Type.Real
         '
         'MarginedLabel3
         '

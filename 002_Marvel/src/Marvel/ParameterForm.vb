@@ -1,5 +1,4 @@
-Imports Marvel.Assistant.String
-Imports Marvel.Assistant.Form
+Imports Marvel.Call
 Namespace Marvel
 Partial Public Class ParameterForm
     Sub New(ByVal ID As String)

@@ -89,7 +89,7 @@ Partial Class PowellPanel
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox1.TabIndex = 3
         Me.EnhancedTextBox1.Text = "20"
-        Me.EnhancedTextBox1.VariableType = Marvel.Enum.Type.v_Integer
+        Me.EnhancedTextBox1.VariableType = Marvel.Enum.Type.[Integer]
         '
         'EnhancedTextBox2
         '
@@ -106,7 +106,7 @@ Partial Class PowellPanel
         Me.EnhancedTextBox2.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox2.TabIndex = 1
         Me.EnhancedTextBox2.Text = "0.000001"
-        Me.EnhancedTextBox2.VariableType = Marvel.Enum.Type.v_Double
+        Me.EnhancedTextBox2.VariableType = Marvel.Enum.Type.Real
         '
         'Obj_Error
         '

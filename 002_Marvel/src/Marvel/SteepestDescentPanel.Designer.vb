@@ -86,7 +86,7 @@ Partial Class SteepestDescentPanel
         Me.EnhancedTextBox2.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox2.TabIndex = 3
         Me.EnhancedTextBox2.Text = "20"
-        Me.EnhancedTextBox2.VariableType = Marvel.Enum.Type.v_Integer
+        Me.EnhancedTextBox2.VariableType = Marvel.Enum.Type.[Integer]
         '
         'EnhancedTextBox1
         '
@@ -103,7 +103,7 @@ Partial Class SteepestDescentPanel
         Me.EnhancedTextBox1.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox1.TabIndex = 1
         Me.EnhancedTextBox1.Text = "0.000001"
-        Me.EnhancedTextBox1.VariableType = Marvel.Enum.Type.v_Double
+        Me.EnhancedTextBox1.VariableType = Marvel.Enum.Type.Real
         '
         'SteepestDescentPanel
         '
