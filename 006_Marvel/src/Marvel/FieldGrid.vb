@@ -140,13 +140,13 @@ Public Class FieldGrid
                 ' Removed before the cells are added. Its ControlRemoved drops the shared
                 ' "Line.Column" key, and the first cell then takes that key over. The store entry
                 ' stays until the loop ends, since the text and position are read from it.
-                Me.Controls.Remove(.Controls([Enum].Control.DeveloperBox, ID))
-                Dim Text As String = .Controls([Enum].Control.DeveloperBox, ID).Text
+                Me.Controls.Remove(.Controls([Enum].Control.TextBox, ID))
+                Dim Text As String = .Controls([Enum].Control.TextBox, ID).Text
                 For Index As Integer = 0 To Text.Length - 1
                     Dim Character As String = Text(Index)
                     Dim TextBox As New FieldTextBox(FieldTextBox.DefinitionType.Cell, FileID, Column, .Environment.DeveloperList(ID).Line, Character)
                     Me.Controls.Add(TextBox)
-                    With .Controls([Enum].Control.DeveloperBox, ID)
+                    With .Controls([Enum].Control.TextBox, ID)
                         ' With start column 5 and DeveloperWidth 8, the character at column 7 goes
                         ' to Left + 16.
                         TextBox.Location = New Point(.Left + (Column - Definition.Store.Environment.DeveloperList(ID).Column) * Definition.Store.Environment.DeveloperList(ID).DeveloperWidth, .Top)
@@ -154,7 +154,7 @@ Public Class FieldGrid
                     Column += 1
                 Next
                 Me.Cursor = Cursors.Default
-                With .Controls([Enum].Control.DeveloperBox)
+                With .Controls([Enum].Control.TextBox)
                     If .ContainsKey(ID) Then .Remove(ID)
                 End With
             End With
@@ -166,7 +166,7 @@ Public Class FieldGrid
             For Each TextBox As FieldTextBox In _Selection
                 ColumnList(TextBox.Column) = TextBox
                 Me.Controls.Remove(TextBox)
-                With Definition.Store.Controls([Enum].Control.DeveloperBox)
+                With Definition.Store.Controls([Enum].Control.TextBox)
                     If .ContainsKey(TextBox.ID) Then .Remove(TextBox.ID)
                 End With
             Next
@@ -218,10 +218,10 @@ Public Class FieldGrid
                 Dim Key As String = .DeveloperList(ID).Line.ToString & "." & Column.ToString
                 ' Keys with no box in the store, or whose control is not a FieldTextBox, are
                 ' skipped.
-                If _Map.ContainsKey(Key) AndAlso Definition.Store.Controls([Enum].Control.DeveloperBox).ContainsKey(_Map(Key)) AndAlso _
-                   TypeOf (Definition.Store.Controls([Enum].Control.DeveloperBox, _Map(Key))) Is FieldTextBox Then
-                    DirectCast(Definition.Store.Controls([Enum].Control.DeveloperBox, _Map(Key)), FieldTextBox).Selected()
-                    _Selection.Add(Definition.Store.Controls([Enum].Control.DeveloperBox, _Map(Key)))
+                If _Map.ContainsKey(Key) AndAlso Definition.Store.Controls([Enum].Control.TextBox).ContainsKey(_Map(Key)) AndAlso _
+                   TypeOf (Definition.Store.Controls([Enum].Control.TextBox, _Map(Key))) Is FieldTextBox Then
+                    DirectCast(Definition.Store.Controls([Enum].Control.TextBox, _Map(Key)), FieldTextBox).Selected()
+                    _Selection.Add(Definition.Store.Controls([Enum].Control.TextBox, _Map(Key)))
                 End If
             Next
         End With

@@ -15,9 +15,11 @@ Partial Public Class FieldTextBox
     ''' </summary>
     Public Sub New(ByVal Definition As FieldTextBox.DefinitionType, ByVal FileID As String, ByVal Column As Integer, ByVal Line As Integer, ByVal Text As String)
 
-        Me.New()
+        MyBase.New()
 
         Me.Definition = Definition
+        ' A grid box: placed by line and column (Enhanced.TextBox.Loading).
+        Me.Developer = True
         ' These setters write through to DeveloperList(Me.ID), so the entry for Me.ID changes, not
         ' fields of this control.
         Me.FileID = FileID
@@ -124,6 +126,10 @@ Partial Public Class FieldTextBox
         ' Define events
         MyBase.OnLayout(Nothing)
 
+        ' A grid box holds the file's own text, or a defined field's <Name>, not a value to verify
+        ' on leaving it (the layout above turns Verify on for any non-Fixed field).
+        Me.Verify = False
+
         ' Define ContextMenuStrip
         Me.ContextMenuStrip = New ContextMenuStrip
 
@@ -180,7 +186,7 @@ Partial Public Class FieldTextBox
 
 #Region " Event Methods "
 
-    Private Sub On_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub On_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
 
         ' Cells add to the grid selection; fields open their menu instead.
         If TypeOf Parent Is FieldGrid And Definition = FieldTextBox.DefinitionType.Cell Then
@@ -191,7 +197,7 @@ Partial Public Class FieldTextBox
 
     End Sub
 
-    Private Sub On_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub On_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
 
         ' Double-click only selects plain Fields, closing any menu first.
         If TypeOf Parent Is FieldGrid And Definition = FieldTextBox.DefinitionType.Field Then
@@ -201,7 +207,7 @@ Partial Public Class FieldTextBox
 
     End Sub
 
-    Private Sub On_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub On_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
 
         ' Defined fields keep their Info colours and bold font when focus leaves.
         If Definition <> FieldTextBox.DefinitionType.DefinedField Then
@@ -210,7 +216,7 @@ Partial Public Class FieldTextBox
 
     End Sub
 
-    Private Sub On_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub On_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
 
         ' Right-click always clears; other buttons clear only off Cells, so a left press on a Cell
         ' does not clear the selection first.
@@ -227,7 +233,7 @@ Partial Public Class FieldTextBox
 
     End Sub
 
-    Private Sub On_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub On_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MouseEnter
 
         ' Highlighted boxes keep their colours on hover. The Control colour marks a hover-only
         ' state, which On_MouseLeave undoes.
@@ -243,7 +249,7 @@ Partial Public Class FieldTextBox
 
     End Sub
 
-    Private Sub On_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub On_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MouseLeave
 
         If BackColor = SystemColors.Control Then
             ' Reset Back Color & Font Style
@@ -252,7 +258,7 @@ Partial Public Class FieldTextBox
 
     End Sub
 
-    Private Sub On_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub On_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
 
         ' Is Parent a FieldGrid Container?
         If TypeOf Parent Is FieldGrid Then

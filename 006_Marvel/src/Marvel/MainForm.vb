@@ -96,8 +96,13 @@ Public Class MainForm
     Private Sub ChangeDirectoryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChangeDirectoryToolStripMenuItem.Click
         If [Call].YesNo("NL-03") Then
             Definition.Store.Environment.FileList.Clear() 'reset the files loaded
+            Me.TabControl1.TabPages.Clear()
             Operation.Directory.Change(Me)
-            Operation.Directory.GetFileList(Me)
+            ' The new directory's files are picked and loaded as at the start (ClassicForm_Shown).
+            For Each Name As String In Operation.Directory.GetFileList(Me, True)
+                Definition.Store.Environment.FileList(Name) = New Definition.File(Name, Name, Definition.Store.Environment.ID & "_" & Name & ".xml")
+            Next Name
+            Me.LoadFileTab()
         End If
     End Sub
 
@@ -280,16 +285,15 @@ Public Class MainForm
                 ' SaveEnvironment finds the grid by the name "Grid1".
                 Dim Grid1 As New FieldGrid("Grid1", Name)
                 Using Stream As StreamReader = _
-                           New StreamReader(Definition.Store.Directory & _
-                         "\" & Name)
+                           New StreamReader(Path.Combine(Definition.Store.Directory, Name))
                     Dim Line As String = ""
                     With Stream
                         While .Peek > -1
                             Dim Ch As Char = Chr(.Read)
-                            ' A line is emitted only when it has text, so a CR LF pair or a run of
-                            ' blank lines yields one line and never an empty one.
-                            If Line.Length > 0 AndAlso _
-                              Me._EndList.Contains(Ch) Then
+                            ' Every line end emits a line, blank ones too, so the grid's line
+                            ' numbers match the file's; a CR LF pair ends one line.
+                            If Ch = ControlChars.Cr AndAlso .Peek = AscW(ControlChars.Lf) Then .Read()
+                            If Me._EndList.Contains(Ch) Then
                                 Grid1.AddLine(Line)
                                 Line = ""
                             ElseIf Ch = vbTab Then
@@ -300,6 +304,8 @@ Public Class MainForm
                                 Line &= Ch
                             End If
                         End While
+                        ' A last line without a line end.
+                        If Line.Length > 0 Then Grid1.AddLine(Line)
                         .Close()
                     End With
                 End Using
@@ -348,12 +354,12 @@ Public Class MainForm
                 For Each Unit As String In Grid1.Map.Keys
                     ' Only text controls whose Definition is not DefinedField get a developer
                     ' entry. Every other mapped unit still counts toward the progress value.
-                    If Definition.Store.Controls([Enum].Control.Text).ContainsKey(Grid1.Map(Unit)) AndAlso _
-                  TypeOf (Definition.Store.Controls([Enum].Control.Text, Grid1.Map(Unit))) Is FieldTextBox AndAlso _
-                     DirectCast(Definition.Store.Controls([Enum].Control.Text, Grid1.Map(Unit)), FieldTextBox).Definition <> FieldTextBox.DefinitionType.DefinedField Then
+                    If Definition.Store.Controls([Enum].Control.TextBox).ContainsKey(Grid1.Map(Unit)) AndAlso _
+                  TypeOf (Definition.Store.Controls([Enum].Control.TextBox, Grid1.Map(Unit))) Is FieldTextBox AndAlso _
+                     DirectCast(Definition.Store.Controls([Enum].Control.TextBox, Grid1.Map(Unit)), FieldTextBox).Definition <> FieldTextBox.DefinitionType.DefinedField Then
                         ' Each qualifying unit gets a freshly generated key.
                         Dim Key As String = Definition.ID.Generate
-                        Dim Textbox As FieldTextBox = Definition.Store.Controls([Enum].Control.Text, Grid1.Map(Unit))
+                        Dim Textbox As FieldTextBox = Definition.Store.Controls([Enum].Control.TextBox, Grid1.Map(Unit))
                         Dim Background As String = ""
                         If Me.EnhancedCheckbox1.Checked Then
                             ' Background text stays empty unless "Preserve background text" is
@@ -363,13 +369,15 @@ Public Class MainForm
                         Definition.Store.Environment.DeveloperList(Key).Reset( _
                           New Definition.Developer( _
                               Textbox.FileID, _
-                              [Enum].Field.Text, _
+                              [Enum].Field.Fixed, _
                               Textbox.Column, _
                               Textbox.Line, _
                               Textbox.Text.Length, _
                               Textbox.ParameterID, _
                               Background _
                          ))
+                        ' Field.Write writes Value, so the background text is the value as well.
+                        Definition.Store.Environment.DeveloperList(Key).Value = Background
 
                         'Add the FieldTextBox as a Map of the File.
                         Definition.Store.Environment.FileList(Page.Name).Map(Unit) = Key

@@ -49,8 +49,9 @@ Public Class EnvironmentForm
     ' Ensure there are no duplicate environment names
     Private Sub EnhancedTextBox1_Check(ByRef VerifyList As Definition.Verify.List) Handles EnhancedTextBox1.Check
         With VerifyList.Item(EnhancedTextBox1.ID)
-            ' The error is added under this box's ID, so it is reported against the name field.
-            If Instruction.Environment.GetNames.Contains(.Value) Then Call .ErrorList.Add(New Definition.Verify.Error("An environment with this name has already been registered with ParaMESH.  The environment name must be unique."))
+            ' The error is added under this box's ID, so it is reported against the name field. The
+            ' name this environment already holds (written on an earlier validation) is its own.
+            If Instruction.Environment.GetNames.Contains(.Value) AndAlso .Value <> Definition.Store.EnvironmentList.Item(_ID).Name Then Call .ErrorList.Add(New Definition.Verify.Error("An environment with this name has already been registered with ParaMESH.  The environment name must be unique."))
         End With
     End Sub
 
