@@ -35,6 +35,8 @@ End Class
 Public Class Dialogs
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>Fills in a dialog (types a path, ticks a file) before its button is clicked.</summary>
+    Public Fill As Action(Of Form)
     Private ReadOnly _Answers As String()
     Private ReadOnly _Timer As System.Threading.Timer
 
@@ -58,6 +60,7 @@ Public Class Dialogs
                 Texts.Add(L.Text)
             Next
         End SyncLock
+        If Not IsNothing(Fill) Then Fill(F)
         For Each Text As String In _Answers
             Dim B As Control = All(F).FirstOrDefault(Function(C) TypeOf C Is Button AndAlso C.Visible AndAlso C.Enabled AndAlso C.Text = Text)
             If Not IsNothing(B) Then DirectCast(B, Button).PerformClick() : Exit Sub

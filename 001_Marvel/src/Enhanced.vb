@@ -72,6 +72,10 @@ Public Class Enhanced
         ''' </summary>
         Private Sub RefreshContextMenuStrip(ByVal sender As Object, ByVal e As CancelEventArgs) Handles _ContextMenuStrip.Opening
             If TypeOf sender Is ContextMenuStrip Then
+                ' Under Mono SourceControl is Nothing while the menu opens. Each field has a menu
+                ' of its own, so the field's registered control is the one that opened it.
+                Dim Source As Control = DirectCast(sender, ContextMenuStrip).SourceControl
+                If IsNothing(Source) Then Source = GetControl(ID)
                 Dim ToolStripList As New List(Of ToolStripItem)
                 Dim ToolStripSeparatorPrevious As ToolStripItem = Nothing
                 For Each ToolStripItem As ToolStripItem In DirectCast(sender, ContextMenuStrip).Items
@@ -79,7 +83,7 @@ Public Class Enhanced
                         With DirectCast(ToolStripItem, ToolStripContainer.Restore)
                             ' Restore availability depends on the text of the control that
                             ' opened the menu.
-                            .Available = Management.Value.Restore.Allowed(ID, DirectCast(sender, ContextMenuStrip).SourceControl.Text)
+                            .Available = Management.Value.Restore.Allowed(ID, Source.Text)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.RestoreFromList Then
                         With DirectCast(ToolStripItem, ToolStripContainer.RestoreFromList)
@@ -89,7 +93,7 @@ Public Class Enhanced
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.RestoreToDefault Then
                         With DirectCast(ToolStripItem, ToolStripContainer.RestoreToDefault)
-                            .Available = Management.Value.Default.Allowed(ID, DirectCast(sender, ContextMenuStrip).SourceControl.Text)
+                            .Available = Management.Value.Default.Allowed(ID, Source.Text)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.Save Then
                         With DirectCast(ToolStripItem, ToolStripContainer.Save)
@@ -102,7 +106,7 @@ Public Class Enhanced
                             ' Saving as default needs non-empty text unless AllowNothing is
                             ' set, and it is offered only when the text differs from the
                             ' stored default.
-                            .Available = AllowContextMenu And (DirectCast(sender, ContextMenuStrip).SourceControl.Text.Length > 0 OrElse AllowNothing) AndAlso Not Management.Value.Default.IsDefault(ID, DirectCast(sender, ContextMenuStrip).SourceControl.Text)
+                            .Available = AllowContextMenu And (Source.Text.Length > 0 OrElse AllowNothing) AndAlso Not Management.Value.Default.IsDefault(ID, Source.Text)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.VerifyAndSave Then
                         With DirectCast(ToolStripItem, ToolStripContainer.VerifyAndSave)
@@ -127,19 +131,19 @@ Public Class Enhanced
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.Copy Then
                         With DirectCast(ToolStripItem, ToolStripContainer.Copy)
-                            .Reset(DirectCast(sender, ContextMenuStrip).SourceControl)
+                            .Reset(Source)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.Cut Then
                         With DirectCast(ToolStripItem, ToolStripContainer.Cut)
-                            .Reset(DirectCast(sender, ContextMenuStrip).SourceControl)
+                            .Reset(Source)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.Paste Then
                         With DirectCast(ToolStripItem, ToolStripContainer.Paste)
-                            .Reset(DirectCast(sender, ContextMenuStrip).SourceControl)
+                            .Reset(Source)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripContainer.SelectAll Then
                         With DirectCast(ToolStripItem, ToolStripContainer.SelectAll)
-                            .Reset(DirectCast(sender, ContextMenuStrip).SourceControl)
+                            .Reset(Source)
                         End With
                     ElseIf TypeOf ToolStripItem Is ToolStripSeparator Then
                         ' Separators are made available again on every opening, so one hidden
@@ -479,6 +483,9 @@ Public Class Enhanced
         Public Sub New(ByVal [Control] As Control)
             _ID = Definition.ID.Generate
             [Control].ContextMenuStrip = ContextMenuStrip
+            ' Mono's TextBox comes with a right-click menu of its own, which is shown instead of
+            ' the ContextMenuStrip while it is set.
+            [Control].ContextMenu = Nothing
         End Sub
         Public Sub Dispose(ByVal [Control] As Control)
             With Definition.Store

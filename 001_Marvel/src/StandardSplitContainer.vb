@@ -444,8 +444,14 @@ Public Class StandardSplitContainer
                 With Me.Panel1
                     ' Grows or shrinks the form by the gap between what the stack panel wants and
                     ' what Panel1 has. E.g. preferred 200, padding 10, Panel1 150: the form grows
-                    ' by 60.
-                    Me.TopLevelControl.Height += (DirectCast(.Controls(0), VerticalStackPanel).PreferredSize.Height + .Padding.Vertical - .Height)
+                    ' by 60. Panel1's height is taken as the form's client height less Panel2's 42,
+                    ' what it is once docked: under Mono the docked size lags behind the form's.
+                    ' Mono also lets a shown form's height leave its MinimumSize and MaximumSize,
+                    ' which Windows holds it to.
+                    Dim Form As Form = DirectCast(Me.TopLevelControl, Form)
+                    Dim FormHeight As Integer = Form.Height + (DirectCast(.Controls(0), VerticalStackPanel).PreferredSize.Height + .Padding.Vertical - (Form.ClientSize.Height - If(Panel2Collapsed, 0, 42)))
+                    If Form.MaximumSize.Height > 0 Then FormHeight = Math.Min(FormHeight, Form.MaximumSize.Height)
+                    Form.Height = Math.Max(FormHeight, Form.MinimumSize.Height)
                 End With
                 With Me.TopLevelControl
                     ' At MaximumSize the form could not grow, so this control is fitted to the

@@ -178,8 +178,14 @@ Public Class VerticalStackPanel
                 And .Anchor.ToString.Contains("Right") _
                 And TypeOf Control Is Panel Then
 
-                ' E.g. width 200, padding 5 and 5, margin 3 and 3 gives 184.
-                .Width = Me.DisplayRectangle.Width - Me.Padding.Horizontal - .Margin.Horizontal
+                ' E.g. width 200, padding 5 and 5, margin 3 and 3 gives 184. The width is held
+                ' there, so that an auto-sized panel cannot take another width under Mono and
+                ' set off this layout again.
+                xValue = Me.DisplayRectangle.Width - Me.Padding.Horizontal - .Margin.Horizontal
+                .MaximumSize = Size.Empty
+                .MinimumSize = New Size(xValue, 0)
+                .MaximumSize = New Size(xValue, 0)
+                .Width = xValue
                 If Not TypeOf Control Is TableLayoutPanel Then
                     .Height = .PreferredSize.Height
                 End If

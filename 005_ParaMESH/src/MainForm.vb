@@ -35,10 +35,11 @@ Public Class MainForm
 #Region "Split Container Events"
     Private Sub StandardSplitContainer1_Button1Click(ByRef Close As Boolean) Handles StandardSplitContainer1.Button1Click
         ' Clearing Save makes the Shutdown handler skip the session prompt and its own
-        ' CloseApplication call.
+        ' CloseApplication call. The window then closes, the crash handler that showed it returns,
+        ' and the application framework exits (UnhandledException's ExitApplication). Exiting here
+        ' instead, inside the handler, leaves Mono's message loop running with no window.
         Definition.Store.Save = False
         Operation.CloseApplication(Me, True)
-        Application.Exit()
     End Sub
 #End Region
 

@@ -29,6 +29,14 @@ Public Class DeveloperForm
         End If
     End Sub
 
+    Private Sub DeveloperForm_FormClosed() Handles Me.FormClosed
+        ' Mono does not close owned forms (the fields' help pop-ups) with their owner, and a hidden
+        ' one left open would keep the program running with no window.
+        For Each F As Form In Me.OwnedForms
+            F.Close()
+        Next F
+    End Sub
+
     Private Sub DeveloperForm_Shown() Handles Me.Shown
         Dim S As Definition.Setting = Definition.Store
 
@@ -63,7 +71,13 @@ Public Class DeveloperForm
     End Sub
 
     Private Sub SaveToAlternateDirectoryToolStripMenuItem1_Click() Handles SaveToAlternateDirectoryToolStripMenuItem1.Click
+        ' The chosen directory becomes the working directory, and the open files are written
+        ' into it.
         Operation.Directory.Change(Me)
+        For Each TP As TabPage In Me.TabControl1.TabPages
+            Me.WriteFile(TP.Name)
+        Next TP
+        ToolStripSplitButton7.Enabled = Operation.Exist.RunModel()
     End Sub
 
     Private Sub ToolStripSplitButton7_ButtonClick() Handles ToolStripSplitButton7.ButtonClick
@@ -75,14 +89,19 @@ Public Class DeveloperForm
     End Sub
 
     Private Sub SwitchToFormbasedViewToolStripMenuItem_Click() Handles SwitchToFormbasedViewToolStripMenuItem.Click
+        ' As at the start, the environment's plug-in shows its own form.
+        [Interface].Call.Environment.ShowForm(Definition.Store.Environment)
     End Sub
 
     Private Sub OpenNewDirectoryToolStripMenuItem1_Click() Handles OpenNewDirectoryToolStripMenuItem1.Click
-        For Each TP As TabPage In Me.TabControl1.TabPages
+        ' A copy of the list is walked, since closing a tab removes it from TabPages.
+        For Each TP As TabPage In Me.TabControl1.TabPages.Cast(Of TabPage).ToList
             Me.CloseFileTab(TP, True)
         Next TP
 
         Operation.Directory.Change(Me)
+        ' A session loaded at the start holds the values of the old directory only.
+        Instruction.Session.Loaded = False
 
         For Each F As String In Operation.Directory.GetFileList(Me, Me._Files)
             Me._Files.Add(F)
@@ -124,7 +143,7 @@ Public Class DeveloperForm
         With Tab
             ' Only files in the environment's list are saved. Quiet saves without asking, and the
             ' tab is removed whether or not it was saved.
-            If Definition.Store.Environment.FileList.ContainsKey(.Name) AndAlso (Quiet OrElse YesNo("00B20", True)) Then
+            If Not IsNothing(Me.GetFile(.Name)) AndAlso (Quiet OrElse YesNo("00B20", True)) Then
                 Me.WriteFile(.Name)
             End If
 
@@ -151,27 +170,27 @@ Public Class DeveloperForm
 
 
         Dim E As Definition.Environment = Definition.Store.Environment
-        Dim I, J, K As Integer
-        Dim DevName As String
-        ' Map keys have the form "row.column", and both loops run up to Map.Count. With 3 entries,
-        ' keys "1.1" through "3.3" are tried (9 lookups), so a key whose row or column exceeds
-        ' Map.Count is never shown.
-        For J = 1 To E.FileList(FileName).Map.Count
-            For I = 1 To E.FileList(FileName).Map.Count
-                If E.FileList(FileName).Map.ContainsKey(J.ToString & "." & I.ToString) Then
-                    DevName = E.FileList(FileName).Map.Item((J.ToString & "." & I.ToString))
+        Dim K As Integer
+        Dim Map As Definition.Map.Dictionary = Me.GetFile(FileName).Map
+        ' Map keys have the form "line.column", the column being the character position; each box
+        ' places itself by its field's Line and Column. Boxes are added line by line, left to
+        ' right, which is their tab order.
+        For Each Key As String In Map.Keys.OrderBy(Function(Item) CInt(Item.Split("."c)(0))).ThenBy(Function(Item) CInt(Item.Split("."c)(1)))
+            Dim DevName As String = Map(Key)
 
-                    ' Only fields marked for the developer view get a box on the panel.
-                    If E.DeveloperList.ContainsKey(DevName) AndAlso E.DeveloperList.Item(DevName).Developer Then
-                        DirectCast(Definition.Store.Controls([Enum].Control.TextBox, DevName), EnhancedTextBox).ID(True) = DevName
-                        SSC0.Controls.Add(Definition.Store.Controls([Enum].Control.TextBox, DevName))
-                    End If
-                End If
+            ' Only fields marked for the developer view get a box on the panel. A box kept from
+            ' an earlier tab shows the value just read.
+            If E.DeveloperList.ContainsKey(DevName) AndAlso E.DeveloperList.Item(DevName).Developer Then
+                With DirectCast(Definition.Store.Controls([Enum].Control.TextBox, DevName), EnhancedTextBox)
+                    .ID(True) = DevName
+                    .Text = E.DeveloperList.Item(DevName).Value
+                End With
+                SSC0.Controls.Add(Definition.Store.Controls([Enum].Control.TextBox, DevName))
+            End If
 
-                Me.ProgressCell1.Progress = CInt(Math.Floor(100 * K / Definition.Store.Environment.FileList(FileName).Map.Count))
-                K += 1
-            Next I
-        Next J
+            Me.ProgressCell1.Progress = CInt(Math.Floor(100 * K / Map.Count))
+            K += 1
+        Next Key
 
         E = Nothing
 
@@ -193,13 +212,16 @@ Public Class DeveloperForm
     End Sub
 
     Private Sub ReadFiles()
+        ' Problems met while reading are collected and shown together at the end.
+        Instruction.Error.Reset()
         'Read Data File
         For Each F As String In Me._Files
             ' Files that already have a tab are skipped, so calling this again after the list
             ' grows loads only the new files.
             If Not Me.TabControl1.Controls.ContainsKey(F) Then
                 Me.ProgressCell1.Set("Reading: " & F)
-                IO.XML.Field.Read(Definition.Store.Directory & "\" & F, Definition.Store.Environment.FileList(F))
+                ' After a session or restore the fields already hold its values.
+                If Not Instruction.Session.Loaded Then IO.XML.Field.Read(System.IO.Path.Combine(Definition.Store.Directory, F), Me.GetFile(F))
 
                 Me.ProgressCell1.Set("Loading: " & F, ProgressBarStyle.Continuous)
                 Me.LoadFileTab(F)
@@ -207,14 +229,27 @@ Public Class DeveloperForm
         Next F
 
         Me.ProgressCell1.Reset()
+        Instruction.Error.Show()
         Me.ToolStripButton3.Enabled = Me.TabControl1.TabPages.Count < Definition.Store.Environment.FileList.Count
+        ToolStripSplitButton7.Enabled = Operation.Exist.RunModel()
     End Sub
 
     Private Sub WriteFile(ByVal FileName As String)
         Me.ProgressCell1.Set("Saving: " & FileName)
-        IO.XML.Field.Write(Definition.Store.Directory & "\" & FileName, Definition.Store.Environment.FileList(FileName))
+        IO.XML.Field.Write(System.IO.Path.Combine(Definition.Store.Directory, FileName), Me.GetFile(FileName))
         Me.ProgressCell1.Reset()
     End Sub
+
+    ''' <summary>
+    ''' FilesForm lists the files by name, while the environment keeps them by ID: the file
+    ''' definition with that name, or Nothing.
+    ''' </summary>
+    Private Function GetFile(ByVal FileName As String) As Definition.File
+        For Each F As Definition.File In Definition.Store.Environment.FileList.Values
+            If F.FileName = FileName Then Return F
+        Next F
+        Return Nothing
+    End Function
 #End Region
 
 End Class

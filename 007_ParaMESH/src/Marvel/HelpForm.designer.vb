@@ -35,7 +35,16 @@ Partial Class HelpForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(HelpForm))
+        Me.RichTextBox1 = New System.Windows.Forms.RichTextBox
         Me.SuspendLayout()
+        '
+        'RichTextBox1
+        '
+        Me.RichTextBox1.BackColor = System.Drawing.SystemColors.Window
+        Me.RichTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RichTextBox1.Name = "RichTextBox1"
+        Me.RichTextBox1.ReadOnly = True
+        Me.RichTextBox1.TabIndex = 0
         '
         'HelpForm
         '
@@ -48,8 +57,10 @@ Partial Class HelpForm
         Me.Name = "HelpForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "ParaMESH"
+        Me.Controls.Add(Me.RichTextBox1)
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
 End Class
 End Namespace

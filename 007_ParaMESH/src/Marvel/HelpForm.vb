@@ -1,7 +1,11 @@
 Namespace Marvel
 ''' <summary>
-''' Has no members; all settings come from the designer file.
+''' Shows a help file: an .rtf file formatted, any other file as plain text.
 ''' </summary>
 Public Class HelpForm
+    Public Sub New(ByVal FullPath As String)
+        Me.New()
+        RichTextBox1.LoadFile(FullPath, If(FullPath.ToUpper.EndsWith(".RTF"), RichTextBoxStreamType.RichText, RichTextBoxStreamType.PlainText))
+    End Sub
 End Class
 End Namespace

@@ -323,6 +323,8 @@ Namespace Marvel
                                                         Exit Sub
                                                 End Select
                                             Case Is = "DEFINE"
+                                                ' The id before ';' names what the line defines.
+                                                FieldID = ReturnVariable(Entry)
                                                 Select Case True
                                                     Case Entry.Contains(":ENVIRONMENT[")
                                                         ' Layout is "DEFINE:ENVIRONMENT[id;path]", which
@@ -343,7 +345,6 @@ Namespace Marvel
                                                     ' Layout is "DEFINE:MESSAGE[id;text]", which sets
                                                     ' the text of that message.
                                                     Case Entry.Contains(":MESSAGE[")
-                                                        FieldID = ReturnVariable(Entry)
                                                         Store.MessageList(FieldID).Message = ReturnValue(Entry)
                                                 End Select
                                         End Select
@@ -353,7 +354,10 @@ Namespace Marvel
                                     Case CallType = "ENVIRONMENT" And Not IsNothing(Environment)
                                         For Each Entry As String In FileMap
                                             If Entry.Contains(";") Then
+                                                ' Layout is "FILE:KEY[id;value]": the file's id, then
+                                                ' the value.
                                                 Value = ReturnValue(Entry)
+                                                FieldID = ReturnVariable(Entry)
                                                 Select Case Entry.Substring(0, Entry.IndexOf(":")).ToUpper
                                                     Case Is = "FILE"
                                                         Select Case True
@@ -364,14 +368,14 @@ Namespace Marvel
                                                             Case Entry.Contains(":HEADER[")
                                                                 Environment.FileList(FieldID).Header = Value
                                                             Case Entry.Contains(":READ[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         Environment.FileList(FieldID).Read = Convert.ToBoolean(Value)
                                                                     Case Else
                                                                         Instruction.Error.Append(FullPath, FileMap.IndexOf(Entry))
                                                                 End Select
                                                             Case Entry.Contains(":STRICT[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         Environment.FileList(FieldID).Strict = Convert.ToBoolean(Value)
                                                                     Case Else
@@ -380,7 +384,7 @@ Namespace Marvel
                                                             Case Entry.Contains(":SUBROUTINE[")
                                                                 Environment.FileList(FieldID).Subroutine = Value
                                                             Case Entry.Contains(":WRITE[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         Environment.FileList(FieldID).Write = Convert.ToBoolean(Value)
                                                                     Case Else
@@ -395,8 +399,10 @@ Namespace Marvel
                                     Case CallType = "FILE" And Not IsNothing(File)
                                         For Each Entry As String In FileMap
                                             If Entry.Contains(";") Then
+                                                ' Layout is "KIND:KEY[id;value]": the parameter's or
+                                                ' field's id, then the value.
                                                 Value = ReturnValue(Entry)
-                                                FieldID = FieldID.Insert(FieldID.Length - 1, ";" & ReturnVariable(Entry))
+                                                FieldID = ReturnVariable(Entry)
 
                                                 Select Case Entry.Substring(0, Entry.IndexOf(":")).ToUpper
                                                     Case Is = "PARAMETER"
@@ -410,7 +416,7 @@ Namespace Marvel
                                                             Case Entry.Contains(":NAME[")
                                                                 Environment.ParameterList(FieldID).Name = Value
                                                             Case Entry.Contains(":MAXLENGTH[")
-                                                                Select Case Definition.IsInteger((ReturnValue(Entry, False)))
+                                                                Select Case Definition.IsInteger(Value)
                                                                     Case True
                                                                         Environment.ParameterList(FieldID).MaxLength = Convert.ToInt32(Value)
                                                                     Case Else
@@ -461,21 +467,21 @@ Namespace Marvel
                                                             Case Entry.Contains(":HEADER[")
                                                                 Environment.DeveloperList(FieldID).Block.Header = Value
                                                             Case Entry.Contains(":SEEK[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         Environment.DeveloperList(FieldID).Block.Seek = Convert.ToBoolean(Value)
                                                                     Case Else
                                                                         Instruction.Error.Append(FullPath, FileMap.IndexOf(Entry))
                                                                 End Select
                                                             Case Entry.Contains(":SORTED[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         Environment.DeveloperList(FieldID).Block.Sorted = Convert.ToBoolean(Value)
                                                                     Case Else
                                                                         Instruction.Error.Append(FullPath, FileMap.IndexOf(Entry))
                                                                 End Select
                                                             Case Entry.Contains(":UPPERBOUND[")
-                                                                Select Case Definition.IsInteger(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsInteger(Value)
                                                                     Case True
                                                                         Environment.DeveloperList(FieldID).Block.UpperBound = Convert.ToInt32(Value)
                                                                     Case Else
@@ -487,7 +493,7 @@ Namespace Marvel
                                                             Case Entry.Contains(":COLLECTION[")
                                                                 Environment.DeveloperList(FieldID).Counter.BlockID = Value
                                                             Case Entry.Contains(":LASTCHAR[")
-                                                                Select Case Definition.IsChar(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsChar(Value)
                                                                     Case True
                                                                         Environment.DeveloperList(FieldID).LastChar = Convert.ToChar(Value)
                                                                     Case Else
@@ -499,14 +505,14 @@ Namespace Marvel
                                                             Case Entry.Contains(":BACKUPVALUE[")
                                                                 CType(Environment.DeveloperList(FieldID), Marvel.Definition.Field).BackupValue = New List(Of String)(Value.Split(":".ToCharArray, StringSplitOptions.RemoveEmptyEntries))
                                                             Case Entry.Contains(":LASTCHAR[")
-                                                                Select Case Definition.IsChar(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsChar(Value)
                                                                     Case True
                                                                         Environment.DeveloperList(FieldID).LastChar = Convert.ToChar(Value)
                                                                     Case Else
                                                                         Instruction.Error.Append(FullPath, FileMap.IndexOf(Entry))
                                                                 End Select
                                                             Case Entry.Contains(":OPTIMIZE[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         CType(Environment.DeveloperList(FieldID), Marvel.Definition.Field).Optimize = Convert.ToBoolean(Value)
                                                                     Case Else
@@ -532,7 +538,7 @@ Namespace Marvel
                                                                     End If
                                                                 End With
                                                             Case Entry.Contains(":VERIFY[")
-                                                                Select Case Definition.IsBoolean(ReturnValue(Entry, False))
+                                                                Select Case Definition.IsBoolean(Value)
                                                                     Case True
                                                                         CType(Environment.DeveloperList(FieldID), Marvel.Definition.Field).Verify = Convert.ToBoolean(Value)
                                                                     Case Else
@@ -1722,9 +1728,7 @@ Namespace Marvel
             ''' start of each call.
             ''' </summary>
             Public Class Field
-                Private Shared Column As Integer = 1
                 Private Shared FileArray As New List(Of String)
-                Private Shared Line As Integer = 1
 
                 Public Shared Sub Read(ByVal FullPath As String, ByRef File As Marvel.Definition.File)
                     ' FileArray is Shared and would otherwise still hold the previous call's
@@ -1793,50 +1797,40 @@ Namespace Marvel
                     Dim Value As String
                     Dim Entry As Marvel.Definition.Developer
                     FileArray = New List(Of String)
-                    ' Column and Line are Shared, so they are reset here before the walk.
-                    Column = 1
-                    Line = 1
-                    ' The header, if there is one, becomes the first line of the output.
+                    ' The header, if there is one, becomes the first line of the output, so it is
+                    ' line 1 here as it is in Read.
                     If File.Header.Length > 0 Then FileArray.Add(File.Header)
-                    ' Fields are written by walking Map keys "Line.Column" in order: "1.1", "1.2",
-                    ' ... until a key is missing, then "2.1", and so on. Column here counts fields
-                    ' within a line, not characters, so numbering must run from 1 without gaps.
-                    ' The first missing key ends the line, and a line with no ".1" key ends the
-                    ' file. Example: keys 1.1, 1.2 and 1.4 write only the first two fields.
-                    Do Until Not File.Map.ContainsKey(Line.ToString & "." & Column.ToString)
-                        ' Each line starts empty and fields are appended left to right. A field's
-                        ' text position therefore depends on the widths of the fields before it.
-                        FileArray.Add(String.Empty)
-                        Do While File.Map.ContainsKey(Line.ToString & "." & Column.ToString)
-                            With Store.Environment.DeveloperList
-                                ' Only entries that exist and have Developer set add text. Any
-                                ' other key still advances Column, so it does not end the line,
-                                ' but it adds nothing to it.
-                                If .ContainsKey(File.Map(Line.ToString & "." & Column.ToString)) AndAlso .Item(File.Map(Line.ToString & "." & Column.ToString)).Developer Then
-                                    Entry = .Item(File.Map(Line.ToString & "." & Column.ToString))
-                                    Select Case CType(Entry, Marvel.Definition.Field).Padding
-                                        Case [Enum].Padding.Left
-                                            ' PadLeft right-aligns the value in MaxLength
-                                            ' characters, so "12" with MaxLength 5 becomes "
-                                            ' 12". A Value longer than MaxLength is appended
-                                            ' whole, because PadLeft and PadRight never truncate.
-                                            FileArray(Line - 1) &= CType(Entry, Marvel.Definition.Field).Value.PadLeft(CType(Entry, Marvel.Definition.Parameter).MaxLength)
-                                        Case [Enum].Padding.NotSet
-                                            ' NotSet appends the value with no fixed width, so any
-                                            ' later fields on the line shift with its length.
-                                            FileArray(Line - 1) &= CType(Entry, Marvel.Definition.Field).Value
-                                        Case [Enum].Padding.Right
-                                            ' PadRight left-aligns the value, so "12" with
-                                            ' MaxLength 5 becomes "12   ".
-                                            FileArray(Line - 1) &= CType(Entry, Marvel.Definition.Field).Value.PadRight(CType(Entry, Marvel.Definition.Parameter).MaxLength)
-                                    End Select
-                                End If
-                            End With
-                            Column += 1
-                        Loop
-                        Column = 1
-                        Line += 1
-                    Loop
+                    ' Each field is written at its place: Line is the 1-based line and Column the
+                    ' 1-based character position, as in Read and in the Map keys "Line.Column". The
+                    ' line is padded with spaces up to the field, and the field's text replaces
+                    ' what stood there. Lines before it that hold no field stay empty. Example:
+                    ' "RATE =" at 1.1 and "2.5" with MaxLength 6 at 1.8 give "RATE = 2.5   ".
+                    For Each FieldID As String In File.Map.Values
+                        With Store.Environment.DeveloperList
+                            ' Only entries that exist and have Developer set add text.
+                            If .ContainsKey(FieldID) AndAlso .Item(FieldID).Developer Then
+                                Entry = .Item(FieldID)
+                                Value = CType(Entry, Marvel.Definition.Field).Value
+                                Select Case CType(Entry, Marvel.Definition.Field).Padding
+                                    Case [Enum].Padding.Left
+                                        ' PadLeft right-aligns the value in MaxLength
+                                        ' characters, so "12" with MaxLength 5 becomes "
+                                        ' 12". A Value longer than MaxLength is written
+                                        ' whole, because PadLeft and PadRight never truncate.
+                                        Value = Value.PadLeft(CType(Entry, Marvel.Definition.Parameter).MaxLength)
+                                    Case [Enum].Padding.Right
+                                        ' PadRight left-aligns the value, so "12" with
+                                        ' MaxLength 5 becomes "12   ". NotSet writes the
+                                        ' value as it is.
+                                        Value = Value.PadRight(CType(Entry, Marvel.Definition.Parameter).MaxLength)
+                                End Select
+                                Do While FileArray.Count < Entry.Line
+                                    FileArray.Add(String.Empty)
+                                Loop
+                                FileArray(Entry.Line - 1) = FileArray(Entry.Line - 1).PadRight(Entry.Column - 1 + Value.Length).Remove(Entry.Column - 1, Value.Length).Insert(Entry.Column - 1, Value)
+                            End If
+                        End With
+                    Next
 
                     Try
                         ' StreamWriter creates the file or overwrites it, writing UTF-8 by

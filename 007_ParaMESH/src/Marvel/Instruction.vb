@@ -17,7 +17,7 @@ Namespace Marvel
             Get
                 ' Example: a desktop at C:\Users\me\Desktop gives
                 ' C:\Users\me\Desktop\ParaMESH_Sample.
-                Return System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory) + "\ParaMESH_Sample"
+                Return System.IO.Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory), "ParaMESH_Sample")
             End Get
         End Property
         ''' <summary>
@@ -39,11 +39,10 @@ Namespace Marvel
             End Get
         End Property
         ''' <summary>
-        ''' Save is set before the configuration is written, so the written settings record that the
-        ''' session closed through here.
+        ''' Save is left as it is: after the critical error window's button it stays False, so the
+        ''' shutdown that follows asks nothing more.
         ''' </summary>
         Public Shared Sub Close()
-            Definition.Store.Save = True
             ' Only an .xml configuration name is written. Any other extension falls through and
             ' nothing is saved.
             Select Case System.IO.Path.GetExtension(Instruction.ConfigFile).ToUpper
@@ -210,16 +209,17 @@ Namespace Marvel
             End With
             ' The executable must exist in the working directory. When it does not, this method
             ' does nothing and shows no message.
-            If System.IO.File.Exists(Definition.Store.Directory + "\" + Definition.Store.Environment.Executable) Then
+            Dim Executable As String = System.IO.Path.Combine(Definition.Store.Directory, Definition.Store.Environment.Executable)
+            If System.IO.File.Exists(Executable) Then
                 ' Using disposes the wait form even if something past the Try throws.
                 Using WaitData As New WaitForm("00C12")
                     WaitData.Show()
                     Try
                         With New Process
                             With .StartInfo
-                                .FileName = Definition.Store.Environment.Executable
+                                .FileName = Executable
                                 .WindowStyle = ProcessWindowStyle.Maximized
-                                .WorkingDirectory = (System.IO.Path.GetDirectoryName(Definition.Store.Directory))
+                                .WorkingDirectory = Definition.Store.Directory
                             End With
                             .Start()
                             ' This blocks until the model exits. DoEvents keeps the window
@@ -312,7 +312,7 @@ Namespace Marvel
                                     ' several text files therefore saves the configuration several
                                     ' times.
                                     IO.ASCII.Read("FILE", ReadFile.SourceFile, ReadEnvironment, ReadFile)
-                                    IO.XML.File.Write(ReadEnvironment, ReadFile, System.IO.Path.ChangeExtension(ReadEnvironment.SourceFile, ".xml"))
+                                    IO.XML.File.Write(ReadEnvironment, ReadFile, System.IO.Path.ChangeExtension(ReadFile.SourceFile, ".xml"))
                                     IO.XML.Environment.Write(ReadEnvironment, ReadEnvironment.SourceFile)
                                     IO.XML.Setting.Write(Instruction.ConfigFile) ''not the best way to manage, it is save 3 times
                             End Select
@@ -353,7 +353,7 @@ Namespace Marvel
                                 Case "XML"
                                     ' The file path is the working directory plus the file name
                                     ' from the definition.
-                                    IO.XML.Field.Read(.Directory + "\" + ReadFile.FileName, ReadFile)
+                                    IO.XML.Field.Read(System.IO.Path.Combine(.Directory, ReadFile.FileName), ReadFile)
                             End Select
                         Next
 
@@ -410,7 +410,7 @@ Namespace Marvel
                                     ' list.
                                     [Interface].Call.Environment.Write(Instruction.Error.Warning)
                                 Case "XML"
-                                    IO.XML.Field.Write(.Directory + "\" + WriteFile.FileName, WriteFile)
+                                    IO.XML.Field.Write(System.IO.Path.Combine(.Directory, WriteFile.FileName), WriteFile)
                             End Select
                         Next
                     End If
@@ -499,12 +499,18 @@ Namespace Marvel
         Public Class Restore
             Public Shared Sub Read()
                 IO.XML.Session.Read(Instruction.RestoreFile)
+                Instruction.Session.Loaded = True
             End Sub
             Public Shared Sub Write()
                 IO.XML.Session.Write(Instruction.RestoreFile)
             End Sub
         End Class
         Public Class Session
+            ''' <summary>
+            ''' Set once a session or a restore file has put its values into the fields, so that the
+            ''' text-based view shows them rather than reading the files over them.
+            ''' </summary>
+            Public Shared Loaded As Boolean = False
             Public Shared Sub Read()
                 Instruction.Error.Reset()
                 ' The XML session in the working directory is used when it exists. Otherwise the
@@ -515,13 +521,13 @@ Namespace Marvel
                     Call Warning("00A51", "Directory: " + Definition.Store.Directory)  'Session file was updated or does not exist.
                     ' The legacy text session is read and then written straight back as
                     ' ParaMESH.xml, so the next load takes the XML branch.
-                    IO.ASCII.Read("SESSION", Definition.Store.Directory + "\session.txt")
+                    IO.ASCII.Read("SESSION", System.IO.Path.Combine(Definition.Store.Directory, "session.txt"))
                     Write()
                     ' The old text file is deleted only when the conversion added no collected
                     ' warnings. Otherwise it is kept as a fallback.
                     If Instruction.Error.Warning.Count = 0 Then
                         Try
-                            System.IO.File.Delete(Definition.Store.Directory + "\session.txt")
+                            System.IO.File.Delete(System.IO.Path.Combine(Definition.Store.Directory, "session.txt"))
                         Catch ex As Exception
                             ' A failed delete is not fatal. The user is told the old file may be
                             ' removed by hand.
@@ -529,6 +535,7 @@ Namespace Marvel
                         End Try
                     End If
                 End If
+                Loaded = True
                 ' Reset ran at the top, so Show lists only the warnings from this load.
                 Instruction.Error.Show()
             End Sub

@@ -139,7 +139,18 @@ Public Class PreferenceForm
         End With
     End Sub
 
+    ''' <summary>
+    ''' Errors ignored and warnings hidden field by field are shown again: every field of the
+    ''' environment is verified and shows its warnings. Values stay as they are.
+    ''' </summary>
     Private Sub Button2_Click() Handles Button2.Click
+        For Each Field As Definition.Developer In Definition.Store.Environment.DeveloperList.Values
+            If Field.FieldType = [Enum].Field.Field Then
+                Field.Verify = True
+                Field.ShowWarning = True
+            End If
+        Next
+        [Call].Warning("00A59")
     End Sub
 
     Private Sub EnhancedCheckbox6_CheckedChanged() Handles EnhancedCheckbox6.CheckedChanged

@@ -104,7 +104,29 @@ Public Class WaitForm
     Private Sub Ext_Verify_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Ext_Verify.DoWork
         Select Case e.Argument.ToString
             Case "ALL"
-
+                ' Every field of the environment's files that has its control on screen is
+                ' verified with its stored value, and the bad ones are shown together in one
+                ' VerifyForm, whose cells edit those controls. The form is shown on the window's
+                ' own thread, since the controls belong to it.
+                Dim VerifyList As New Definition.Verify.List
+                For Each File As Definition.File In Definition.Store.Environment.FileList.Values
+                    For Each ID As String In New List(Of String)(File.Map.Values)
+                        With Definition.Store.Environment.DeveloperList(ID)
+                            If .FieldType = [Enum].Field.Field AndAlso Definition.Store.Controls(.ControlType).ContainsKey(ID) Then
+                                For Each Item As KeyValuePair(Of String, Definition.Verify) In Management.Value.Verify(ID, .Value)
+                                    VerifyList(Item.Key) = Item.Value
+                                Next
+                            End If
+                        End With
+                    Next
+                Next
+                If VerifyList.Count > 0 Then
+                    Me.Invoke(Sub()
+                                  Using Window As New VerifyForm(VerifyList)
+                                      Window.ShowDialog(Me)
+                                  End Using
+                              End Sub)
+                End If
         End Select
     End Sub
 

@@ -216,11 +216,11 @@ JUMP:
         Public Shared Sub OpenFiles(ByVal Form As Windows.Forms.Form)
             For Each Item As String In GetFileList(Form)
                 With Definition.Store
-                    If File.Exists(.Directory & "\" & Item) Then
+                    If File.Exists(Path.Combine(.Directory, Item)) Then
                         Try
-                            System.Diagnostics.Process.Start(.Directory & "\" & Item)
+                            System.Diagnostics.Process.Start(Path.Combine(.Directory, Item))
                         Catch Exception As System.Exception
-                            Call [Call].Warning("00A15", "Path: " & .Directory & "\" & Item)
+                            Call [Call].Warning("00A15", "Path: " & Path.Combine(.Directory, Item))
                         End Try
                     End If
                 End With
@@ -293,7 +293,7 @@ JUMP:
         Public Shared Function RunModel() As Boolean
             With Definition.Store
                 If File.Exists(.Optimizer.SourceFile) AndAlso [Interface].[Call].Optimizer.IsRunModel() Then Return True
-                Return File.Exists(.Directory & "\" & .Environment.Executable)
+                Return File.Exists(Path.Combine(.Directory, .Environment.Executable))
             End With
         End Function
 
@@ -303,7 +303,8 @@ JUMP:
 
         ''' <summary>
         ''' The restore file is moved only when the chosen path exists. Cancelling the browser
-        ''' leaves it in place.
+        ''' leaves it in place. It becomes the session file of that directory, which replaces an
+        ''' existing one and is offered (00B02) when the directory is next the working directory.
         ''' </summary>
         Public Shared Sub Move(ByVal Form As Windows.Forms.Form)
             Using BrowseDirectory As New DirectoryForm(False)
@@ -312,7 +313,8 @@ JUMP:
                     .RootFolder = System.Environment.SpecialFolder.Desktop
                     .ShowDialog(Form)
                     If System.IO.Directory.Exists(.SelectedPath) Then
-                        File.Move(Instruction.RestoreFile, .SelectedPath & "\" & Instruction.RestoreFile)
+                        File.Copy(Instruction.RestoreFile, Path.Combine(.SelectedPath, Instruction.SessionFile), True)
+                        File.Delete(Instruction.RestoreFile)
                     End If
                 End With
             End Using
@@ -352,6 +354,10 @@ JUMP:
             ' from there.
             With Definition.Store
                 .Directory = .Environment.SampleDirectory
+                ' The new folder gets a copy of the sample files.
+                For Each SampleFile As String In System.IO.Directory.GetFiles(.Directory)
+                    File.Copy(SampleFile, Path.Combine(ToSet, Path.GetFileName(SampleFile)))
+                Next
             End With
             Call Freeze()
             Using Wait As New WaitForm("00C06")
@@ -440,7 +446,12 @@ JUMP:
 
         Public Class Help
 
+            ''' <summary>
+            ''' Shows the environment's help file in a window of its own, beside the program's.
+            ''' </summary>
             Public Shared Sub Form()
+                Dim Help As New HelpForm(Definition.Store.Environment.HelpFile)
+                Help.Show()
             End Sub
             Public Shared Sub Online()
                 Process.Start("http://www.model-help.example/")
