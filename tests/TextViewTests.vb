@@ -132,6 +132,19 @@ Public Class TextViewTests
     End Sub
 
     <Fact>
+    Public Sub AShortcutKeyActsOnTheFieldThatHasTheKey()
+        Using W As New Workspace, D As New Dialogs("Continue")
+            D.Fill = Pick("", "model.par")
+            Using Form As DeveloperForm = Show(Start(W))
+                Dim Key As Message = Message.Create(Box("A").Handle, &H100, New IntPtr(Keys.D), IntPtr.Zero)
+                GetType(Control).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box("A"), {Key, Keys.Control Or Keys.D})
+                Assert.Equal("A = ", Box("LA").Text)
+                Assert.Equal("1", Box("A").Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveVerifiesEveryFieldThenWritesTheFilesInPlaceAndToAnAlternateDirectory()
         Using W As New Workspace, D As New Dialogs("Yes", "Continue", "No")
             D.Fill = Pick("", "model.par")

@@ -577,8 +577,23 @@ Public Class Enhanced
             End With
         End Sub
         <ToolboxItem(False)> Public Class ToolStripContainer
-            Public Class Copy
+            ''' <summary>
+            ''' Mono hands a shortcut to the first item in the form that has it, whichever field's menu
+            ''' that item is on; as in .NET, only the menu of the control that has the key takes it.
+            ''' </summary>
+            Public Class ShortcutItem
                 Inherits ToolStripMenuItem
+                Protected Overrides Function ProcessCmdKey(ByRef m As Windows.Forms.Message, ByVal keyData As Keys) As Boolean
+                    Dim Target As Control = Control.FromChildHandle(m.HWnd)
+                    ' A ComboBox's text box under Mono is a control of its own, without the menu.
+                    Do Until IsNothing(Target) OrElse Not IsNothing(Target.ContextMenuStrip)
+                        Target = Target.Parent
+                    Loop
+                    Return Not IsNothing(Target) AndAlso Target.ContextMenuStrip Is Owner AndAlso MyBase.ProcessCmdKey(m, keyData)
+                End Function
+            End Class
+            Public Class Copy
+                Inherits ShortcutItem
                 Private _Control As New Control
                 Public Sub New()
                     Me.ShortcutKeys = Keys.C Or Keys.Control : Me.Text = "Copy"
@@ -605,7 +620,7 @@ Public Class Enhanced
                 End Sub
             End Class
             Public Class Cut
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Private _Control As New Control
                 Public Sub New()
                     Me.ShortcutKeys = Keys.X Or Keys.Control : Me.Text = "Cut"
@@ -641,7 +656,7 @@ Public Class Enhanced
                 End Sub
             End Class
             Public Class Optimize
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Private _ID As String = ""
                 Public Sub New()
                     Me.ShortcutKeys = Keys.E Or Keys.Shift Or Keys.Control : Me.Text = "Optimize..."
@@ -673,7 +688,7 @@ Public Class Enhanced
                 End Sub
             End Class
             Public Class Paste
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Private _Control As New Control
                 Public Sub New()
                     Me.ShortcutKeys = Keys.V Or Keys.Control : Me.Text = "Paste"
@@ -712,19 +727,19 @@ Public Class Enhanced
                 End Sub
             End Class
             Public Class Restore
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Public Sub New()
                     Me.ShortcutKeys = Keys.R Or Keys.Control : Me.Text = "Restore"
                 End Sub
             End Class
             Public Class RestoreFromList
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Public Sub New()
                     Me.ShortcutKeys = Keys.R Or Keys.Shift Or Keys.Control : Me.Text = "Restore From List..."
                 End Sub
             End Class
             Public Class RestoreToDefault
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Public Sub New()
                     Me.ShortcutKeys = Keys.D Or Keys.Control : Me.Text = "Restore to Default"
                 End Sub
@@ -736,13 +751,13 @@ Public Class Enhanced
                 End Sub
             End Class
             Public Class SaveAsDefault
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Public Sub New()
                     Me.ShortcutKeys = Keys.D Or Keys.Shift Or Keys.Control : Me.Text = "Save As Default..."
                 End Sub
             End Class
             Public Class SelectAll
-                Inherits ToolStripMenuItem
+                Inherits ShortcutItem
                 Private _Control As New Control
                 Public Sub New()
                     Me.ShortcutKeys = Keys.A Or Keys.Control : Me.Text = "Select All"
