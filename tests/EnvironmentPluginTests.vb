@@ -39,10 +39,6 @@ Public Class EnvironmentPluginTests
         Return Grid.Controls.Cast(Of Object).Where(Function(C) C.GetType().Name = "FieldTextBox").OrderBy(Function(C) C.Line * 1000 + C.Column).ToList
     End Function
 
-    Private Shared Sub Pump()
-        For I As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
-    End Sub
-
     ''' <summary>Ticks every file in FilesForm and types Folder into DirectoryForm.</summary>
     Private Shared Function Pick(ByVal Folder As String) As Action(Of Form)
         Return Sub(F)
@@ -60,7 +56,7 @@ Public Class EnvironmentPluginTests
         D.Fill = Pick(Folder)
         Dim Form As Form = [New]("MainForm")
         Form.Show()
-        Pump()
+        Dialogs.Pump()
         Return Form
     End Function
 
@@ -153,13 +149,13 @@ Public Class EnvironmentPluginTests
             Using Form As Form = Open(Path.Combine(W.Folder, "a"), D)
                 Dim Preserve As CheckBox = Find(Form, "EnhancedCheckbox1"), Register As CheckBox = Find(Form, "EnhancedCheckbox2")
                 Preserve.Checked = False
-                Pump()
+                Dialogs.Pump()
                 Assert.True(D.Saw("NL-01"))
                 Assert.True(Preserve.Checked)
                 Register.Checked = False
                 Assert.False(DirectCast(Find(Form, "ToolStrip1"), ToolStrip).Items("Men_SaveEnvironment").Enabled)
                 Register.Checked = True
-                Pump()
+                Dialogs.Pump()
                 Assert.True(D.Saw("NL-02"))
             End Using
         End Using
@@ -207,14 +203,14 @@ Public Class EnvironmentPluginTests
             W.Write(Path.Combine("a", "a.txt"), "A")
             Using Form As Form = Open(Path.Combine(W.Folder, "a"), D)
                 Run(Form, "Men_Cancel_Click")
-                Pump()
+                Dialogs.Pump()
                 Assert.False(Form.Visible)
             End Using
             Using Form As Form = Open(Path.Combine(W.Folder, "a"), D)
                 Definition.Store.Verify = False
                 DirectCast(Find(Form, "EnhancedCheckbox2"), CheckBox).Checked = False
                 Run(Form, "StandardSplitContainer1_Button1Click")
-                Pump()
+                Dialogs.Pump()
                 Dim View As DeveloperForm = Application.OpenForms.OfType(Of DeveloperForm).Single()
                 Assert.Equal("N1", Definition.Store.EnvironmentID)
                 View.Dispose()

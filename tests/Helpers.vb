@@ -67,6 +67,16 @@ Public Class Dialogs
         Next
     End Sub
 
+    ''' <summary>The visible or hidden button of Parent, at any depth, with that text.</summary>
+    Public Shared Function FindButton(ByVal Parent As Control, ByVal Text As String) As Button
+        Return All(Parent).OfType(Of Button).FirstOrDefault(Function(B) B.Text = Text)
+    End Function
+
+    ''' <summary>Lets the windows of this thread handle what is queued for about a second.</summary>
+    Public Shared Sub Pump()
+        For I As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+    End Sub
+
     Public Shared Function All(ByVal Parent As Control) As IEnumerable(Of Control)
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) All(C).Prepend(C))
     End Function

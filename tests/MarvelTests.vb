@@ -24,7 +24,7 @@ Public Class MarvelTests
                                        If TypeOf F Is YesNoForm AndAlso F.Visible Then
                                            Timer.Stop()
                                            Shown = F.Controls.Find("MarginedLabel1", True)(0).Text
-                                           FindButton(F, "Yes").PerformClick()
+                                           Dialogs.FindButton(F, "Yes").PerformClick()
                                            Exit For
                                        End If
                                    Next
@@ -33,15 +33,6 @@ Public Class MarvelTests
         Assert.True([Call].YesNo("Overwrite the file?", False))
         Assert.Equal("Overwrite the file?", Shown)
     End Sub
-
-    Private Shared Function FindButton(ByVal Parent As Control, ByVal Text As String) As Button
-        For Each C As Control In Parent.Controls
-            If TypeOf C Is Button AndAlso C.Text = Text Then Return DirectCast(C, Button)
-            Dim Found As Button = FindButton(C, Text)
-            If Not IsNothing(Found) Then Return Found
-        Next
-        Return Nothing
-    End Function
 
     <Fact>
     Public Sub ValueIsFormattedOnSaveAndBadValuesAreReported()

@@ -60,7 +60,7 @@ Public Class OptimizerTests
         D.Fill = Nothing
         Dim M As Form = Activator.CreateInstance(Plugin.GetType("Marvel.MainForm"))
         M.Show()
-        Pump()
+        Dialogs.Pump()
         Return M
     End Function
 
@@ -79,10 +79,6 @@ Public Class OptimizerTests
     Private Shared Function Find(ByVal F As Control, ByVal Name As String) As Object
         Return F.GetType().GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
     End Function
-
-    Private Shared Sub Pump()
-        For I As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
-    End Sub
 
     <Fact>
     Public Sub OptimizeOnAFieldOpensParameterFormWithItsValueAndRange()

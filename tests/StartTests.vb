@@ -75,9 +75,9 @@ Public Class StartTests
             Definition.Store.Directory = W.Folder
             Using Form As New DeveloperForm
                 Form.Show()
-                For I As Integer = 1 To 20 : System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+                Dialogs.Pump()
                 Form.Close()
-                For I As Integer = 1 To 20 : System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+                Dialogs.Pump()
                 Assert.True(Form.Visible)
                 Assert.True(D.Saw("00B08"))
             End Using

@@ -48,13 +48,9 @@ Public Class TextViewTests
         Definition.Store.Directory = Directory
         Dim Form As New DeveloperForm
         Form.Show()
-        Pump()
+        Dialogs.Pump()
         Return Form
     End Function
-
-    Private Shared Sub Pump()
-        For I As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
-    End Sub
 
     Private Shared Function Box(ByVal ID As String) As EnhancedTextBox
         Return DirectCast(Definition.Store.Controls(Marvel.[Enum].Control.TextBox, ID), EnhancedTextBox)
@@ -169,7 +165,7 @@ Public Class TextViewTests
             D.Fill = Pick("", "model.par", "run.txt")
             Using Form As DeveloperForm = Show(Start(W))
                 Tabs(Form).SelectedIndex = 1
-                Pump()
+                Dialogs.Pump()
                 Box("T").Text = "Second" : Box("T").Save()
                 GetType(DeveloperForm).GetMethod("TabControl1_DoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, Nothing)
                 Assert.True(D.Saw("00B20"))

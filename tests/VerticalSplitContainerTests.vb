@@ -14,24 +14,15 @@ Public Class VerticalSplitContainerTests
             Form.Controls.Add(Bar)
             Form.Show()
             Application.DoEvents()
-            Dim Export As Button = FindButton(Bar, "Export")
+            Dim Export As Button = Dialogs.FindButton(Bar, "Export")
             Assert.False(Export.Visible)
-            FindButton(Bar, "More Options »").PerformClick()
+            Dialogs.FindButton(Bar, "More Options »").PerformClick()
             Assert.True(Export.Visible)
             Export.PerformClick()
-            FindButton(Bar, "Import").PerformClick()
+            Dialogs.FindButton(Bar, "Import").PerformClick()
             Assert.Equal("12", Clicked)
-            FindButton(Bar, "« Hide Options").PerformClick()
+            Dialogs.FindButton(Bar, "« Hide Options").PerformClick()
             Assert.False(Export.Visible)
         End Using
     End Sub
-
-    Private Shared Function FindButton(ByVal Parent As Control, ByVal Text As String) As Button
-        For Each C As Control In Parent.Controls
-            If TypeOf C Is Button AndAlso C.Text = Text Then Return DirectCast(C, Button)
-            Dim Found As Button = FindButton(C, Text)
-            If Not IsNothing(Found) Then Return Found
-        Next
-        Return Nothing
-    End Function
 End Class
