@@ -128,6 +128,25 @@ Public Class TextViewTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyValueIsRefusedWithItsReasonUntilAGoodOneIsTyped()
+        Using W As New Workspace, D As New Dialogs("Continue")
+            D.Fill = Pick("", "model.par")
+            Using Form As DeveloperForm = Show(Start(W))
+                Dim Refused As Boolean
+                D.Fill = Sub(F)
+                             If Not TypeOf F Is VerifyForm Then Exit Sub
+                             Refused = Not Dialogs.FindButton(F, "Continue").Enabled
+                             F.Controls.Find("EnhancedTextBox1", True)(0).Text = "3"
+                         End Sub
+                Box("A").Text = "" : Box("A").Save()
+                Assert.True(Refused)
+                Assert.Contains("The value does not exist.", D.Texts)
+                Assert.Equal("3", Box("A").Text.Trim)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AShortcutKeyActsOnTheFieldThatHasTheKey()
         Using W As New Workspace, D As New Dialogs("Continue")
             D.Fill = Pick("", "model.par")
@@ -136,6 +155,24 @@ Public Class TextViewTests
                 GetType(Control).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box("A"), {Key, Keys.Control Or Keys.D})
                 Assert.Equal("A = ", Box("LA").Text)
                 Assert.Equal("1", Box("A").Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFieldsHelpPopUpGoesWithItsFormAndFollowsThePreference()
+        Using W As New Workspace, D As New Dialogs("No", "Continue")
+            D.Fill = Pick("", "model.par")
+            Using Form As DeveloperForm = Show(Start(W))
+                Box("A").Focus() : Dialogs.Pump()
+                Assert.True(Box("A").DynamicHelpForm.Visible)
+                Form.Close() : Dialogs.Pump()
+                Assert.True(D.Saw("00B08"))
+                Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(F) TypeOf F Is DynamicHelpForm)
+
+                Definition.Store.DynamicHelp = False
+                Box("N").Focus() : Dialogs.Pump()
+                Assert.False(Box("N").DynamicHelpForm.Visible)
             End Using
         End Using
     End Sub
@@ -225,6 +262,7 @@ Public Class TextViewTests
     <Theory>
     <InlineData("Integer", "NoRangeSet", "", "2.5", "must be a whole number.")>
     <InlineData("Real", "NoRangeSet", "", "1-2", "is not a number.  Check that the value is a valid number.")>
+    <InlineData("Real", "NoRangeSet", "", "    -2.5", "")>
     <InlineData("Boolean", "NoRangeSet", "", "yes", "must be either 'True' or 'False'.")>
     <InlineData("Char", "NoRangeSet", "", "ab", "must be a single character.")>
     <InlineData("String", "NoRangeSet", "", "abcdefghijk", "is {11} characters long.  The value must be less than or equal to the field length of {10} characters in length.")>

@@ -26,6 +26,12 @@ Public Class Enhanced
         ''' Each field owns its own help form.
         ''' </summary>
         Private _DynamicHelpForm As New DynamicHelpForm
+        ''' <summary>
+        ''' The form the pop-up was last shown over. Mono does not close owned forms with their
+        ''' owner, so its Closing, which comes before its FormClosing counts the open forms,
+        ''' closes the pop-up.
+        ''' </summary>
+        Private WithEvents _Owner As Form
         Private _ID As String = ""
         Public ReadOnly Property ContextMenuStrip() As ContextMenuStrip
             Get
@@ -284,6 +290,8 @@ Public Class Enhanced
         End Property
         Public ReadOnly Property DynamicHelpForm() As DynamicHelpForm
             Get
+                ' A closed pop-up is made again when it is next needed.
+                If _DynamicHelpForm.IsDisposed Then _DynamicHelpForm = New DynamicHelpForm
                 Return _DynamicHelpForm
             End Get
         End Property
@@ -488,6 +496,7 @@ Public Class Enhanced
             [Control].ContextMenu = Nothing
         End Sub
         Public Sub Dispose(ByVal [Control] As Control)
+            HideDynamicHelpForm()
             With Definition.Store
                 ' The registration is removed from the list that matches the runtime type of
                 ' the control passed in, not from ControlType.
@@ -528,12 +537,13 @@ Public Class Enhanced
                 End With
             End With
         End Sub
+        Private Sub Owner_Closing() Handles _Owner.Closing
+            HideDynamicHelpForm()
+        End Sub
         Public Sub HideDynamicHelpForm()
-            With DynamicHelpForm
-                If .Visible Then
-                    .Hide()
-                End If
-            End With
+            ' Disposed, not hidden: a hidden form still counts among Application.OpenForms, and
+            ' Mono ignores Close while a modal form is active.
+            _DynamicHelpForm.Dispose()
         End Sub
         ''' <summary>
         ''' Restore uses the simple history and RestoreFromList the extended one.
@@ -567,12 +577,12 @@ Public Class Enhanced
             With DynamicHelpForm
                 ' The form is shown only when dynamic help is on, the lock is set, and the
                 ' form reports Opening while it is not yet visible. In every other case a
-                ' visible form is hidden.
-                If DynamicHelp And DynamicHelpLock AndAlso (.Opening And Not .Visible) Then
+                ' visible form is closed.
+                If Definition.Store.DynamicHelp And DynamicHelp And DynamicHelpLock AndAlso (.Opening And Not .Visible) Then
                     ' The top-level form of the control becomes the owner of the help form.
-                    .Show([Control].TopLevelControl)
+                    .Show([Control].TopLevelControl) : _Owner = .Owner
                 ElseIf .Visible Then
-                    .Hide()
+                    HideDynamicHelpForm()
                 End If
             End With
         End Sub

@@ -330,10 +330,10 @@ increment:      If IsNumeric(_value) And _value.Length > maxlength Then
 
                 If .Type = [Enum].Type.String AndAlso Value.Length > .MaxLength Then : length = Value.Length : n &= ("is {" & length.ToString & "} characters long.  The value must be less than or equal to the field length of {" & .MaxLength.ToString & "} characters in length.")
                 Else
-                    ' A minus sign after the first character makes the value "not a number" unless
-                    ' the value contains an uppercase "E". A lower-case "1e-5" is therefore
-                    ' rejected here.
-                    If (.Type = [Enum].Type.Integer Or .Type = [Enum].Type.Real) And (Not IsNumeric(Value) OrElse (Not Value.Contains("E") AndAlso Value.Length > 1 AndAlso Value.Substring(1).Contains("-"))) Then : n &= "is not a number.  Check that the value is a valid number."
+                    ' A minus sign after the first character of the trimmed value (a value read from
+                    ' a file keeps its padding) makes the value "not a number" unless the value
+                    ' contains an uppercase "E". A lower-case "1e-5" is therefore rejected here.
+                    If (.Type = [Enum].Type.Integer Or .Type = [Enum].Type.Real) And (Not IsNumeric(Value) OrElse (Not Value.Contains("E") AndAlso Value.Trim.Length > 1 AndAlso Value.Trim.Substring(1).Contains("-"))) Then : n &= "is not a number.  Check that the value is a valid number."
                     ElseIf .Type = [Enum].Type.Integer AndAlso Not IsInteger(Value) Then : n &= "must be a whole number."
                     ElseIf .Type = [Enum].Type.Boolean AndAlso Not IsBoolean(Value) Then : n &= "must be either 'True' or 'False'."
                     ElseIf .Type = [Enum].Type.Char AndAlso Not IsChar(Value) Then : n &= "must be a single character."

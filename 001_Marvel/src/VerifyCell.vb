@@ -20,7 +20,6 @@ Public Class VerifyCell
             If .Name.Length > 0 Then MarginedLabel1.Text = .Name & ":"
             ' Kept so ticking the ignore box can restore it.
             _OldValue = Definition.Store.Controls(.ControlType)(ID).Text
-            ' Setting Text raises TextChanged, which runs the first LiveCheck.
             If .ControlType = [Enum].Control.ComboBox Then
                 EnhancedComboBox1.Items.AddRange(.Range.List.ToArray)
                 EnhancedComboBox1.Visible = True
@@ -30,6 +29,8 @@ Public Class VerifyCell
                 EnhancedTextBox1.Text = _OldValue
             End If
         End With
+        ' Checked here: setting Text raises no TextChanged when the value is empty.
+        LiveCheck(Editor)
     End Sub
 
     Private ReadOnly Property Editor() As Control

@@ -29,14 +29,6 @@ Public Class DeveloperForm
         End If
     End Sub
 
-    Private Sub DeveloperForm_FormClosed() Handles Me.FormClosed
-        ' Mono does not close owned forms (the fields' help pop-ups) with their owner, and a hidden
-        ' one left open would keep the program running with no window.
-        For Each F As Form In Me.OwnedForms
-            F.Close()
-        Next F
-    End Sub
-
     Private Sub DeveloperForm_Shown() Handles Me.Shown
         Dim S As Definition.Setting = Definition.Store
 
