@@ -35,6 +35,11 @@ Public Class EnvironmentPluginTests
         Return F.Controls.Find(Name, True)(0)
     End Function
 
+    ''' <summary>Types into a box as a user does: entered first, so that leaving it saves.</summary>
+    Private Shared Sub Type(ByVal Box As Control, ByVal Text As String)
+        Box.Focus() : Box.Text = Text
+    End Sub
+
     Private Shared Function Boxes(ByVal Grid As Control) As List(Of Object)
         Return Grid.Controls.Cast(Of Object).Where(Function(C) C.GetType().Name = "FieldTextBox").OrderBy(Function(C) C.Line * 1000 + C.Column).ToList
     End Function
@@ -127,7 +132,7 @@ Public Class EnvironmentPluginTests
                 Dim Box As Object = Boxes(Grid)(5)
                 Assert.Equal("1.5", Box.Text)
 
-                D.Fill = Sub(F) If TypeOf F Is ParameterForm Then Find(F, "EnhancedTextBox1").Text = "Rate"
+                D.Fill = Sub(F) If TypeOf F Is ParameterForm Then Type(Find(F, "EnhancedTextBox1"), "Rate")
                 Raise(Box, "Click")
                 Run(Grid.FieldMenu, "Button1_Click")
                 Dim ID As String = Definition.Store.Environment.FileList("a.txt").Map("1.6")
@@ -139,6 +144,30 @@ Public Class EnvironmentPluginTests
                 Assert.False(Definition.Store.Environment.FileList("a.txt").Map.ContainsKey("1.6"))
                 Assert.Equal("1.5", Box.Text)
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFieldFormsMoreOptionsComeIntoViewAndTheirValuesAreKept()
+        Using W As New Workspace, D As New Dialogs("Continue")
+            D.Fill = Sub(F) If TypeOf F Is VerifyForm Then DirectCast(Find(F, "CheckBox1"), CheckBox).Checked = True
+            Using Form As New ParameterForm("X")
+                Form.Show()
+                Dialogs.Pump()
+                DirectCast(Find(Form, "EnhancedCheckbox1"), CheckBox).Checked = True
+                Dialogs.Pump()
+                Dim Verify As Control = Find(Form, "ToggleGroupBox1")
+                Assert.Equal(Verify.PreferredSize.Height, Verify.Height)
+                Assert.True(Find(Form, "VerticalStackPanel5").Top < Verify.Bottom + 10)
+
+                Type(Find(Form, "EnhancedTextBox3"), "0.5") : Type(Find(Form, "EnhancedTextBox7"), "8") : Type(Find(Form, "EnhancedTextBox4"), "mm")
+                Dialogs.FindButton(Form, "Continue").PerformClick()
+                Dialogs.Pump()
+                Assert.Contains(D.Texts, Function(T) T.StartsWith("The field length will change"))
+            End Using
+            With Definition.Store.Environment.DeveloperList("X")
+                Assert.Equal({"0.5", "8", "mm"}, { .DefaultValue, .MaxLength.ToString, .Units})
+            End With
         End Using
     End Sub
 
@@ -171,10 +200,10 @@ Public Class EnvironmentPluginTests
                 Dim Grid As Object = Find(Form, "TabControl1").Controls.Find("Grid1", True)(0)
                 Raise(Boxes(Grid)(0), "DoubleClick")
                 Raise(Boxes(Grid)(5), "Click") : Raise(Boxes(Grid)(7), "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0)) : Raise(Boxes(Grid)(7), "Click")
-                D.Fill = Sub(F) If TypeOf F Is ParameterForm Then Find(F, "EnhancedTextBox1").Text = "Rate"
+                D.Fill = Sub(F) If TypeOf F Is ParameterForm Then Type(Find(F, "EnhancedTextBox1"), "Rate")
                 Raise(Boxes(Grid)(5), "Click")
                 Run(Grid.FieldMenu, "Button1_Click")
-                D.Fill = Sub(F) If TypeOf F Is EnvironmentForm Then Find(F, "EnhancedTextBox1").Text = "Net"
+                D.Fill = Sub(F) If TypeOf F Is EnvironmentForm Then Type(Find(F, "EnhancedTextBox1"), "Net")
                 Run(Form, "Men_SaveEnvironment_Click")
             End Using
 

@@ -11,6 +11,11 @@ Public Class EnhancedTextBox
   ''' save and restore logic.
   ''' </summary>
   Private _MyBase As Enhanced.TextBox
+  ''' <summary>
+  ''' True once the field has been entered. Mono validates every field of a form that closes, where
+  ''' .NET validates only the one being left; a field never entered has nothing to save.
+  ''' </summary>
+  Private _Entered As Boolean = False
 
   Public Sub New()
     MyBase.New()
@@ -306,6 +311,7 @@ Public Class EnhancedTextBox
   End Sub
 
   Private Sub On_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
+    _Entered = True
     If (Me.DynamicHelp = True) Then
       ' The help pop-up opens on entry only when DynamicHelp is on. Escape or leaving the field
       ' hides it.
@@ -431,7 +437,7 @@ Public Class EnhancedTextBox
 
   Private Sub On_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
     ' Leaving the field saves its value, whether or not Enter was pressed.
-    Save()
+    If _Entered Then Save()
   End Sub
 
   ''' <summary>

@@ -260,6 +260,8 @@ increment:      If IsNumeric(_value) And _value.Length > maxlength Then
             Using Window As New VerifyForm(VerifyList)
                 Window.ShowDialog(Control.TopLevelControl)
             End Using
+            ' A warning is shown once; Reset All in the preferences shows it again.
+            Store.Environment.DeveloperList(ID).ShowWarning = False
         Else : Save(ID, Value)
         End If
     End Sub 'Save

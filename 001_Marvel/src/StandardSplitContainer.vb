@@ -452,6 +452,8 @@ Public Class StandardSplitContainer
                     Dim FormHeight As Integer = Form.Height + (DirectCast(.Controls(0), VerticalStackPanel).PreferredSize.Height + .Padding.Vertical - (Form.ClientSize.Height - If(Panel2Collapsed, 0, 42)))
                     If Form.MaximumSize.Height > 0 Then FormHeight = Math.Min(FormHeight, Form.MaximumSize.Height)
                     Form.Height = Math.Max(FormHeight, Form.MinimumSize.Height)
+                    ' The docked size lags behind too, so this control is fitted to the form.
+                    Me.Height = Form.ClientSize.Height
                 End With
                 With Me.TopLevelControl
                     ' At MaximumSize the form could not grow, so this control is fitted to the

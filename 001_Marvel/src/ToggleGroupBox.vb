@@ -111,6 +111,17 @@ Public Class ToggleGroupBox
             Me.Text = _Text
         End If
     End Sub
+    ''' <summary>
+    ''' Mono measures a child that fills the box by its current height, so a box sized to its
+    ''' preferred size would grow at every layout; the child's own preferred height is taken.
+    ''' </summary>
+    Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+        GetPreferredSize = MyBase.GetPreferredSize(proposedSize)
+        For Each Child As Control In Me.Controls
+            If Child.Visible And Child.Dock = DockStyle.Fill Then GetPreferredSize = New Size(GetPreferredSize.Width, Child.Top + Child.PreferredSize.Height + Me.Padding.Bottom)
+        Next
+    End Function
+
     Private Sub On_Layout() Handles Me.Layout
         ' Measured with the suffix so the longest caption still fits once padding is added.
         Dim ExtendedTextSize As Size = TextRenderer.MeasureText(ExtendedText, Me.Font)

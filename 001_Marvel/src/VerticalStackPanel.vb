@@ -3,6 +3,12 @@ Imports System.Windows.Forms
 Public Class VerticalStackPanel
     Inherits Panel
     Private _ChildControlList As Dictionary(Of String, ChildControl)
+    ''' <summary>
+    ''' Set when CreateGraphics in On_Size makes this panel's window before its parent has one.
+    ''' Mono keeps such a window out of sight if the panel was hidden, so it is made again when
+    ''' the panel is set visible.
+    ''' </summary>
+    Private _Orphaned As Boolean = False
     Public Sub New()
         MyBase.New
         Me._ChildControlList = New Dictionary(Of String, ChildControl)
@@ -19,6 +25,10 @@ Public Class VerticalStackPanel
             Return New Padding(5)
         End Get
     End Property
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If value AndAlso _Orphaned AndAlso Not IsNothing(Me.Parent) AndAlso Me.Parent.IsHandleCreated Then _Orphaned = False : Me.RecreateHandle()
+    End Sub
     Protected Overrides Sub InitLayout()
         ' Nested stack panels get no margin or padding of their own.
         If TypeOf MyBase.Parent Is VerticalStackPanel Then
@@ -195,6 +205,7 @@ Public Class VerticalStackPanel
                 .Width = Me.DisplayRectangle.Width - Me.Padding.Horizontal - .Margin.Horizontal
                 xValue = .PreferredSize.Height
                 If .Text.Length > 0 Then
+                    If Not Me.IsHandleCreated AndAlso (IsNothing(Me.Parent) OrElse Not Me.Parent.IsHandleCreated) Then _Orphaned = True
                     ' Line count is the wrapped height divided by the one-line height, rounded up,
                     ' times one line's height, e.g. 45 / 15 gives 3 lines of 16 for 48.
                     xValue = Convert.ToInt32(System.Math.Ceiling(Me.CreateGraphics.MeasureString(.Text, .Font, .Width).Height / CreateGraphics.MeasureString(.Text, .Font, 1, New StringFormat(StringFormatFlags.NoWrap)).Height)) * TextRenderer.MeasureText(.Text, .Font).Height

@@ -76,7 +76,7 @@ Public Class EnvironmentForm
                 ' type a name. The first match wins, and unmatched text leaves the stored
                 ' optimizer unchanged.
                 If [Optimizer].Name = .Text OrElse [Optimizer].ID = .Text Then
-                    Definition.Store.OptimizerID = [Optimizer].ID
+                    Definition.Store.EnvironmentList.Item(_ID).PreferredOptimizer = [Optimizer].ID
                     Exit For
                 End If
             Next

@@ -135,7 +135,7 @@ Public Class ParameterForm
     ''' The warning is added every time this check runs, whatever value is entered.
     ''' </summary>
     Private Sub EnhancedTextBox7_ParaCheck(ByRef VerifyList As Definition.Verify.List) Handles EnhancedTextBox7.Check
-        VerifyList(_ID).ErrorList.Add(New Definition.Verify.Error("The field length will change the way the file is rendered and saved.  Change this value with caution or consider restoring the value.", [Enum].Error.Warning))
+        VerifyList(EnhancedTextBox7.ID).ErrorList.Add(New Definition.Verify.Error("The field length will change the way the file is rendered and saved.  Change this value with caution or consider restoring the value.", [Enum].Error.Warning))
     End Sub
 
     Private Sub EnhancedTextBox7_Validated() Handles EnhancedTextBox7.Validated
