@@ -156,6 +156,7 @@ Public Class SessionTests
             Start(W, "<message id=""00B14"" preference=""True"" /><message id=""00D02"" preference=""Text-Based"" />")
             Definition.Store.EnvironmentID = "E1"
             Rate.Verify = False : Rate.ShowWarning = False
+            Definition.Store.Optimize = False : Definition.Store.Verify = False : Definition.Store.DynamicHelp = False
             Using Form As New PreferenceForm
                 Form.Show()
                 With DirectCast(Form.Controls.Find("CustomDataGridView1", True)(0), DataGridView)
@@ -171,6 +172,7 @@ Public Class SessionTests
             Assert.DoesNotContain("00B14", Xml)
             Assert.Contains("preference=""Text-Based""", Xml)
             Assert.Contains("update=""False""", Xml)
+            Assert.Contains("details=""False""", Xml) : Assert.Contains("optimize=""False""", Xml) : Assert.Contains("verify=""False""", Xml)
         End Using
     End Sub
 

@@ -1,6 +1,8 @@
 Namespace Marvel
 Public Class PreferenceForm
     Public Sub New()
+        ' Read before InitializeComponent, which ticks the boxes and so writes True into the store.
+        Dim Stored() As Boolean = {Definition.Store.Update, Definition.Store.DynamicHelp, Definition.Store.Optimize, Definition.Store.Verify}
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -11,7 +13,7 @@ Public Class PreferenceForm
             Me.Button1.Enabled = .History.Count > 0
             ' Setting Checked here also fires the CheckedChanged handlers, which write the value
             ' straight back to Definition.Store.
-            CType(Me.EnhancedCheckbox4, CheckBox).Checked = .Update
+            CType(Me.EnhancedCheckbox4, CheckBox).Checked = Stored(0)
             With .MessageList
                 For Each key In .Keys
                     With .Item(key)
@@ -28,10 +30,10 @@ Public Class PreferenceForm
                 .Visible = .RowCount > 0
                 Me.MarginedLabel10.Visible = .RowCount = 0
             End With
-            CType(Me.EnhancedCheckbox3, CheckBox).Checked = .DynamicHelp
+            CType(Me.EnhancedCheckbox3, CheckBox).Checked = Stored(1)
             ' This also runs EnhancedCheckbox2_CheckedChanged, which shows or hides the extension
             ' picker to match.
-            CType(Me.EnhancedCheckbox2, CheckBox).Checked = Definition.Store.Optimize
+            CType(Me.EnhancedCheckbox2, CheckBox).Checked = Stored(2)
             With .OptimizerList
                 Me.EnhancedCheckbox2.Enabled = .Count > 0
                 Me.MarginedLabel9.Visible = .Count = 0
@@ -55,7 +57,7 @@ Public Class PreferenceForm
             End If
         End With
         With Definition.Store
-            CType(Me.EnhancedCheckbox1, CheckBox).Checked = .Verify
+            CType(Me.EnhancedCheckbox1, CheckBox).Checked = Stored(3)
             If .EnvironmentID.Length > 0 Then Me.Button2.Enabled = True
         End With
     End Sub
