@@ -141,6 +141,7 @@ Public Class OptimizerTests
                 D.Fill = Sub(F) If F.GetType.Name = "ParameterForm" Then Validate(Find(F, "EnhancedTextBox2"), "3")
                 Run(M, "CustomDataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(0, 0))
                 Assert.Equal({3.0, 1.0}, {Ostrich().ParamList("FA").InitVal.Value, Ostrich().ParamList("FA").LowBnd.Value})
+                Assert.Equal(3.0, CDbl(Grid(1, 0).Value))
                 Grid.Rows(0).Selected = True
                 Run(M, "Button3_Click")
                 Assert.Equal(0, Grid.RowCount)
@@ -169,6 +170,7 @@ Public Class OptimizerTests
                 Dim O As Object = Ostrich().ObservationList("Obs1")
                 Assert.Equal({"model.out", "VALUE", "2", "2", "5", " "}, {O.File, O.Keyword, CStr(O.Line), CStr(O.Col), CStr(O.Observed), CStr(O.Tok)})
                 Dim Grid As DataGridView = Find(M, "CustomDataGridView3")
+                Assert.Equal("Obs1", Grid(0, 0).Value)
                 Grid(2, 0).Value = "4"
                 Run(M, "CustomDataGridView3_CellEndEdit", New DataGridViewCellEventArgs(2, 0))
                 Assert.Equal(4.0, O.Weight)

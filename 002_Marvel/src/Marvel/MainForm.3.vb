@@ -255,6 +255,7 @@ Partial Public Class MainForm
             Using ParameterForm As New ParameterForm(_Key, True)
                 ParameterForm.ShowDialog()
             End Using
+            PopulateCustomDataGridView1(False)
         End If
     End Sub
 

@@ -223,8 +223,9 @@ Partial Public Class MainForm
         CustomDataGridView3.Rows.Clear()
         For Each Key As String In Store.ObservationList.Keys
             With Store.ObservationList(Key)
-                ' The key goes in the last column to map the row back to ObservationList.
-                CustomDataGridView3.Rows.Add(GetFieldName(Key), .Observed, .Weight, .File, .Keyword, .Line, .Col, .Tok, Key)
+                ' The key is the observation's name in ostIn.txt, and goes in the last column too
+                ' to map the row back to ObservationList.
+                CustomDataGridView3.Rows.Add(Key, .Observed, .Weight, .File, .Keyword, .Line, .Col, .Tok, Key)
             End With
         Next
         Unfreeze(Nested)
