@@ -542,8 +542,8 @@ Public Class Enhanced
         End Sub
         Public Sub HideDynamicHelpForm()
             ' Disposed, not hidden: a hidden form still counts among Application.OpenForms, and
-            ' Mono ignores Close while a modal form is active.
-            _DynamicHelpForm.Dispose()
+            ' Mono ignores Close while a modal form is active. One never shown is kept for reuse.
+            If _DynamicHelpForm.IsHandleCreated Then _DynamicHelpForm.Dispose()
         End Sub
         ''' <summary>
         ''' Restore uses the simple history and RestoreFromList the extended one.
