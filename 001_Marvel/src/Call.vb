@@ -186,6 +186,7 @@ Public Class [Call]
 				If I >= WarningCellList.Count Then : Exit For
 				ElseIf WarningCellList.IndexOf(WarningCellList(I)) <> WarningCellList.LastIndexOf(WarningCellList(I)) Then
 					WarningCellList.Remove(WarningCellList(WarningCellList.LastIndexOf(WarningCellList(I))))
+					I -= 1
 				End If
 			Next
 		End With
