@@ -36,6 +36,7 @@ Public Class CustomDataGridView : Inherits DataGridView
     ''' before any rows change.
     ''' </summary>
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         MyClass.PerformLayout()
     End Sub
 
@@ -64,11 +65,13 @@ Public Class CustomDataGridView : Inherits DataGridView
     End Sub
 
     ''' <summary>
-    ''' Adds the height of the row at e.RowIndex to the current height instead of recomputing the
-    ''' whole sum.
+    ''' Adds the heights of the e.RowCount rows from e.RowIndex to the current height instead of
+    ''' recomputing the whole sum.
     ''' </summary>
     Private Sub On_RowsAdded(ByVal sender As Object, ByVal e As DataGridViewRowsAddedEventArgs) Handles MyClass.RowsAdded
-        MyClass.Height += MyClass.Rows(e.RowIndex).GetPreferredHeight(e.RowIndex, DataGridViewAutoSizeRowMode.AllCells, True)
+        For i As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+            MyClass.Height += MyClass.Rows(i).GetPreferredHeight(i, DataGridViewAutoSizeRowMode.AllCells, True)
+        Next i
     End Sub
 
     ''' <summary>
