@@ -245,7 +245,7 @@ Public Class EnhancedComboBox
         End Get
     End Property
     <Category("Parameter")> _
-    <DefaultValue(GetType([Enum].Type), "TypeString")> _
+    <DefaultValue(GetType([Enum].Type), "String")> _
     <RefreshProperties(RefreshProperties.All)> _
     <Description("The type of variable in this field.")> _
     Overloads Property VariableType() As [Enum].Type
@@ -268,6 +268,7 @@ Public Class EnhancedComboBox
         End Get
     End Property
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         'Populate combobox list
         If Range.Length > 0 Then
             ' Splitting keeps empty segments, so "a::b" gives three items, the middle one blank.
