@@ -232,14 +232,16 @@ Public Class MarginedLabel : Inherits Label
                 ' The line count is the wrapped height divided by the height of one unwrapped
                 ' line, rounded up, then multiplied by the TextRenderer line height. Example: 44 /
                 ' 15 rounds up to 3 lines, and at 13 per line the height is 39.
+                Using TextGraphics As Graphics = MyClass.CreateGraphics(), NoWrapFormat As New StringFormat(StringFormatFlags.NoWrap)
                 Return New Size( _
                 ProposedSize.Width, _
                 Convert.ToInt32( _
                 Math.Ceiling( _
-                MyClass.CreateGraphics().MeasureString(MyClass.Text, MyClass.Font, ProposedSize.Width).Height _
-                / MyClass.CreateGraphics().MeasureString( _
-                MyClass.Text, MyClass.Font, 1, New StringFormat(StringFormatFlags.NoWrap)).Height)) _
+                TextGraphics.MeasureString(MyClass.Text, MyClass.Font, ProposedSize.Width).Height _
+                / TextGraphics.MeasureString( _
+                MyClass.Text, MyClass.Font, 1, NoWrapFormat).Height)) _
                 * TextRenderer.MeasureText(MyClass.Text, MyClass.Font).Height)
+                End Using
             End If
         End If
         Return MyBase.GetPreferredSize(ProposedSize)
@@ -250,6 +252,7 @@ Public Class MarginedLabel : Inherits Label
     ''' values to the base.
     ''' </summary>
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         MyClass.PerformLayout()
     End Sub
 
