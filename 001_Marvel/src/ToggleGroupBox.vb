@@ -85,11 +85,13 @@ Public Class ToggleGroupBox
 #End Region
 
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         ' Keeps the caption as set at design time, without the show or hide suffix.
         _Text = Me.Text
     End Sub
 
     Protected Overrides Sub OnMouseClick(ByVal e As System.Windows.Forms.MouseEventArgs)
+        MyBase.OnMouseClick(e)
         If Me.Collapsible = True Then
             Me.Extended = Not Me.Extended
             ' Re-read after the toggle so the suffix matches the new state.
@@ -98,6 +100,7 @@ Public Class ToggleGroupBox
     End Sub
 
     Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
+        MyBase.OnMouseEnter(e)
         If Me.Collapsible = True Then
             ' _Text holds the plain caption; the suffix is shown only while the mouse is over the
             ' box, and leaving restores it.
@@ -107,6 +110,7 @@ Public Class ToggleGroupBox
     End Sub
 
     Protected Overrides Sub OnMouseLeave(ByVal e As System.EventArgs)
+        MyBase.OnMouseLeave(e)
         If Me.Collapsible = True Then
             Me.Text = _Text
         End If
