@@ -23,10 +23,11 @@ Public Class VerifyForm
     End Sub
 
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         For Each o As Object In Me.VerticalStackPanel1.Controls
             If TypeOf o Is VerifyCell Then
                 Dim l As Control = DirectCast(o, Control)
-                l.Focus()
+                Me.ActiveControl = l
                 Exit For
             End If
         Next
