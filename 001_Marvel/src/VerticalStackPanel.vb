@@ -105,7 +105,7 @@ Public Class VerticalStackPanel
             End With
         Next
         ' Top of the bottom stack, used as the lower limit for filling controls.
-        xLoopPos -= Me.Margin.Bottom
+        xLoopPos -= xOffset
         xIndexTable.Reverse()
         xOffset = Me.Padding.Top
         xKey = Me.DisplayRectangle.Y
@@ -120,7 +120,7 @@ Public Class VerticalStackPanel
                     If .Anchor.ToString.Contains("Top") And .Anchor.ToString.Contains("Bottom") Then
                         ' AutoSize would override the height set below.
                         If .AutoSize Then .AutoSize = False
-                        xKey += Me.Margin.Top
+                        xKey += xOffset
                         Me.On_Set(xLocationTable(xValue), xKey)
                         ' On_Set advanced the marker past the control, so step back to its top.
                         xKey -= .Height
@@ -208,7 +208,9 @@ Public Class VerticalStackPanel
                     If Not Me.IsHandleCreated AndAlso (IsNothing(Me.Parent) OrElse Not Me.Parent.IsHandleCreated) Then _Orphaned = True
                     ' Line count is the wrapped height divided by the one-line height, rounded up,
                     ' times one line's height, e.g. 45 / 15 gives 3 lines of 16 for 48.
-                    xValue = Convert.ToInt32(System.Math.Ceiling(Me.CreateGraphics.MeasureString(.Text, .Font, .Width).Height / CreateGraphics.MeasureString(.Text, .Font, 1, New StringFormat(StringFormatFlags.NoWrap)).Height)) * TextRenderer.MeasureText(.Text, .Font).Height
+                    Using xGraphics As Graphics = Me.CreateGraphics(), xFormat As New StringFormat(StringFormatFlags.NoWrap)
+                        xValue = Convert.ToInt32(System.Math.Ceiling(xGraphics.MeasureString(.Text, .Font, .Width).Height / xGraphics.MeasureString(.Text, .Font, 1, xFormat).Height)) * TextRenderer.MeasureText(.Text, .Font).Height
+                    End Using
                     ' Never shrink below the preferred height.
                     If xValue < .PreferredSize.Height Then
                         xValue += .PreferredSize.Height - xValue
