@@ -145,7 +145,7 @@ Partial Public Class MainForm
     Private Sub CustomDataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles CustomDataGridView1.CellDoubleClick
         With CustomDataGridView1
             ' Rows without a Parameter_ID, such as the new-row placeholder, are ignored.
-            If Not IsNothing(.Item("Parameter_ID", e.RowIndex).Value) Then CellDoubleClick(.Item("Parameter_ID", e.RowIndex).Value.ToString)
+            If e.RowIndex >= 0 AndAlso Not IsNothing(.Item("Parameter_ID", e.RowIndex).Value) Then CellDoubleClick(.Item("Parameter_ID", e.RowIndex).Value.ToString)
         End With
     End Sub
 
