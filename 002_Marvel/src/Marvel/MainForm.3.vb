@@ -15,6 +15,9 @@ Partial Public Class MainForm
         ToggleGroupBox1.Visible = False
         ' The panel is emptied first so the panels of the previous algorithm do not pile up under
         ' the new one.
+        For Index As Integer = VerticalStackPanel7.Controls.Count - 1 To 0 Step -1
+            VerticalStackPanel7.Controls(Index).Dispose()
+        Next Index
         VerticalStackPanel7.Controls.Clear()
 
         Dim OptionPanel As Control = Nothing
