@@ -232,7 +232,7 @@ Partial Class ObservationForm
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle)
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle)
-        Me.TableLayoutPanel3.Controls.Add(Me.Button4, 0, 0)
+        Me.TableLayoutPanel3.Controls.Add(Me.Button4, 1, 0)
         Me.TableLayoutPanel3.Controls.Add(Me.Button1, 2, 0)
         Me.TableLayoutPanel3.Controls.Add(Me.MarginedLabel7, 0, 0)
         Me.TableLayoutPanel3.Location = New System.Drawing.Point(8, 184)
