@@ -47,6 +47,7 @@ Public Class ObservationForm
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call Freeze("Please wait while the file is parsed...")
+        Try
 
         FileArray = New List(Of String)
 
@@ -75,6 +76,7 @@ Public Class ObservationForm
                         Line &= Str
                     End If
                 End While
+                If Line.Length > 0 Then FileArray.Add(Line)
                 .Close()
             End With
         End Using
@@ -131,7 +133,9 @@ Public Class ObservationForm
         End With
 
         Call ResetSelection()
+        Finally
         Call Unfreeze()
+        End Try
 
     End Sub
 
