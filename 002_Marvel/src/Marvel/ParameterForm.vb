@@ -31,6 +31,8 @@ Partial Public Class ParameterForm
         EnhancedCheckbox1.Checked = Definition.Store.Environment.DeveloperList(_ID).Optimize
         With OSTRICH.Store.ParamList(_ID)
             If .InitRandom Then
+                Definition.Store.Environment.DeveloperList(EnhancedTextBox2.ID).BackupValue = New List(Of String)(.InitVal.BackupValue.Split(":".ToCharArray))
+                EnhancedTextBox2.DefaultValue = .InitVal.DefaultValue
                 EnhancedTextBox2.Text = "Random"
             Else
                 With .InitVal
