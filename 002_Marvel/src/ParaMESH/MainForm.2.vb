@@ -23,6 +23,9 @@ Partial Public Class MainForm
         ToggleGroupBox2.Visible = False
         ' Reset the controls contained in the tool groups box as well.
         With ToggleGroupBox1
+            For i As Integer = .Controls.Count - 1 To 0 Step -1
+                .Controls(i).Dispose()
+            Next
             .Controls.Clear()
             .Visible = False
         End With
