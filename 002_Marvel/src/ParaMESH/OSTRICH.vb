@@ -1186,7 +1186,13 @@ Public Class OSTRICH
                     If IsNumeric(_Collection(1)) Then Store.ObservationList(_Key).Observed = Convert.ToDouble(_Collection(1))
                     ' Convert.ToChar needs exactly one character left after the quotes are trimmed
                     ' and throws otherwise, for example on "''" or "'ab'".
-                    If _Collection(7).Length > 0 Then Store.ObservationList(_Key).Tok = Convert.ToChar(_Collection(7).Trim(Convert.ToChar("'"), Convert.ToChar("""")))
+                    ' A whitespace token such as the default tab splits "'<tab>'" into two fields,
+                    ' leaving a lone quote here, so the character is taken from between the quotes.
+                    If _Collection(7) = "'" AndAlso _Section(i).LastIndexOf("'"c) >= 2 AndAlso _Section(i)(_Section(i).LastIndexOf("'"c) - 2) = "'"c Then
+                        Store.ObservationList(_Key).Tok = _Section(i)(_Section(i).LastIndexOf("'"c) - 1)
+                    ElseIf _Collection(7).Length > 0 Then
+                        Store.ObservationList(_Key).Tok = Convert.ToChar(_Collection(7).Trim(Convert.ToChar("'"), Convert.ToChar("""")))
+                    End If
                     If IsNumeric(_Collection(2)) Then Store.ObservationList(_Key).Weight = Convert.ToDouble(_Collection(2))
                 End If
             Next
