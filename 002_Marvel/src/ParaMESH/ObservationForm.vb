@@ -16,7 +16,7 @@ Public Class ObservationForm
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
-            System.Diagnostics.Process.Start(Definitions.Store.WorkingDirectory + "\" + EnhancedTextBox3.Value)
+            System.Diagnostics.Process.Start(Path.Combine(Definitions.Store.WorkingDirectory, EnhancedTextBox3.Value))
         Catch ex As Exception
             Warning("OST06")
             Button1.Enabled = False
@@ -38,7 +38,7 @@ Public Class ObservationForm
     End Sub
 
     Private Sub EnhancedTextBox3_Validated() Handles EnhancedTextBox3.Validated
-        If File.Exists(Definitions.Store.WorkingDirectory + "\" + EnhancedTextBox3.Value) Then
+        If File.Exists(Path.Combine(Definitions.Store.WorkingDirectory, EnhancedTextBox3.Value)) Then
             ' This only ever enables Parse. A failed preview disables it until the path validates
             ' again.
             Button1.Enabled = True
@@ -56,10 +56,11 @@ Public Class ObservationForm
         Dim ind As Integer
 
         Freeze("Please wait while the file is parsed...")
+        Try
 
         _FileArray = New List(Of String)
 
-        Using sr As New StreamReader(Definitions.Store.WorkingDirectory + "\" + EnhancedTextBox3.Value)
+        Using sr As New StreamReader(Path.Combine(Definitions.Store.WorkingDirectory, EnhancedTextBox3.Value))
             With sr
                 While .Peek() > -1
                     _FileArray.Add(.ReadLine())
@@ -104,7 +105,9 @@ Public Class ObservationForm
         ' Clears any selection left by filling the grid, so closing saves only cells the user
         ' picks.
         ResetSelection()
-        Unfreeze()
+        Finally
+            Unfreeze()
+        End Try
     End Sub
 
     Sub Freeze(ByVal Text As String)
