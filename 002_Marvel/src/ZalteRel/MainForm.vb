@@ -127,9 +127,9 @@ Partial Public Class MainForm
 
             'Remove temp files from XML environment
             TempFile = Nothing
-            SI.EnvironmentList.Remove(_TempKey)
 
         Next
+        SI.EnvironmentList.Remove(_TempKey)
         SI = Nothing
 
         'Write OSTRICH.txt
@@ -137,8 +137,7 @@ Partial Public Class MainForm
 
         'Call VisualOstrich.exe 
         Try
-            Dim StartInfo As Diagnostics.Process
-            StartInfo = New Diagnostics.Process
+            Using StartInfo As New Diagnostics.Process
             With StartInfo.StartInfo
                 .Arguments = "/RUN"
                 ' The executable is expected directly inside the store's working directory.
@@ -150,7 +149,7 @@ Partial Public Class MainForm
             Do While Not StartInfo.HasExited
                 System.Windows.Forms.Application.DoEvents()
             Loop
-            StartInfo = Nothing
+            End Using
 
         Catch ex As Exception
             ' Launch failures, such as a missing executable, are reported as warning 00A34 and are
