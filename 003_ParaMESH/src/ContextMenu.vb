@@ -45,11 +45,8 @@ Imports System.ComponentModel
                         SaveAsDefaultToolStripMenuItem1.Enabled = False
                     End If
                     ShowDynamicHelpToolStripMenuItem1.Checked = .DynamicHelpLock
-                    ' This only ever sets Enabled to False; nothing in this handler sets it back
-                    ' to True.
-                    If Not (.DynamicHelpForm.Opening) Then
-                        ShowDynamicHelpToolStripMenuItem1.Enabled = False
-                    End If
+                    ' Enabled follows the help form's Opening state on every opening.
+                    ShowDynamicHelpToolStripMenuItem1.Enabled = .DynamicHelpForm.Opening
                 End With
 
             ElseIf TypeOf _SourceControl Is EnhancedTextBox Then
@@ -72,9 +69,7 @@ Imports System.ComponentModel
                         SaveAsDefaultToolStripMenuItem1.Enabled = False
                     End If
                     ShowDynamicHelpToolStripMenuItem1.Checked = .DynamicHelpLock
-                    If Not (.DynamicHelpForm.Opening) Then
-                        ShowDynamicHelpToolStripMenuItem1.Enabled = False
-                    End If
+                    ShowDynamicHelpToolStripMenuItem1.Enabled = .DynamicHelpForm.Opening
                 End With
             End If
         End With
@@ -160,9 +155,8 @@ Imports System.ComponentModel
                     .SelectAll()
                 End If
                 Clipboard.SetText(.SelectedText)
-                ' Whatever part was selected, the whole field is emptied. The text box branch does
-                ' the same through Clear.
-                .Text = ""
+                ' Only the selected part is removed. The text box branch does the same.
+                .SelectedText = ""
             End With
         ElseIf TypeOf _SourceControl Is EnhancedTextBox Then
             With DirectCast(_SourceControl, EnhancedTextBox)
@@ -170,7 +164,7 @@ Imports System.ComponentModel
                     .SelectAll()
                 End If
                 Clipboard.SetText(.SelectedText)
-                .Clear()
+                .SelectedText = ""
             End With
         End If
     End Sub
