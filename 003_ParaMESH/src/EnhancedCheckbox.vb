@@ -23,6 +23,7 @@ Public Class EnhancedCheckbox
     Private _EnhancedMenu As New ContextMenu
     Private _Font As Font = Me.Font
     Private _Graphics As Graphics = Me.CreateGraphics()
+    Private _MonospaceFont As Font
     Private _Parameter As New Parameter
 #End Region
 
@@ -67,6 +68,7 @@ Public Class EnhancedCheckbox
         ' A new form is built each time, so it shows the current parameter text, position and
         ' screen location. Parent must be set for PointToScreen.
         If DynamicHelp And DynamicHelpLock Then
+            _DynamicHelpForm.Dispose()
             _DynamicHelpForm = New DynamicHelpForm(_Parameter, DynamicHelpFormPosition, Parent.PointToScreen(New Point(Left, Top)), DisplayRectangle, TopLevelControl)
             With _DynamicHelpForm
                 ' A newly built form is never visible yet, so Opening decides: a parameter with no
@@ -195,14 +197,18 @@ Public Class EnhancedCheckbox
         If TypeOf Me.Parent Is VerticalStackPanel Then
             Try
                 If Font.Bold Then
-                    _Font = New Font(FontFamily.GenericMonospace, Font.Size)
+                    If _MonospaceFont IsNot Nothing Then _MonospaceFont.Dispose()
+                    _MonospaceFont = New Font(FontFamily.GenericMonospace, Font.Size)
+                    _Font = _MonospaceFont
                 Else
                     _Font = Font
                 End If
                 ' The measuring font is enlarged by the fractional part of the size, e.g. 8.25
                 ' becomes 8.5 and 8 stays 8. Text wraps at the parent's width minus margin and
                 ' padding.
-                Size = _Graphics.MeasureString(Text, New Font(_Font.FontFamily, _Font.Size + Convert.ToSingle(_Font.Size - Math.Floor(_Font.Size)), _Font.Unit), Parent.DisplayRectangle.Width - Margin.Horizontal - Padding.Horizontal).ToSize
+                Using MeasureFont As New Font(_Font.FontFamily, _Font.Size + Convert.ToSingle(_Font.Size - Math.Floor(_Font.Size)), _Font.Unit)
+                    Size = _Graphics.MeasureString(Text, MeasureFont, Parent.DisplayRectangle.Width - Margin.Horizontal - Padding.Horizontal).ToSize
+                End Using
                 ' Empty text measures to zero height, so DefaultSize is used. Example with the
                 ' 5-pixel default margin and no padding: 13 high becomes 18, and 100 wide becomes
                 ' 120.
@@ -237,6 +243,12 @@ Public Class EnhancedCheckbox
                 .Hide()
             End If
         End With
+    End Sub
+
+    Private Sub EnhancedCheckbox_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        _Graphics.Dispose()
+        If _MonospaceFont IsNot Nothing Then _MonospaceFont.Dispose()
+        _DynamicHelpForm.Dispose()
     End Sub
 
     Private Sub EnhancedCheckbox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
