@@ -392,6 +392,7 @@ Public Class EnhancedComboBox
         End Get
         Set(ByVal value As Windows.Forms.AutoCompleteMode)
             _AutoCompleteMode = value
+            MyBase.AutoCompleteMode = value
         End Set
     End Property
 
@@ -402,6 +403,7 @@ Public Class EnhancedComboBox
         End Get
         Set(ByVal value As Windows.Forms.AutoCompleteSource)
             _AutoCompleteSource = value
+            MyBase.AutoCompleteSource = value
         End Set
     End Property
 
@@ -409,6 +411,9 @@ Public Class EnhancedComboBox
 #Region "Constructors"
     Public Sub New()
         MyBase.New()
+
+        MyBase.AutoCompleteSource = _AutoCompleteSource
+        MyBase.AutoCompleteMode = _AutoCompleteMode
 
         ' DefaultValue is whatever the new parameter holds at this point. The longer constructors
         ' set it and assign Value again.
@@ -754,6 +759,7 @@ Public Class EnhancedComboBox
         ' Process DynamicHelp
         If DynamicHelp And DynamicHelpLock Then
             ' Initialize DynamicHelp
+            _DynamicHelpForm.Dispose()
             _DynamicHelpForm = New DynamicHelpForm(_Parameter, DynamicHelpFormPosition, Parent.PointToScreen(New Point(Left, Top)), DisplayRectangle, TopLevelControl)
             ' A new form is created on every call, so Visible here refers to the new instance, not
             ' the one shown before.
