@@ -117,17 +117,24 @@ Public Class EnhancedRadioButton
         End Set
     End Property
 
+    Private Sub EnhancedRadioButton_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ParentChanged
+        If TypeOf Me.Parent Is VerticalStackPanel Then Me.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+    End Sub
+
     Private Sub EnhancedRadioButton_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles Me.Layout
         If TypeOf Me.Parent Is VerticalStackPanel Then
+            Dim MonospaceFont As Font = Nothing
             Try
                 ' Text in a bold font is measured in the generic monospace family instead.
-                If Me.Font.Bold Then _Font = New Font(FontFamily.GenericMonospace, Me.Font.Size) Else _Font = Me.Font
+                If Me.Font.Bold Then MonospaceFont = New Font(FontFamily.GenericMonospace, Me.Font.Size) : _Font = MonospaceFont Else _Font = Me.Font
 
                 ' Measures the text wrapped to the parent's width less margin and padding. The
                 ' font size is rounded up by its fraction, so 8.25 measures as 8.5 and 9 stays 9,
                 ' giving some slack. Bold text is measured in the generic monospace family at the
                 ' same size.
-                Me.Size = _Graphics.MeasureString(Me.Text, New Font(_Font.FontFamily, _Font.Size + CSng(_Font.Size - Math.Floor(_Font.Size)), _Font.Unit), Me.Parent.DisplayRectangle.Width - Me.Margin.Horizontal - Me.Padding.Horizontal).ToSize
+                Using MeasureFont As New Font(_Font.FontFamily, _Font.Size + CSng(_Font.Size - Math.Floor(_Font.Size)), _Font.Unit)
+                    Me.Size = _Graphics.MeasureString(Me.Text, MeasureFont, Me.Parent.DisplayRectangle.Width - Me.Margin.Horizontal - Me.Padding.Horizontal).ToSize
+                End Using
 
                 ' Empty text measures zero high, so the height falls back to the default.
                 If Me.Height = 0 Then Me.Height = DefaultSize.Height Else Me.Height += Me.Margin.Top + Me.Padding.Vertical
@@ -135,6 +142,8 @@ Public Class EnhancedRadioButton
                 Me.Width += (2 * Me.Margin.Horizontal) + Me.Padding.Horizontal
             Catch ex As Exception
 
+            Finally
+                If MonospaceFont IsNot Nothing Then _Font = Me.Font : MonospaceFont.Dispose()
             End Try
         End If
     End Sub
@@ -183,6 +192,7 @@ Public Class EnhancedRadioButton
         If Me.DynamicHelp And Me.DynamicHelpLock Then
             ' A new help form is built on every call, placed from this control's top-left corner
             ' in screen coordinates.
+            If _DynamicHelpForm IsNot Nothing Then _DynamicHelpForm.Dispose()
             _DynamicHelpForm = New DynamicHelpForm(_Parameter, Me.DynamicHelpFormPosition, Me.Parent.PointToScreen(New Point(Me.Left, Me.Top)), Me.DisplayRectangle, Me.TopLevelControl)
 
             With _DynamicHelpForm
