@@ -789,7 +789,11 @@ Public Class EnhancedTextBox : Inherits TextBox
         ShowDynamicHelpForm()
     End Sub
     Private Sub On_MouseWheel(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseWheel
-        If Developer AndAlso TypeOf Parent Is Panel Then DirectCast(Parent, Panel).AutoScrollPosition.Offset(0, e.Delta * 10)
+        If Developer AndAlso TypeOf Parent Is Panel Then
+            With DirectCast(Parent, Panel)
+                .AutoScrollPosition = New Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta * 10)
+            End With
+        End If
     End Sub
     ''' <summary>
     ''' This relays a ParaCheck event from the one-field dialog to this control's own listeners,
@@ -984,7 +988,9 @@ Public Class EnhancedTextBox : Inherits TextBox
     Public Sub ShowDynamicHelpForm()
         If DynamicHelp And DynamicHelpLock Then
             ' A new help form replaces the stored one on each call. Its position is taken from the
-            ' control's top-left corner in screen coordinates, so Parent must be set.
+            ' control's top-left corner in screen coordinates, so Parent must be set. The stored
+            ' form is released before it is replaced.
+            If _DynamicHelpForm IsNot Nothing Then _DynamicHelpForm.Dispose()
             _DynamicHelpForm = New DynamicHelpForm(_Parameter, DynamicHelpFormPosition, Parent.PointToScreen(New Point(Left, Top)), _
                                                    DisplayRectangle, TopLevelControl)
             With _DynamicHelpForm
