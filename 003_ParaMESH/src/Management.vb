@@ -69,7 +69,6 @@ Public Class Management
             If IsNothing(_Backup(I)) OrElse _Backup(I).Length = 0 Or _
                _Backup(I) = Value Then
                 _Backup.Remove(_Backup(I))
-                I -= 1
             End If
         Next
         'Replace previous BackupValue with the new BackupValue string.
@@ -123,9 +122,9 @@ Public Class Management
                         End If
                     End If
 
-                    'If the exponent in Value contains the value "0" after
-                    'the "E", remove the "0" since it's assumed.
-                    If Value.Contains("E") AndAlso Value.Substring(Value.IndexOf("E") + 1).Contains("0") Then
+                    'If the exponent in Value has a leading "0" after the sign
+                    'that follows the "E", remove the "0" since it's assumed.
+                    If Value.Contains("E") AndAlso Value.Substring(Value.IndexOf("E") + 2).StartsWith("0") Then
                         ' Only the first "0" after the E is removed, e.g. "1.5E-05" becomes
                         ' "1.5E-5".
                         Value = Value.Remove(Value.IndexOf("0", Value.IndexOf("E") + 1), 1)
@@ -141,14 +140,14 @@ Public Class Management
                             'are enough of them to remove.
                             If (Value.IndexOf("E") - Value.IndexOf(".") - 1) > (Value.Length - MaxLength) Then
                                 'If the first eliminated digit is > 4 (needs rounding up)
-                                'then insert the kept digits incremented by 1.
+                                'then round the mantissa up to the kept digits.
                                 If Convert.ToInt32(Value.Substring(Value.IndexOf("E") - (Value.Length - MaxLength), 1)) > 4 And _
                                    (Value.IndexOf("E") - Value.IndexOf(".") - 1) > 0 Then
-                                    ' The rounded digits are inserted ahead of the old ones. The
-                                    ' Remove below recomputes the excess from the new length, so
-                                    ' it strips exactly the old digits. At MaxLength 8,
-                                    ' "1.23456E-5" becomes "1.23523456E-5", then "1.235E-5".
-                                    Value = Value.Insert(Value.IndexOf(".") + 1, (Convert.ToInt32(Value.Substring(Value.IndexOf(".") + 1, Value.IndexOf("E") - Value.IndexOf(".") - 1 - (Value.Length - MaxLength))) + 1).ToString)
+                                    ' The mantissa is rounded to the kept digits. The Remove below
+                                    ' recomputes the excess from the new length, so it strips only
+                                    ' a digit added by a carry. At MaxLength 8, "1.23456E-5"
+                                    ' becomes "1.235E-5".
+                                    Value = Math.Round(Convert.ToDecimal(Value.Substring(0, Value.IndexOf("E"))), Value.IndexOf("E") - Value.IndexOf(".") - 1 - (Value.Length - MaxLength), MidpointRounding.AwayFromZero).ToString("F" & (Value.IndexOf("E") - Value.IndexOf(".") - 1 - (Value.Length - MaxLength)).ToString) & Value.Substring(Value.IndexOf("E"))
                                 End If
                                 'Trim off the digits before the exponent (least significant first).
                                 Value = Value.Remove(Value.IndexOf("E") - (Value.Length - MaxLength), Value.Length - MaxLength)
@@ -178,7 +177,7 @@ Public Class Management
                                 ' "1.235E+8".
                                 _Format = _Format.PadRight(MaxLength - (Value.IndexOf(".") - 1) \ 10 - _FormatKey - 2, Convert.ToChar("#"))
                                 _Format &= "E+"
-                                _Format = _Format.PadRight(MaxLength, Convert.ToChar("0"))
+                                _Format = _Format.PadRight(MaxLength - _FormatKey + 1, Convert.ToChar("0"))
                             End If
                             'Rewrite the Value in the new Format.
                             Value = Convert.ToDouble(Value).ToString(_Format)
@@ -189,7 +188,7 @@ Public Class Management
             Case Is = Definitions.VariableType.TypeInteger
                 If IsNumeric(Value) Then
                     ' Integer text is rewritten as plain digits, e.g. "+007" becomes "7".
-                    Value = Convert.ToInt32(Value).ToString("D")
+                    Value = Convert.ToInt32(Convert.ToDouble(Value)).ToString("D")
                 End If
 
         End Select
@@ -298,7 +297,7 @@ Public Class Management
         ElseIf VariableType <> Definitions.VariableType.TypeString AndAlso Not IsNumeric(Value) Then
             'Enforce a number if the variable is not of type string.
             _Verify.ErrorMessage &= "is not a number.  Check that the value is a valid number."
-        ElseIf VariableType = Definitions.VariableType.TypeInteger AndAlso Value.Contains(".") AndAlso Convert.ToInt32(Value.Substring(Value.IndexOf(".") + 1)) <> 0 Then
+        ElseIf VariableType = Definitions.VariableType.TypeInteger AndAlso Value.Contains(".") AndAlso Convert.ToDouble(Value) <> Math.Truncate(Convert.ToDouble(Value)) Then
             'Enforce a whole number if the VariableType is an integer.
             _Verify.ErrorMessage &= "must be a whole number."
             ' A fraction of only zeros, as in "4.00", counts as whole. Math.Round on Decimal
@@ -311,7 +310,7 @@ Public Class Management
                 ' Only the first and last Range items are used, as inclusive bounds: "1:10" admits
                 ' 1 through 10.
                 Case Is = Definitions.RangeType.Continuous
-                    If VariableType <> Definitions.VariableType.TypeString AndAlso Convert.ToDouble(Value) < Convert.ToDouble(_Range(0)) Or Convert.ToDouble(Value) > Convert.ToDouble(_Range(_Range.Count - 1)) Then
+                    If VariableType <> Definitions.VariableType.TypeString AndAlso (Convert.ToDouble(Value) < Convert.ToDouble(_Range(0)) OrElse Convert.ToDouble(Value) > Convert.ToDouble(_Range(_Range.Count - 1))) Then
                         ' Equal bounds such as "5:5" demand that exact value.
                         If _Range(0) = _Range(_Range.Count - 1) Then
                             'A specific value is required for this variable.
