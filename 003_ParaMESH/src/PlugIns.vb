@@ -190,6 +190,7 @@ Public Class PlugIns
       End Function
 
       Public Shared Function [IsRunModel](ByVal FullPath As String) As Boolean
+        _FunctionReturn = Nothing
         Invoke(PlugIns.Calls.Optimize.CallType.IsRunModel, FullPath, _FunctionReturn)
         ' True only when the plug-in loaded and its property returned a Boolean True; Nothing or a
         ' value of any other type gives False.
