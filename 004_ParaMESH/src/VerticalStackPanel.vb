@@ -17,6 +17,13 @@ Public Class VerticalStackPanel
     Private _OrderedList As New System.Collections.Generic.List(Of Integer)
 #End Region
 #Region "Defaults"
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso _Graphics IsNot Nothing Then
+            _Graphics.Dispose()
+            _Graphics = Nothing
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
     Protected Overrides ReadOnly Property DefaultMargin() As System.Windows.Forms.Padding
         Get
             Return New Windows.Forms.Padding(5)
@@ -118,12 +125,12 @@ Public Class VerticalStackPanel
                         Else
                             _MarginTop = .Margin.Bottom
                         End If
-                        If .Bottom > _HolderTop Then _HolderTop = .Bottom
                         If .Anchor.ToString.Contains("Top") And .Anchor.ToString.Contains("Bottom") Then
                             ' Stretches down to the bottom stack. For example, a top of 100, a
                             ' bottom stack at 400 and a gap of 5 give a height of 295.
                             .Size = New System.Drawing.Size(.Width, _HolderBottom - _MarginTop - .Top)
                         End If
+                        If .Bottom > _HolderTop Then _HolderTop = .Bottom
                         If .Anchor.ToString.Contains("Left") And .Anchor.ToString.Contains("Right") Then
                             .Width = Me.DisplayRectangle.Width - .Margin.Horizontal
                         End If
