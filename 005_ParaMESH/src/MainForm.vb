@@ -3,6 +3,8 @@ Imports Marvel
 Public Class MainForm
 
 #Region "Initialize"
+    Private HasCode As Boolean
+
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -16,6 +18,7 @@ Public Class MainForm
         Me.New()
 
         MarginedLabel3.Text = "Code: " & Code
+        HasCode = True
     End Sub
 #End Region
 
@@ -23,7 +26,7 @@ Public Class MainForm
     Private Sub MainForm_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Startup ends with Start false, so this form closes. The app exits only if no other form,
         ' such as the form-based view, is still open.
-        If Not Definition.Store.Start Then
+        If Not Definition.Store.Start AndAlso Not HasCode Then
             Me.Close()
             If Application.OpenForms.Count = 0 Then
                 Application.Exit()
