@@ -244,7 +244,7 @@ Partial Public Class FieldTextBox
             BackColor = SystemColors.Control
 
             ' Change Font to Bold
-            Me.Font = New Font(Me.Font, FontStyle.Bold)
+            SetFontStyle(FontStyle.Bold)
         End If
 
     End Sub
@@ -285,7 +285,7 @@ Partial Public Class FieldTextBox
                 ForeColor = SystemColors.InfoText
 
                 ' Change Font to Bold
-                Me.Font = New Font(Me.Font, FontStyle.Bold)
+                SetFontStyle(FontStyle.Bold)
 
             Case FieldTextBox.DefinitionType.Field
                 BackColor = SystemColors.Window
@@ -294,8 +294,20 @@ Partial Public Class FieldTextBox
 
         If Definition <> FieldTextBox.DefinitionType.DefinedField Then
             ' Change Font to Plain
-            Me.Font = New Font(Me.Font, FontStyle.Regular)
+            SetFontStyle(FontStyle.Regular)
         End If
+
+    End Sub
+
+    Private _OwnedFont As Font
+
+    Private Sub SetFontStyle(ByVal style As FontStyle)
+
+        If Me.Font.Style = style Then Return
+        Dim previous As Font = _OwnedFont
+        _OwnedFont = New Font(Me.Font, style)
+        Me.Font = _OwnedFont
+        If Not IsNothing(previous) Then previous.Dispose()
 
     End Sub
 
