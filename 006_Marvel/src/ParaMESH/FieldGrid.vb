@@ -19,7 +19,7 @@ Public Class FieldGrid
     ''' <summary>
     ''' Box where the mouse went down. Nothing means no selection drag is in progress.
     ''' </summary>
-    Private _Origin As New FieldTextBox
+    Private _Origin As FieldTextBox = Nothing
     Private _Selection As New List(Of FieldTextBox)
     Private _Text As String = ""
     Private _TextBox As New FieldTextBox
