@@ -34,6 +34,7 @@ Public Class FieldMenu
                 _Environment.FileList(.FileID).FieldList(.ID) = New EnhancedTextBox(.FileID, .Column, .Line, Definitions.FieldType.Variable, .Value.Length, .ParameterID, .Value)
                 Dialog = New ParameterOneForm(_Environment.FileList(.FileID).FieldList(.ID))
                 Dialog.ShowDialog()
+                Dialog.Dispose()
                 .Definition = FieldTextBox.DefinitionType.DefinedField
                 .HideMenu()
                 ' StaticValue must be saved before Value is replaced, because Remove Field
