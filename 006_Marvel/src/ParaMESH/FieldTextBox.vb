@@ -204,13 +204,13 @@ Public Class FieldTextBox
             Select Case CType(Definition, DefinitionType)
                Case DefinitionType.DefinedField
                   With .DefinedFieldMenu
-                     .Reset(CType(Me, EnhancedTextBox), _Environment)
+                     .Reset(Me, _Environment)
                      If Not .Visible Then .Show()
                      .BringToFront()
                   End With
                Case DefinitionType.Field
                   With .FieldMenu
-                     .Reset(CType(Me, EnhancedTextBox), _Environment)
+                     .Reset(Me, _Environment)
                      If Not .Visible Then .Show()
                      .BringToFront()
                   End With
