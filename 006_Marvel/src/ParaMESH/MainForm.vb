@@ -58,7 +58,7 @@ Public Class MainForm
                     With InputFile
                         Do While .Peek() > -1
 
-                            _Character = Chr(.Read)
+                            _Character = ChrW(.Read)
 
                             ' Input is read one character at a time, so the CR+LF entry never
                             ' matches; CR and LF each match on their own. A line is emitted only
@@ -121,7 +121,7 @@ Public Class MainForm
             IO.XML.File.Write(FileDefinition.Source, FileDefinition)
         Next
 
-        IO.XML.Environment.Write(_Environment.Source, _Environment)
+        If _Environment.DisplayName.Length > 0 Then IO.XML.Environment.Write(_Environment.Source, _Environment)
         Instructions.Close()
 
     End Sub
@@ -130,8 +130,13 @@ Public Class MainForm
         If Calls.YesNo("NL-03", False) Then
             ' Confirming this discards all current file definitions.
             _Environment = New Definitions.Environment
+            _Environment.ID = Date.Now.ToString.Replace("/", ".").Replace(" ", ".").Replace(":", ".")
             Operations.WorkingDirectory.Change()
-            Operations.WorkingDirectory.GetFileList()
+            TabControl1.TabPages.Clear()
+            For Each NewFile As String In Operations.WorkingDirectory.GetFileList()
+                _Environment.FileList(NewFile) = New Definitions.File(NewFile, _Environment.ID & "_" & NewFile & ".xml")
+            Next
+            LoadFileTab()
         End If
     End Sub
 
