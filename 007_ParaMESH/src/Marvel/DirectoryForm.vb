@@ -38,7 +38,7 @@ Public Class DirectoryForm
     End Sub
 
     Private Sub Button1_Click() Handles Button1.Click
-        Call Me.Ext_BrowseDirectory.ShowDialog()
+        If Me.Ext_BrowseDirectory.ShowDialog() <> DialogResult.OK Then Exit Sub
         With Me.EnhancedComboBox1
             .Text = Me.Ext_BrowseDirectory.SelectedPath
             Call .Focus()
