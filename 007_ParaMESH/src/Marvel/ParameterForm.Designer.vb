@@ -301,7 +301,7 @@ Partial Class ParameterForm
         Me.EnhancedTextBox9.Name = "EnhancedTextBox9"
         Me.EnhancedTextBox9.Size = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox9.TabIndex = 3
-        Me.EnhancedTextBox9.VariableType = Marvel.Enum.Type.Integer
+        Me.EnhancedTextBox9.VariableType = Marvel.Enum.Type.String
         '
         'TableLayoutPanel2
         '
