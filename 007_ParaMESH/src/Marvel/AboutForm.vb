@@ -2,10 +2,12 @@ Namespace Marvel
 Public Class AboutForm
 
     Private Sub AboutForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Only user closes are cancelled, so the form is kept for reuse; application exit still
-        ' closes it.
-        If (e.CloseReason = CloseReason.UserClosing) Then
+        ' A user close of a modeless form is cancelled and the form hidden, so it is kept for reuse.
+        ' Shown as a dialog (Show.About) it closes, as Mono does not end a dialog hidden here;
+        ' application exit still closes it.
+        If (e.CloseReason = CloseReason.UserClosing) AndAlso Not Me.Modal Then
             e.Cancel = True
+            Me.Hide()
         End If
     End Sub
 
