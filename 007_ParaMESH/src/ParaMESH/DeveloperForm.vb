@@ -57,13 +57,17 @@ Public Class DeveloperForm
             Dim _FieldList As SortedDictionary(Of String, EnhancedTextBox) = Store.EnvironmentList(Store.Environment).FileList(e.Argument.ToString).FieldList
             For Each Item As String In _FieldList.Keys
                 If TypeOf _FieldList(Item) Is EnhancedTextBox AndAlso _FieldList(Item).Developer Then
-                    _FieldList(Item).PerformLayout()
-                    _Panel.Controls.Add(_FieldList(Item))
+                    Me.Invoke(New Action(Of Control)(AddressOf AddToPanel), _FieldList(Item))
                 End If
             Next
             _FieldList = Nothing
         End If
 
+    End Sub
+
+    Private Sub AddToPanel(ByVal Item As Control)
+        Item.PerformLayout()
+        _Panel.Controls.Add(Item)
     End Sub
 
     Private Sub Ext_RunMESH_Click(ByVal sender As Object, ByVal e As System.EventArgs)
