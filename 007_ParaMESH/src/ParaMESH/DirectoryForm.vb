@@ -30,7 +30,7 @@ Public Class DirectoryForm
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Ext_BrowseDirectory.ShowDialog()
+        If Me.Ext_BrowseDirectory.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         With Me.EnhancedComboBox1
             .Value = Me.Ext_BrowseDirectory.SelectedPath
             .Focus()
