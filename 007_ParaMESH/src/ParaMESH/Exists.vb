@@ -48,6 +48,10 @@ Namespace ParaMESH
                             End If
                         End If
 
+                        If Not .EnvironmentList.ContainsKey(.Environment) Then
+                            Return False
+                        End If
+
                         Return IO.File.Exists(.WorkingDirectory & "\" & .EnvironmentList(.Environment).Executable)
                     End With
                 End Function
