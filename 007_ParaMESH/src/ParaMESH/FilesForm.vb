@@ -76,7 +76,7 @@ Public Class FilesForm
 
                 If i > _Files.Count - 1 Then Exit For
 
-                If ExistingFiles.Contains(_Files(i)) Then
+                If ExistingFiles.Contains(Path.GetFileName(_Files(i))) Then
 
                     _Files.RemoveAt(i)
 
