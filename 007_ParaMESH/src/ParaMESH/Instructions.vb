@@ -520,12 +520,12 @@ Public Class Instructions
                             IO.XML.File.Read(Field)
                         ElseIf Extension = ".TXT" Then
                             ' Each converted text file causes three writes: the file's XML beside
-                            ' its source, the environment at its Source path, and the
+                            ' its source, the environment's XML beside its source, and the
                             ' configuration. With several text files, the environment and
                             ' configuration are rewritten once per file.
                             IO.ASCII.Read("FILE", Field.Source, Environment, Field)
                             IO.XML.File.Write(System.IO.Path.ChangeExtension(Field.Source, ".xml"), Field)
-                            IO.XML.Environment.Write(Environment.Source, Environment)
+                            IO.XML.Environment.Write(System.IO.Path.ChangeExtension(Environment.Source, ".xml"), Environment)
                             IO.XML.Setting.Write(ConfigFile)
                         End If
                     Next
@@ -584,11 +584,12 @@ Public Class Instructions
                 With Wait
                     .Show()
                     Try
-                        With New System.Diagnostics.Process
+                        Using Proc As New System.Diagnostics.Process
+                        With Proc
                             With .StartInfo
                                 .FileName = Definitions.Store.EnvironmentList(Definitions.Store.Environment).Executable
                                 .WindowStyle = ProcessWindowStyle.Maximized
-                                .WorkingDirectory = System.IO.Path.GetDirectoryName(Definitions.Store.WorkingDirectory)
+                                .WorkingDirectory = Definitions.Store.WorkingDirectory
                             End With
                             .Start()
                             ' RunModel does not return until the model exits. DoEvents keeps the
@@ -599,6 +600,7 @@ Public Class Instructions
                                 Application.DoEvents()
                             Loop
                         End With
+                        End Using
                     Catch ex As Exception
                         ' Any failure while starting or waiting on the process is reported as
                         ' 00A34 with the exception text. The wait form is then closed as usual.
@@ -828,7 +830,7 @@ Public Class Instructions
                     For Each FileParameter As Definitions.File In .EnvironmentList(.Environment).FileList.Values
                         Select Case FileParameter.Format.ToUpper
                             Case "ASCII"
-                                ReadError.AppendCode("00A62", "File: " & FileParameter.FileName)
+                                Calls.Warning("00A62", "File: " & FileParameter.FileName)
                             Case "DLL"
                                 ' As in Read, the plug-in is called once per DLL-format file.
                                 PlugIns.Calls.Environment.Write(.EnvironmentList(.Environment))
