@@ -14,7 +14,9 @@ Namespace ParaMESH
                         If IO.Directory.Exists(.SelectedPath) Then
                             ' RestoreFile is joined to the folder as given, so it must be a bare
                             ' file name resolved against the current directory.
-                            IO.File.Move(RestoreFile, .SelectedPath & "\" & RestoreFile)
+                            Dim Target As String = .SelectedPath & "\" & RestoreFile
+                            If IO.File.Exists(Target) AndAlso Not String.Equals(IO.Path.GetFullPath(Target), IO.Path.GetFullPath(RestoreFile), StringComparison.OrdinalIgnoreCase) Then IO.File.Delete(Target)
+                            IO.File.Move(RestoreFile, Target)
                         End If
                     End With
                 End Using
