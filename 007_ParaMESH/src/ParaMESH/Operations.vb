@@ -50,9 +50,9 @@ Namespace ParaMESH
                 With Application.OpenForms
                     ' Closing a form removes it from OpenForms, so Count shrinks during the loop;
                     ' the guard re-reads it on every pass.
-                    For i = 0 To .Count
+                    For i = .Count - 1 To 0 Step -1
                         If i >= .Count Then
-                            Exit For
+                            Continue For
                         End If
 
                         .Item(i).Close()
