@@ -20,7 +20,7 @@ Public Class PreferenceForm
     Private Sub EnhancedCheckbox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnhancedCheckbox2.CheckedChanged
         With EnhancedCheckbox2
             Store.Optimize = .Checked
-            TableLayoutPanel1.Enabled = .Checked
+            TableLayoutPanel1.Enabled = .Checked AndAlso .Enabled
         End With
     End Sub
 
