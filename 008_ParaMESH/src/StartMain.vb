@@ -14,6 +14,9 @@ Module StartMain
         _Wait As WaitForm = New WaitForm()
     Public _
         _Site As WebClient = New WebClient()
+    Private _
+        _Finished As Boolean = False,
+        _Downloaded As Boolean = False
 
     Public Sub Main()
         _
@@ -58,6 +61,11 @@ Module StartMain
             _Wait.Bar_Status.Value = e.ProgressPercentage
     End Sub
 
+    Private Sub On_Complete(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        _Downloaded = e.Error Is Nothing AndAlso Not e.Cancelled
+        _Finished = True
+    End Sub
+
     Public Function Acquire() As Boolean
         _
             _
@@ -74,7 +82,7 @@ Module StartMain
                     .DownloadFileAsync(
                         New Uri(_Address & "/ParaMESH_Update." & _Server.ToString() & ".exe"), _Store)
                     While _
-                        (.IsBusy)
+                        (.IsBusy OrElse Not _Finished)
                         _
                             _
                             Application.DoEvents()
@@ -83,7 +91,7 @@ Module StartMain
             Catch e As Exception
                 Return False
             End Try
-            If (File.Exists(_Store) AndAlso New FileInfo(_Store).Length > 0) Then
+            If (_Downloaded AndAlso File.Exists(_Store) AndAlso New FileInfo(_Store).Length > 0) Then
                 With _
                     _Wait
                     .Box_Message.Text = "Please wait while ParaMESH installs the update..."
@@ -117,6 +125,7 @@ Module StartMain
 
     Public Sub Update()
         AddHandler _Site.DownloadProgressChanged, AddressOf On_Update
+        AddHandler _Site.DownloadFileCompleted, AddressOf On_Complete
         Try
             Using _
                 Value As StreamReader = New StreamReader(_Site.OpenRead(_Address & "/" & _Start))
@@ -142,7 +151,7 @@ Module StartMain
             Exit Sub
         End Try
         _
-            If (_Server.Length > 0 AndAlso IsNumeric(_Server) And _Client.Length > 0 AndAlso IsNumeric(_Client) AndAlso Convert.ToDouble(_Server) > Convert.ToDouble(_Client)) Then _
+            If (Len(_Server) > 0 AndAlso IsNumeric(_Server) And Len(_Client) > 0 AndAlso IsNumeric(_Client) AndAlso Convert.ToDouble(_Server) > Convert.ToDouble(_Client)) Then _
             _Success = Acquire()
     End Sub
 
