@@ -265,7 +265,7 @@ Public Class EnhancedTextBox
   End Property
 
   <Category("Parameter"), _
-  DefaultValue(GetType([Enum].Type), "TypeString"), _
+  DefaultValue(GetType([Enum].Type), "String"), _
   RefreshProperties(RefreshProperties.All), _
   Description("The type of variable in this field.")> _
   Public Property VariableType() As [Enum].Type
@@ -290,6 +290,7 @@ Public Class EnhancedTextBox
   End Property
 
   Protected Overrides Sub InitLayout()
+    MyBase.InitLayout()
     ' Layout is applied once when the control is first placed in a container, and again on every
     ' Layout event.
     Me.On_Layout()
@@ -423,7 +424,11 @@ Public Class EnhancedTextBox
 
   Private Sub On_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
     If (_MyBase.Loading = True) Then
-      If (TypeOf Me.Parent Is Windows.Forms.Panel) Then CType(Me.Parent, Windows.Forms.Panel).AutoScrollPosition.Offset(0, e.Delta * 10)
+      If (TypeOf Me.Parent Is Windows.Forms.Panel) Then
+        With CType(Me.Parent, Windows.Forms.Panel)
+          .AutoScrollPosition = New Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta * 10)
+        End With
+      End If
     End If
   End Sub
 
