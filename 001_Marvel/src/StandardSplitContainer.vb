@@ -309,6 +309,7 @@ Public Class StandardSplitContainer
         End With
     End Sub
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         Me.FixedPanel = FixedPanel.Panel2
         Me.IsSplitterFixed = True
         Me.Orientation = Orientation.Horizontal

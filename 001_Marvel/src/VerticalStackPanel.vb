@@ -30,6 +30,7 @@ Public Class VerticalStackPanel
         If value AndAlso _Orphaned AndAlso Not IsNothing(Me.Parent) AndAlso Me.Parent.IsHandleCreated Then _Orphaned = False : Me.RecreateHandle()
     End Sub
     Protected Overrides Sub InitLayout()
+        MyBase.InitLayout()
         ' Nested stack panels get no margin or padding of their own.
         If TypeOf MyBase.Parent Is VerticalStackPanel Then
             MyBase.Margin = New Padding(0)

@@ -123,6 +123,8 @@ Partial Public Class FieldTextBox
     ''' </summary>
     Protected Overrides Sub InitLayout()
 
+        MyBase.InitLayout()
+
         ' Define events
         MyBase.OnLayout(Nothing)
 
