@@ -641,12 +641,12 @@ Public Class Enhanced
                             ' With nothing selected, the whole text is selected first before
                             ' it goes to the clipboard.
                             If .SelectedText = "" Then .SelectAll()
-                            Clipboard.SetText(.SelectedText) : .Text = ""
+                            Clipboard.SetText(.SelectedText) : .SelectedText = ""
                         End With
                     ElseIf TypeOf _Control Is EnhancedTextBox Then
                         With DirectCast(_Control, EnhancedTextBox)
                             If .SelectedText = "" Then .SelectAll()
-                            Clipboard.SetText(.SelectedText) : .Clear()
+                            Clipboard.SetText(.SelectedText) : .SelectedText = ""
                         End With
                     End If
                 End Sub
