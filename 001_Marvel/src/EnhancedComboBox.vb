@@ -8,6 +8,10 @@ Public Class EnhancedComboBox
     Inherits ComboBox
 
     Private _MyBase As New Enhanced.ComboBox(Me)
+    Public Sub New()
+        MyBase.AutoCompleteSource = _MyBase.AutoCompleteSource
+        MyBase.AutoCompleteMode = _MyBase.AutoCompleteMode
+    End Sub
 #Region "Event Component"
     ''' <summary>
     ''' The list is passed ByRef, so a handler may add to it or replace it and the caller of
@@ -42,6 +46,7 @@ Public Class EnhancedComboBox
     Overloads Property AutoCompleteMode() As AutoCompleteMode
         Set(ByVal value As AutoCompleteMode)
             _MyBase.AutoCompleteMode = value
+            MyBase.AutoCompleteMode = _MyBase.AutoCompleteMode
         End Set
         Get
             Return _MyBase.AutoCompleteMode
@@ -51,6 +56,7 @@ Public Class EnhancedComboBox
     Overloads Property AutoCompleteSource() As AutoCompleteSource
         Set(ByVal value As AutoCompleteSource)
             _MyBase.AutoCompleteSource = value
+            MyBase.AutoCompleteSource = _MyBase.AutoCompleteSource
         End Set
         Get
             Return _MyBase.AutoCompleteSource
