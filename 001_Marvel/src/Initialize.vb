@@ -213,11 +213,11 @@ increment:      If IsNumeric(_value) And _value.Length > maxlength Then
                             If roundup And roundto < _value.IndexOf("E") AndAlso IsNumeric(_value.Substring(0, roundto + 1)) AndAlso _value.Substring(0, roundto).Contains(".") Then
                                 Dim left As String = _value.Substring(0, roundto)
                                 With left
-                                    ' Adds one unit in the last kept decimal place. "1.2345" has
-                                    ' four decimals, so 1.2345 * 10^4 + 1 = 12346, and dividing by
-                                    ' 10^4 gives "1.2346". The untouched tail "68E4" is then
-                                    ' appended.
-                                    _value = (((Convert.ToDouble(left) * (10 ^ (.Length - .IndexOf(".") - 1))) + 1) / (10 ^ (.Length - .IndexOf(".") - 1))).ToString.PadRight(roundto, Convert.ToChar("0")) & _value.Substring(roundto)
+                                    ' Adds one unit, away from zero, in the last kept decimal place.
+                                    ' "1.2345" has four decimals, so 1.2345 * 10^4 + 1 = 12346, and
+                                    ' dividing by 10^4 gives "1.2346". The untouched tail "68E4" is
+                                    ' then appended.
+                                    _value = (((Convert.ToDouble(left) * (10 ^ (.Length - .IndexOf(".") - 1))) + Math.Sign(Convert.ToDouble(left))) / (10 ^ (.Length - .IndexOf(".") - 1))).ToString("F" & (.Length - .IndexOf(".") - 1).ToString) & _value.Substring(roundto)
                                 End With
                             End If
                             ' Cuts Length - MaxLength characters at roundto. "1.234668E4" loses
