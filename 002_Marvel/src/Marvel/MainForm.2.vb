@@ -53,7 +53,7 @@ Partial Public Class MainForm
             ' start the MODEL/OSTRICH process
             System.IO.File.Copy(OSTRICH.OstrichPath, System.IO.Path.Combine(Definition.Store.Directory, "Ostrich.exe"), True)
 
-            Dim p As New Process
+            Using p As New Process
             With p.StartInfo
                 .FileName = OSTRICH.VisualOstrichPath
                 .WorkingDirectory = Definition.Store.Directory
@@ -74,6 +74,7 @@ Partial Public Class MainForm
             While Not p.HasExited
                 Application.DoEvents()
             End While
+            End Using
 
         Catch ex As Exception
             ' Reports failures of the copy or the launch under code 00A34, with the exception text
@@ -216,7 +217,7 @@ Partial Public Class MainForm
 
     Private Sub CustomDataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles CustomDataGridView2.CellDoubleClick
         With CustomDataGridView2
-            If Not IsNothing(.Item("Column7", e.RowIndex).Value) Then
+            If e.RowIndex >= 0 AndAlso Not IsNothing(.Item("Column7", e.RowIndex).Value) Then
             End If
 
         End With

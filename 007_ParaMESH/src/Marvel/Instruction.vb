@@ -215,7 +215,8 @@ Namespace Marvel
                 Using WaitData As New WaitForm("00C12")
                     WaitData.Show()
                     Try
-                        With New Process
+                        Using Model As New Process
+                        With Model
                             With .StartInfo
                                 .FileName = Executable
                                 .WindowStyle = ProcessWindowStyle.Maximized
@@ -229,6 +230,7 @@ Namespace Marvel
                                 Application.DoEvents()
                             End While
                         End With
+                        End Using
                     Catch ex As Exception
                         ' Any failure to start is reported as 00A34, with the executable name and
                         ' the exception text.
@@ -313,7 +315,7 @@ Namespace Marvel
                                     ' times.
                                     IO.ASCII.Read("FILE", ReadFile.SourceFile, ReadEnvironment, ReadFile)
                                     IO.XML.File.Write(ReadEnvironment, ReadFile, System.IO.Path.ChangeExtension(ReadFile.SourceFile, ".xml"))
-                                    IO.XML.Environment.Write(ReadEnvironment, ReadEnvironment.SourceFile)
+                                    IO.XML.Environment.Write(ReadEnvironment, System.IO.Path.ChangeExtension(ReadEnvironment.SourceFile, ".xml"))
                                     IO.XML.Setting.Write(Instruction.ConfigFile) ''not the best way to manage, it is save 3 times
                             End Select
                         Next
