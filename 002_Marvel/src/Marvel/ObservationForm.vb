@@ -56,7 +56,7 @@ Public Class ObservationForm
             Dim Line As String = ""
             With SR
                 While .Peek() > -1
-                    Dim Str As Char = Chr(.Read)
+                    Dim Str As Char = ChrW(.Read)
                     ' Blank lines are never added, so row numbers count only non-empty lines.
                     If Line.Length > 0 AndAlso (Str = ControlChars.Cr Or Str = ControlChars.CrLf Or Str = ControlChars.Lf) Then
                         FileArray.Add(Line)

@@ -289,7 +289,7 @@ Public Class MainForm
                     Dim Line As String = ""
                     With Stream
                         While .Peek > -1
-                            Dim Ch As Char = Chr(.Read)
+                            Dim Ch As Char = ChrW(.Read)
                             ' Every line end emits a line, blank ones too, so the grid's line
                             ' numbers match the file's; a CR LF pair ends one line.
                             If Ch = ControlChars.Cr AndAlso .Peek = AscW(ControlChars.Lf) Then .Read()
