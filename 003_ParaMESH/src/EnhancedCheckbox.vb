@@ -245,6 +245,10 @@ Public Class EnhancedCheckbox
         End With
     End Sub
 
+    Private Sub EnhancedCheckbox_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ParentChanged
+        If TypeOf Me.Parent Is VerticalStackPanel Then Me.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+    End Sub
+
     Private Sub EnhancedCheckbox_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         _Graphics.Dispose()
         If _MonospaceFont IsNot Nothing Then _MonospaceFont.Dispose()

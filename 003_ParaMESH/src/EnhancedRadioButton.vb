@@ -117,6 +117,10 @@ Public Class EnhancedRadioButton
         End Set
     End Property
 
+    Private Sub EnhancedRadioButton_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        _Graphics.Dispose()
+    End Sub
+
     Private Sub EnhancedRadioButton_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ParentChanged
         If TypeOf Me.Parent Is VerticalStackPanel Then Me.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
     End Sub

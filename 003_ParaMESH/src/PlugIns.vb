@@ -202,6 +202,7 @@ Public Class PlugIns
       End Sub
 
       Public Shared Function OnlyNumeric(ByVal FullPath As String) As Boolean
+        _FunctionReturn = Nothing
         Invoke(PlugIns.Calls.Optimize.CallType.OnlyNumeric, FullPath, _FunctionReturn)
         Return Not IsNothing(_FunctionReturn) AndAlso TypeOf (_FunctionReturn) Is Boolean AndAlso Convert.ToBoolean(_FunctionReturn)
       End Function
@@ -227,11 +228,13 @@ Public Class PlugIns
       End Sub
 
       Public Shared Function SupportsMany(ByVal FullPath As String) As Boolean
+        _FunctionReturn = Nothing
         Invoke(PlugIns.Calls.Optimize.CallType.SupportsMany, FullPath, _FunctionReturn)
         Return Not IsNothing(_FunctionReturn) AndAlso TypeOf (_FunctionReturn) Is Boolean AndAlso Convert.ToBoolean(_FunctionReturn)
       End Function
 
       Public Shared Function SupportsOne(ByVal FullPath As String) As Boolean
+        _FunctionReturn = Nothing
         Invoke(PlugIns.Calls.Optimize.CallType.SupportsOne, FullPath, _FunctionReturn)
         Return Not IsNothing(_FunctionReturn) AndAlso TypeOf (_FunctionReturn) Is Boolean AndAlso Convert.ToBoolean(_FunctionReturn)
       End Function

@@ -35,6 +35,7 @@ Public Class DefinedFieldMenu
                 If _Environment.FileList(.FileID).FieldList.ContainsKey(.ID) Then
                     Dialog = New ParameterOneForm(_Environment.FileList(.FileID).FieldList(.ID))
                     Dialog.ShowDialog()
+                    Dialog.Dispose()
                     .HideMenu()
                 End If
             End With
