@@ -46,6 +46,14 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyStartFileStartsTheProgramWithoutAsking()
+        File.WriteAllText(Path.Combine(Install, "ParaMESH_Start.txt"), "")
+        Serve(Path.Combine(Repo, "stubs", "update"))
+        Start()
+        Assert.True(Written(Path.Combine(Install, "core", "ParaMESH_Start.txt")))
+    End Sub
+
+    <Fact>
     Public Sub FailedDownloadShowsItsMessageAndStartsNothing()
         File.WriteAllText(Path.Combine(Install, "ParaMESH_Start.txt"), "1.3")
         Directory.CreateDirectory(Path.Combine(Install, "site"))

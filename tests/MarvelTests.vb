@@ -52,6 +52,12 @@ Public Class MarvelTests
         Assert.EndsWith("does not exist.", Empty(ID).ErrorList(0).Message)
         Dim Outside As Definition.Verify.List = Management.Value.Verify(ID, "12")
         Assert.Contains("less than or equal to {10}", Outside(ID).ErrorList(0).Message)
+
+        Definition.Store.Environment.DeveloperList(ID).Format = ""
+        Management.Value.Save(ID, "199996.51")
+        Assert.Equal("2.0000E5", Definition.Store.Environment.DeveloperList(ID).Value)
+        Management.Value.Save(ID, "-123456789")
+        Assert.Equal("-1.235E8", Definition.Store.Environment.DeveloperList(ID).Value)
     End Sub
 
 End Class

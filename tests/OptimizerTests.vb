@@ -139,6 +139,7 @@ Public Class OptimizerTests
                 Grid(2, 0).Value = "1"
                 Run(M, "CustomDataGridView1_CellEndEdit", New DataGridViewCellEventArgs(2, 0))
                 D.Fill = Sub(F) If F.GetType.Name = "ParameterForm" Then Validate(Find(F, "EnhancedTextBox2"), "3")
+                Run(M, "CustomDataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(0, -1))
                 Run(M, "CustomDataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(0, 0))
                 Assert.Equal({3.0, 1.0}, {Ostrich().ParamList("FA").InitVal.Value, Ostrich().ParamList("FA").LowBnd.Value})
                 Assert.Equal(3.0, CDbl(Grid(1, 0).Value))
@@ -155,6 +156,7 @@ Public Class OptimizerTests
     Public Sub ObservationsAreParsedFromAFileByKeywordAndTokenThenEditedAndRemoved()
         Using W As New Workspace, D As New Dialogs("Continue", "Yes")
             Start(W)
+            W.Write(Path.Combine("work", "model.out"), Measured.TrimEnd(vbLf))
             Using M As Form = Open(D)
                 Dim Rows As New List(Of String)
                 D.Fill = Sub(F)
@@ -162,11 +164,11 @@ Public Class OptimizerTests
                              Find(F, "EnhancedTextBox3").Text = "model.out" : Find(F, "EnhancedTextBox1").Text = "VALUE"
                              Run(F, "Button1_Click")
                              Dim Parsed As DataGridView = Find(F, "CustomDataGridView1")
-                             Rows.Add(Parsed(0, 1).Value & "|" & Parsed(1, 1).Value)
+                             Rows.Add(Parsed(0, 1).Value & "|" & Parsed(1, 1).Value & "|" & Parsed.RowCount)
                              Parsed(1, 2).Selected = True
                          End Sub
                 Run(M, "Button1_Click_1")
-                Assert.Equal({"1|3.0"}, Rows)
+                Assert.Equal({"1|3.0|5"}, Rows)
                 Dim O As Object = Ostrich().ObservationList("Obs1")
                 Assert.Equal({"model.out", "VALUE", "2", "2", "5", " "}, {O.File, O.Keyword, CStr(O.Line), CStr(O.Col), CStr(O.Observed), CStr(O.Tok)})
                 Dim Grid As DataGridView = Find(M, "CustomDataGridView3")

@@ -79,6 +79,7 @@ Public Class SessionTests
             Definition.Store.Directory = Start(W, "")
             Definition.Store.EnvironmentID = "E1"
             Rate.Value = "4.75"
+            Definition.Store.Start = False
             Raise("MyApplication_UnhandledException", New ApplicationServices.UnhandledExceptionEventArgs(True, New InvalidOperationException()))
             Operation.Unfreeze()
             Assert.True(D.Saw("00B17"))
