@@ -141,8 +141,9 @@ Public Class LevenbergMarquardtPanel
 
     ''' <summary>
     ''' Copies each field's environment entry back into the shared developer list by key. Unlike the
-    ''' constructor, this does not check ContainsKey, so every key here must already exist in
-    ''' OSTRICH.Store.DeveloperList. The keys must match the ones read in the constructor.
+    ''' constructor, this does not check ContainsKey: OSTRICH.Store.DeveloperList(Key) adds a missing
+    ''' key, so the first leave stores these fields for the session. The keys must match the ones read
+    ''' in the constructor.
     ''' </summary>
     Private Sub LevenbergMarquardtPanel_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Leave
         With Definition.Store.Environment
