@@ -233,14 +233,14 @@ Public Class MarginedLabel : Inherits Label
                 ' line, rounded up, then multiplied by the TextRenderer line height. Example: 44 /
                 ' 15 rounds up to 3 lines, and at 13 per line the height is 39.
                 Using TextGraphics As Graphics = MyClass.CreateGraphics(), NoWrapFormat As New StringFormat(StringFormatFlags.NoWrap)
-                Return New Size( _
-                ProposedSize.Width, _
-                Convert.ToInt32( _
-                Math.Ceiling( _
-                TextGraphics.MeasureString(MyClass.Text, MyClass.Font, ProposedSize.Width).Height _
-                / TextGraphics.MeasureString( _
-                MyClass.Text, MyClass.Font, 1, NoWrapFormat).Height)) _
-                * TextRenderer.MeasureText(MyClass.Text, MyClass.Font).Height)
+                    Return New Size( _
+                    ProposedSize.Width, _
+                    Convert.ToInt32( _
+                    Math.Ceiling( _
+                    TextGraphics.MeasureString(MyClass.Text, MyClass.Font, ProposedSize.Width).Height _
+                    / TextGraphics.MeasureString( _
+                    MyClass.Text, MyClass.Font, 1, NoWrapFormat).Height)) _
+                    * TextRenderer.MeasureText(MyClass.Text, MyClass.Font).Height)
                 End Using
             End If
         End If

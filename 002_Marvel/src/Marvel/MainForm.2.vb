@@ -54,26 +54,26 @@ Partial Public Class MainForm
             System.IO.File.Copy(OSTRICH.OstrichPath, System.IO.Path.Combine(Definition.Store.Directory, "Ostrich.exe"), True)
 
             Using p As New Process
-            With p.StartInfo
-                .FileName = OSTRICH.VisualOstrichPath
-                .WorkingDirectory = Definition.Store.Directory
-            End With
-            Dim response As MsgBoxResult = MsgBox("Do you want to review the OSTRICH configuration using VisualOstrich?" & vbNewLine & "(If you choose No, OSTRICH will be launched directly)", MsgBoxStyle.YesNo, "Review OSTRICH Configuration?")
+                With p.StartInfo
+                    .FileName = OSTRICH.VisualOstrichPath
+                    .WorkingDirectory = Definition.Store.Directory
+                End With
+                Dim response As MsgBoxResult = MsgBox("Do you want to review the OSTRICH configuration using VisualOstrich?" & vbNewLine & "(If you choose No, OSTRICH will be launched directly)", MsgBoxStyle.YesNo, "Review OSTRICH Configuration?")
 
-            ' Yes opens VisualOstrich with no arguments so the configuration can be reviewed. No
-            ' passes /RUN to launch OSTRICH directly.
-            If response = MsgBoxResult.Yes Then ' User chose Yes.
-                p.StartInfo.Arguments = ""
-            Else ' User chose No.
-                p.StartInfo.Arguments = "/RUN"
-            End If
-            p.Start()
+                ' Yes opens VisualOstrich with no arguments so the configuration can be reviewed. No
+                ' passes /RUN to launch OSTRICH directly.
+                If response = MsgBoxResult.Yes Then ' User chose Yes.
+                    p.StartInfo.Arguments = ""
+                Else ' User chose No.
+                    p.StartInfo.Arguments = "/RUN"
+                End If
+                p.Start()
 
-            ' DoWork does not return until the external program exits, so anything waiting on the
-            ' worker's completion runs only after that.
-            While Not p.HasExited
-                Application.DoEvents()
-            End While
+                ' DoWork does not return until the external program exits, so anything waiting on the
+                ' worker's completion runs only after that.
+                While Not p.HasExited
+                    Application.DoEvents()
+                End While
             End Using
 
         Catch ex As Exception

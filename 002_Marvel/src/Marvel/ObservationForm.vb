@@ -49,92 +49,92 @@ Public Class ObservationForm
         Call Freeze("Please wait while the file is parsed...")
         Try
 
-        FileArray = New List(Of String)
+            FileArray = New List(Of String)
 
-        'Read The File
-        Using SR = New System.IO.StreamReader(System.IO.Path.Combine(Definition.Store.Directory, EnhancedTextBox3.Text))
-            Dim Line As String = ""
-            With SR
-                While .Peek() > -1
-                    Dim Str As Char = ChrW(.Read)
-                    ' Blank lines are never added, so row numbers count only non-empty lines.
-                    If Line.Length > 0 AndAlso (Str = ControlChars.Cr Or Str = ControlChars.CrLf Or Str = ControlChars.Lf) Then
-                        FileArray.Add(Line)
-                        Line = ""
-                    ElseIf Str = ControlChars.Tab Then 'Tabs cause issues
-                        ' This space skips the separator collapsing below.
-                        Line &= " "
-                    Else
-                        ' The token must be non-empty because Text(0) is read for every character.
-                        ' A token is kept only after at least one character and when the previous
-                        ' character is not a token, so runs of separators collapse and leading
-                        ' separators are dropped.
-                        If Str = EnhancedTextBox2.Text(0) AndAlso Line.Length > 0 AndAlso Line(Line.Length - 1) <> EnhancedTextBox2.Text(0) Then
-                        ElseIf Not (Not (Str = EnhancedTextBox2.Text) And Not (Str = ControlChars.Cr Or Str = ControlChars.CrLf Or Str = ControlChars.Lf)) Then
-                            Continue While
+            'Read The File
+            Using SR = New System.IO.StreamReader(System.IO.Path.Combine(Definition.Store.Directory, EnhancedTextBox3.Text))
+                Dim Line As String = ""
+                With SR
+                    While .Peek() > -1
+                        Dim Str As Char = ChrW(.Read)
+                        ' Blank lines are never added, so row numbers count only non-empty lines.
+                        If Line.Length > 0 AndAlso (Str = ControlChars.Cr Or Str = ControlChars.CrLf Or Str = ControlChars.Lf) Then
+                            FileArray.Add(Line)
+                            Line = ""
+                        ElseIf Str = ControlChars.Tab Then 'Tabs cause issues
+                            ' This space skips the separator collapsing below.
+                            Line &= " "
+                        Else
+                            ' The token must be non-empty because Text(0) is read for every character.
+                            ' A token is kept only after at least one character and when the previous
+                            ' character is not a token, so runs of separators collapse and leading
+                            ' separators are dropped.
+                            If Str = EnhancedTextBox2.Text(0) AndAlso Line.Length > 0 AndAlso Line(Line.Length - 1) <> EnhancedTextBox2.Text(0) Then
+                            ElseIf Not (Not (Str = EnhancedTextBox2.Text) And Not (Str = ControlChars.Cr Or Str = ControlChars.CrLf Or Str = ControlChars.Lf)) Then
+                                Continue While
+                            End If
+                            Line &= Str
                         End If
-                        Line &= Str
-                    End If
-                End While
-                If Line.Length > 0 Then FileArray.Add(Line)
-                .Close()
-            End With
-        End Using
+                    End While
+                    If Line.Length > 0 Then FileArray.Add(Line)
+                    .Close()
+                End With
+            End Using
 
-        'Get Rid Of Stuff Before And With The Keyword
-        Dim c As Integer
+            'Get Rid Of Stuff Before And With The Keyword
+            Dim c As Integer
 
-        If EnhancedTextBox1.Text.Length > 0 Then
+            If EnhancedTextBox1.Text.Length > 0 Then
 
-            With FileArray
+                With FileArray
 
-                ' The upper bound is fixed when the loop starts. Decrementing c after each removal
-                ' keeps it at 0, so the loop ends only when the keyword is found or the list is
-                ' empty, which the Count check reports.
-                For c = 0 To (.Count - 1)
+                    ' The upper bound is fixed when the loop starts. Decrementing c after each removal
+                    ' keeps it at 0, so the loop ends only when the keyword is found or the list is
+                    ' empty, which the Count check reports.
+                    For c = 0 To (.Count - 1)
 
-                    'Keyword Not Found
-                    If c >= .Count Then
-                        Call Warning("OST08", "Keyword: " & EnhancedTextBox1.Text)
-                        Exit For
-                    End If
+                        'Keyword Not Found
+                        If c >= .Count Then
+                            Call Warning("OST08", "Keyword: " & EnhancedTextBox1.Text)
+                            Exit For
+                        End If
 
-                    If .Item(c).Contains(EnhancedTextBox1.Text) Then 'Cut After The Keyword
-                        ' Text before the keyword and every occurrence of the keyword are cut from
-                        ' this line, which stays as the first row. For example, "x KEY 1 2"
-                        ' becomes " 1 2", and with a space token the leading space gives an empty
-                        ' first column.
-                        .Item(c) = .Item(c).Substring(.Item(c).IndexOf(EnhancedTextBox1.Text)).Replace(EnhancedTextBox1.Text, "")
-                        Exit For
-                    Else 'Remove Any Header Values
-                        .Remove(.Item(c))
-                        c -= 1
-                    End If
+                        If .Item(c).Contains(EnhancedTextBox1.Text) Then 'Cut After The Keyword
+                            ' Text before the keyword and every occurrence of the keyword are cut from
+                            ' this line, which stays as the first row. For example, "x KEY 1 2"
+                            ' becomes " 1 2", and with a space token the leading space gives an empty
+                            ' first column.
+                            .Item(c) = .Item(c).Substring(.Item(c).IndexOf(EnhancedTextBox1.Text)).Replace(EnhancedTextBox1.Text, "")
+                            Exit For
+                        Else 'Remove Any Header Values
+                            .Remove(.Item(c))
+                            c -= 1
+                        End If
 
+                    Next
+
+                End With
+
+            End If
+
+            'Read CSV Columns
+            With CustomDataGridView1
+                .Rows.Clear()
+                Button4.Enabled = False
+                For Each row In FileArray
+                    ' Columns are only added, never removed, so the grid keeps the widest column count
+                    ' seen, across parses too.
+                    While row.Split(EnhancedTextBox2.Text.ToCharArray).Length > .ColumnCount
+                        .Columns.Add("Column" & (.ColumnCount + 1).ToString, "Column " & (.ColumnCount + 1).ToString)
+                    End While
+                    .Rows.Add(row.Split(EnhancedTextBox2.Text.ToCharArray()))
+                    If Button4.Enabled = False Then Button4.Enabled = True
                 Next
-
             End With
 
-        End If
-
-        'Read CSV Columns
-        With CustomDataGridView1
-            .Rows.Clear()
-            Button4.Enabled = False
-            For Each row In FileArray
-                ' Columns are only added, never removed, so the grid keeps the widest column count
-                ' seen, across parses too.
-                While row.Split(EnhancedTextBox2.Text.ToCharArray).Length > .ColumnCount
-                    .Columns.Add("Column" & (.ColumnCount + 1).ToString, "Column " & (.ColumnCount + 1).ToString)
-                End While
-                .Rows.Add(row.Split(EnhancedTextBox2.Text.ToCharArray()))
-                If Button4.Enabled = False Then Button4.Enabled = True
-            Next
-        End With
-
-        Call ResetSelection()
+            Call ResetSelection()
         Finally
-        Call Unfreeze()
+            Call Unfreeze()
         End Try
 
     End Sub

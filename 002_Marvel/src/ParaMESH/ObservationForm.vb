@@ -58,53 +58,53 @@ Public Class ObservationForm
         Freeze("Please wait while the file is parsed...")
         Try
 
-        _FileArray = New List(Of String)
+            _FileArray = New List(Of String)
 
-        Using sr As New StreamReader(Path.Combine(Definitions.Store.WorkingDirectory, EnhancedTextBox3.Value))
-            With sr
-                While .Peek() > -1
-                    _FileArray.Add(.ReadLine())
-                End While
-                .Close()
-            End With
-        End Using
+            Using sr As New StreamReader(Path.Combine(Definitions.Store.WorkingDirectory, EnhancedTextBox3.Value))
+                With sr
+                    While .Peek() > -1
+                        _FileArray.Add(.ReadLine())
+                    End While
+                    .Close()
+                End With
+            End Using
 
-        If EnhancedTextBox1.Value.Length > 0 Then
-            With _FileArray
-                For ind = 0 To .Count - 1
-                    If ind >= .Count Then
-                        Warning("OST08", "Keyword: " + EnhancedTextBox1.Value)
-                        Exit For
-                    ElseIf .Item(ind).Contains(EnhancedTextBox1.Value) Then
-                        Exit For
-                    Else
-                        ' The keyword line itself is kept, so it becomes grid row 0.
-                        .Remove(.Item(ind))
-                        ind -= 1
-                    End If
+            If EnhancedTextBox1.Value.Length > 0 Then
+                With _FileArray
+                    For ind = 0 To .Count - 1
+                        If ind >= .Count Then
+                            Warning("OST08", "Keyword: " + EnhancedTextBox1.Value)
+                            Exit For
+                        ElseIf .Item(ind).Contains(EnhancedTextBox1.Value) Then
+                            Exit For
+                        Else
+                            ' The keyword line itself is kept, so it becomes grid row 0.
+                            .Remove(.Item(ind))
+                            ind -= 1
+                        End If
+                    Next
+                End With
+            End If
+
+            With CustomDataGridView1
+                Dim line As String
+                .Rows.Clear()
+
+                Button4.Enabled = False
+                For Each line In _FileArray
+                    ' Every character of the token counts as a separator. Columns are never removed,
+                    ' so the grid keeps the widest line seen by any earlier parse.
+                    While Not line.Split(EnhancedTextBox2.Value.ToCharArray()).Length <= .ColumnCount
+                        .Columns.Add("Column" + CStr(.ColumnCount + 1), "Column " + CStr(.ColumnCount + 1))
+                    End While
+                    .Rows.Add(line.Split(EnhancedTextBox2.Value.ToCharArray()))
+                    If Not Button4.Enabled Then Button4.Enabled = True
                 Next
             End With
-        End If
 
-        With CustomDataGridView1
-            Dim line As String
-            .Rows.Clear()
-
-            Button4.Enabled = False
-            For Each line In _FileArray
-                ' Every character of the token counts as a separator. Columns are never removed,
-                ' so the grid keeps the widest line seen by any earlier parse.
-                While Not line.Split(EnhancedTextBox2.Value.ToCharArray()).Length <= .ColumnCount
-                    .Columns.Add("Column" + CStr(.ColumnCount + 1), "Column " + CStr(.ColumnCount + 1))
-                End While
-                .Rows.Add(line.Split(EnhancedTextBox2.Value.ToCharArray()))
-                If Not Button4.Enabled Then Button4.Enabled = True
-            Next
-        End With
-
-        ' Clears any selection left by filling the grid, so closing saves only cells the user
-        ' picks.
-        ResetSelection()
+            ' Clears any selection left by filling the grid, so closing saves only cells the user
+            ' picks.
+            ResetSelection()
         Finally
             Unfreeze()
         End Try

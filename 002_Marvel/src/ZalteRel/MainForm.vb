@@ -138,17 +138,17 @@ Partial Public Class MainForm
         'Call VisualOstrich.exe 
         Try
             Using StartInfo As New Diagnostics.Process
-            With StartInfo.StartInfo
-                .Arguments = "/RUN"
-                ' The executable is expected directly inside the store's working directory.
-                .FileName = Definitions.Store.WorkingDirectory & "\" & "VisualOstrich.exe"
-            End With
-            StartInfo.Start()
-            ' The worker stays in this loop until the optimizer process exits, so the task
-            ' completes only after the run has finished.
-            Do While Not StartInfo.HasExited
-                System.Windows.Forms.Application.DoEvents()
-            Loop
+                With StartInfo.StartInfo
+                    .Arguments = "/RUN"
+                    ' The executable is expected directly inside the store's working directory.
+                    .FileName = Definitions.Store.WorkingDirectory & "\" & "VisualOstrich.exe"
+                End With
+                StartInfo.Start()
+                ' The worker stays in this loop until the optimizer process exits, so the task
+                ' completes only after the run has finished.
+                Do While Not StartInfo.HasExited
+                    System.Windows.Forms.Application.DoEvents()
+                Loop
             End Using
 
         Catch ex As Exception

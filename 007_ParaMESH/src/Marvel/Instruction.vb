@@ -216,20 +216,20 @@ Namespace Marvel
                     WaitData.Show()
                     Try
                         Using Model As New Process
-                        With Model
-                            With .StartInfo
-                                .FileName = Executable
-                                .WindowStyle = ProcessWindowStyle.Maximized
-                                .WorkingDirectory = Definition.Store.Directory
+                            With Model
+                                With .StartInfo
+                                    .FileName = Executable
+                                    .WindowStyle = ProcessWindowStyle.Maximized
+                                    .WorkingDirectory = Definition.Store.Directory
+                                End With
+                                .Start()
+                                ' This blocks until the model exits. DoEvents keeps the window
+                                ' repainting and answering input meanwhile, so other UI handlers can
+                                ' run during the wait.
+                                While Not .HasExited
+                                    Application.DoEvents()
+                                End While
                             End With
-                            .Start()
-                            ' This blocks until the model exits. DoEvents keeps the window
-                            ' repainting and answering input meanwhile, so other UI handlers can
-                            ' run during the wait.
-                            While Not .HasExited
-                                Application.DoEvents()
-                            End While
-                        End With
                         End Using
                     Catch ex As Exception
                         ' Any failure to start is reported as 00A34, with the executable name and

@@ -585,21 +585,21 @@ Public Class Instructions
                     .Show()
                     Try
                         Using Proc As New System.Diagnostics.Process
-                        With Proc
-                            With .StartInfo
-                                .FileName = Definitions.Store.EnvironmentList(Definitions.Store.Environment).Executable
-                                .WindowStyle = ProcessWindowStyle.Maximized
-                                .WorkingDirectory = Definitions.Store.WorkingDirectory
+                            With Proc
+                                With .StartInfo
+                                    .FileName = Definitions.Store.EnvironmentList(Definitions.Store.Environment).Executable
+                                    .WindowStyle = ProcessWindowStyle.Maximized
+                                    .WorkingDirectory = Definitions.Store.WorkingDirectory
+                                End With
+                                .Start()
+                                ' RunModel does not return until the model exits. DoEvents keeps the
+                                ' wait form painted meanwhile, but it also runs other UI events inside
+                                ' this loop, so handlers can re-enter this class. The loop does not
+                                ' sleep between checks.
+                                Do While Not .HasExited
+                                    Application.DoEvents()
+                                Loop
                             End With
-                            .Start()
-                            ' RunModel does not return until the model exits. DoEvents keeps the
-                            ' wait form painted meanwhile, but it also runs other UI events inside
-                            ' this loop, so handlers can re-enter this class. The loop does not
-                            ' sleep between checks.
-                            Do While Not .HasExited
-                                Application.DoEvents()
-                            Loop
-                        End With
                         End Using
                     Catch ex As Exception
                         ' Any failure while starting or waiting on the process is reported as
