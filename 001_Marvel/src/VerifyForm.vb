@@ -53,7 +53,7 @@ Public Class VerifyForm
     ''' <summary>
     ''' Closing by the user is refused, so the window stays open while values remain unresolved.
     ''' </summary>
-    Private Sub VerifyManyForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub VerifyForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
         End If

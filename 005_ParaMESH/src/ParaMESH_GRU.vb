@@ -6,7 +6,7 @@ Public Class ParaMESH_GRU
     ''' </summary>
     Public GRU_Store As Integer = 0
 
-    Private Sub GRUForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ParaMESH_GRU_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Call Me.Populate()
     End Sub
     Private Sub Cmd_FCAN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_FCAN.Click

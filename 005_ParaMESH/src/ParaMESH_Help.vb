@@ -8,7 +8,7 @@ Partial Public Class ParaMESH_Help
 
     End Sub
 
-    Private Sub HelpForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ParaMESH_Help_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         ' Cleared once the window is visible, so the flag stays false only while it is open.
         Definition.Store.ShowHelp = False

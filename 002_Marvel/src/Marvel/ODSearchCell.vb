@@ -47,7 +47,7 @@ Public Class ODSearchCell
     ''' <summary>
     ''' Writes back under the same keys the constructor reads.
     ''' </summary>
-    Private Sub BisectionAlgorithmPanel_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub ODSearchCell_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         With Definition.Store.Environment
             OSTRICH.Store.DeveloperList("OdSearch.OdSearchMethod").Reset(.DeveloperList(EnhancedComboBox1.ID))
             OSTRICH.Store.DeveloperList("OdSearch.OdSearchConvergeVal").Reset(.DeveloperList(Me.EnhancedTextBox1.ID))
