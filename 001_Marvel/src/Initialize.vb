@@ -217,7 +217,8 @@ increment:      If IsNumeric(_value) And _value.Length > maxlength Then
                                     ' "1.2345" has four decimals, so 1.2345 * 10^4 + 1 = 12346, and
                                     ' dividing by 10^4 gives "1.2346". The untouched tail "68E4" is
                                     ' then appended.
-                                    _value = (((Convert.ToDouble(left) * (10 ^ (.Length - .IndexOf(".") - 1))) + Math.Sign(Convert.ToDouble(left))) / (10 ^ (.Length - .IndexOf(".") - 1))).ToString("F" & (.Length - .IndexOf(".") - 1).ToString) & _value.Substring(roundto)
+                                    Dim Decimals As Integer = .Length - .IndexOf(".") - 1
+                                    _value = (((Convert.ToDouble(left) * (10 ^ Decimals)) + Math.Sign(Convert.ToDouble(left))) / (10 ^ Decimals)).ToString("F" & Decimals.ToString) & _value.Substring(roundto)
                                 End With
                             End If
                             ' Cuts Length - MaxLength characters at roundto. "1.234668E4" loses
