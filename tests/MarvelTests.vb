@@ -60,4 +60,14 @@ Public Class MarvelTests
         Assert.Equal("-1.235E8", Definition.Store.Environment.DeveloperList(ID).Value)
     End Sub
 
+    <Fact>
+    Public Sub AFieldGivenItsOwnIDAgainKeepsItsRecordAndRegistration()
+        Using Box As New EnhancedTextBox With {.ID = "T.Keep"}
+            Definition.Store.Environment.DeveloperList("T.Keep").Value = "5"
+            Box.ID = "T.Keep"
+            Assert.Equal("5", Definition.Store.Environment.DeveloperList("T.Keep").Value)
+            Assert.Same(Box, Definition.Store.Controls(Marvel.[Enum].Control.TextBox, "T.Keep"))
+        End Using
+    End Sub
+
 End Class

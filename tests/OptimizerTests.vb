@@ -257,14 +257,19 @@ Public Class OptimizerTests
     Public Sub ThePluginsParametersAndSettingsGoIntoTheSessionAndComeBack()
         Using W As New Workspace, D As New Dialogs("Continue")
             Start(W)
-            Ostrich().ParamList("FA").InitVal.Value = 4
-            Ostrich().DeveloperList("Seed").Value = "7"
+            Ostrich().ParamList("FA").InitVal.Value = 4.5
             Dim Session As New Xml.XmlDocument
             Session.LoadXml("<paramesh />")
+            Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
             [Interface].Call.Optimizer.SaveSession(Session)
+            Ostrich().DeveloperList("Seed").Value = "7"
+            [Interface].Call.Optimizer.SaveSession(Session)
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            Assert.Equal(1, Session.GetElementsByTagName("ostrich").Count)
             Start(W)
             [Interface].Call.Optimizer.LoadSession(Session)
-            Assert.Equal(4.0, Ostrich().ParamList("FA").InitVal.Value)
+            Assert.Equal(4.5, Ostrich().ParamList("FA").InitVal.Value)
             Assert.Equal("7", Ostrich().DeveloperList("Seed").Value)
         End Using
     End Sub

@@ -117,7 +117,7 @@ Public Class SessionTests
             W.Write("ParaMESH_IO.txt", "FILE:TYPE[ParaMESH]" & vbLf & "PARAMESH:ADMIN[old@lab.example]" & vbLf & "DEFINE:ENVIRONMENT[E1;env1.txt]" & vbLf & "DEFINE:ENVIRONMENT[E2;env2.xml]" & vbLf & "MESSAGE:PREFERENCE[00D02;Text-Based]" & vbLf & "END_FILE" & vbLf)
             W.Write("env1.txt", "FILE:TYPE[Environment]" & vbLf & "ENVIRONMENT:NAME[Old Model]" & vbLf & "FILE:NAME[F1;params.ini]" & vbLf & "FILE:READ[F1;False]" & vbLf & "END_FILE" & vbLf)
             W.Write("env2.xml", "<?xml version=""1.0""?><paramesh version=""1.3.1""><environment><file id=""F2"" name=""run.txt"" source=""map2.txt"" /></environment></paramesh>")
-            W.Write("map2.txt", "FILE:TYPE[File]" & vbLf & "PARAMETER:NAME[P1;Rate]" & vbLf & "PARAMETER:MAXLENGTH[P1;6]" & vbLf & "FIELD:PARAMETERID[Rate;P1]" & vbLf & "END_FILE" & vbLf)
+            W.Write("map2.txt", "FILE:TYPE[File]" & vbLf & "PARAMETER:NAME[P1;Rate]" & vbLf & "PARAMETER:MAXLENGTH[P1;6]" & vbLf & "PARAMETER:TYPE[P1;BOOLEAN]" & vbLf & "FIELD:PARAMETERID[Rate;P1]" & vbLf)
             Instruction.Start()
             Assert.True(D.Saw("00A49") AndAlso D.Saw("00A50"))
             Dim Xml As String = File.ReadAllText(Path.Combine(W.Folder, "ParaMESH_IO.xml"))
@@ -130,6 +130,7 @@ Public Class SessionTests
             End With
             With Definition.Store.EnvironmentList("E2")
                 Assert.Equal(6, .DeveloperList("Rate").MaxLength)
+                Assert.Equal(Marvel.[Enum].Type.Boolean, .DeveloperList("Rate").Type)
                 Assert.True(File.Exists(Path.Combine(W.Folder, "map2.xml")))
                 Assert.Contains("<file id=""F2""", File.ReadAllText(Path.Combine(W.Folder, "env2.xml")))
             End With

@@ -16,7 +16,7 @@ Public Class TextViewTests
         "<field id=""LA"" type=""Fixed"" value=""A = "" parameterId=""L"" line=""1"" column=""1"" developer=""True"" />" &
         "<field id=""A"" parameterId=""PA"" line=""1"" column=""5"" paddingType=""Left"" developer=""True"" />" &
         "<field id=""LN"" type=""Fixed"" value=""N = "" parameterId=""L"" line=""3"" column=""1"" developer=""True"" />" &
-        "<field id=""N"" parameterId=""PN"" line=""3"" column=""5"" developer=""True"" /></fileMap></paramesh>"
+        "<field id=""N"" parameterId=""PN"" line=""3"" column=""5"" bound=""1:2"" developer=""True"" /></fileMap></paramesh>"
     Private Const Run As String = "<?xml version=""1.0""?><paramesh version=""1.3.1""><fileMap><parameter id=""PT"" name=""T"" maxLength=""10"" />" &
         "<field id=""T"" parameterId=""PT"" line=""1"" column=""1"" developer=""True"" /></fileMap></paramesh>"
     Private Const Par As String = "A =      2.5" & vbLf & vbLf & "N = 10  "
@@ -247,13 +247,18 @@ Public Class TextViewTests
 
     <Fact>
     Public Sub AFileIsReadAndWrittenAtTheCharacterColumnsOfItsMapKeys()
-        Using W As New Workspace, D As New Dialogs("Continue")
+        Using W As New Workspace, D As New Dialogs("Continue", "No")
             Dim Work As String = Start(W)
             With Definition.Store.Environment.FileList("F1")
                 Assert.Equal({"1.1", "1.5", "3.1", "3.5"}, .Map.Keys.OrderBy(Function(K) K))
                 IO.XML.Field.Read(Path.Combine(Work, "model.par"), Definition.Store.Environment.FileList("F1"))
                 Assert.Equal("     2.5", Definition.Store.Environment.DeveloperList("A").Value)
                 IO.XML.Field.Write(Path.Combine(Work, "out.par"), Definition.Store.Environment.FileList("F1"))
+                Assert.Equal({"1", "2"}, Definition.Store.Environment.DeveloperList("N").Bound)
+                .Header = "A ="
+                IO.XML.Field.Read(W.Write(Path.Combine("work", "empty.par"), ""), Definition.Store.Environment.FileList("F1"))
+                Assert.True(D.Saw("00B01"))
+                Assert.Equal("     2.5", Definition.Store.Environment.DeveloperList("A").Value)
             End With
             Assert.Equal(Par & vbLf, File.ReadAllText(Path.Combine(Work, "out.par")).Replace(vbCrLf, vbLf))
         End Using

@@ -335,6 +335,8 @@ Public Class Enhanced
                         End If
                         .Item(value).Reset(_ID)
                     End If
+                    ' An ID that is already the control's own keeps its entry and registration.
+                    If value = _ID Then Exit Property
                     ' The old key is removed after the move, so nothing in the store is left
                     ' under the previous ID.
                     .Remove(_ID)

@@ -183,8 +183,8 @@ Namespace Marvel
                         For Each subelement As XmlElement In element.GetElementsByTagName("initval")
                             With .InitVal
                                 If subelement.HasAttribute("value") AndAlso _
-                                    IsNumeric(subelement.GetAttribute("value")) Then
-                                    .Value = Convert.ToDouble(subelement.GetAttribute("value"))
+                                    Double.TryParse(subelement.GetAttribute("value"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then
+                                    .Value = Convert.ToDouble(subelement.GetAttribute("value"), Globalization.CultureInfo.InvariantCulture)
                                 End If
                                 If subelement.HasAttribute("defaultValue") Then
                                     .DefaultValue = subelement.GetAttribute("defaultValue")
@@ -198,8 +198,8 @@ Namespace Marvel
                         For Each subelement As XmlElement In element.GetElementsByTagName("lowbnd")
                             With .LowBnd
                                 If subelement.HasAttribute("value") AndAlso _
-                                    IsNumeric(subelement.GetAttribute("value")) Then
-                                    .Value = Convert.ToDouble(subelement.GetAttribute("value"))
+                                    Double.TryParse(subelement.GetAttribute("value"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then
+                                    .Value = Convert.ToDouble(subelement.GetAttribute("value"), Globalization.CultureInfo.InvariantCulture)
                                 End If
                                 If subelement.HasAttribute("defaultValue") Then
                                     .DefaultValue = subelement.GetAttribute("defaultValue")
@@ -256,8 +256,8 @@ Namespace Marvel
                         For Each subelement As XmlElement In element.GetElementsByTagName("uprbnd")
                             With .UprBnd
                                 If subelement.HasAttribute("value") AndAlso _
-                                    IsNumeric(subelement.GetAttribute("value")) Then
-                                    .Value = Convert.ToDouble(subelement.GetAttribute("value"))
+                                    Double.TryParse(subelement.GetAttribute("value"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then
+                                    .Value = Convert.ToDouble(subelement.GetAttribute("value"), Globalization.CultureInfo.InvariantCulture)
                                 End If
                                 If subelement.HasAttribute("defaultValue") Then
                                     .DefaultValue = subelement.GetAttribute("defaultValue")
@@ -286,8 +286,9 @@ Namespace Marvel
             If Not Session.GetElementsByTagName("paramesh").Count > 0 Then Return
 
             Dim paramesh As XmlElement = Session("paramesh")
-            ' paramesh("ostrich") returns the first child of that name. The entries below go into
-            ' the new node only if the session held no "ostrich" node before this call.
+            ' An "ostrich" node of an earlier save is replaced, so paramesh("ostrich") returns the
+            ' new node and LoadSession reads this save.
+            If Not IsNothing(paramesh("ostrich")) Then paramesh.RemoveChild(paramesh("ostrich"))
             paramesh.AppendChild(Session.CreateElement("ostrich"))
             Dim ostrichElement As XmlElement = paramesh("ostrich")
 
@@ -381,11 +382,11 @@ Namespace Marvel
                         _Element.AppendChild(_SubElement)
                     End If
 
-                    ' Value is written with ToString in the current culture. LoadSession reads it
-                    ' back under the culture then in use.
+                    ' Value is written in the invariant culture, which LoadSession reads back
+                    ' under any culture.
                     _SubElement = Session.CreateElement("initval")
                     With .InitVal
-                        _SubElement.SetAttribute("value", .Value.ToString)
+                        _SubElement.SetAttribute("value", .Value.ToString(Globalization.CultureInfo.InvariantCulture))
                         _SubElement.SetAttribute("defaultValue", .DefaultValue)
                         ' An empty backup is not written. On load, the stored backup stays as it
                         ' was.
@@ -396,7 +397,7 @@ Namespace Marvel
 
                     _SubElement = Session.CreateElement("lowbnd")
                     With .LowBnd
-                        _SubElement.SetAttribute("value", .Value.ToString)
+                        _SubElement.SetAttribute("value", .Value.ToString(Globalization.CultureInfo.InvariantCulture))
                         _SubElement.SetAttribute("defaultValue", .DefaultValue)
                         If .BackupValue.Length > 0 Then _
                             _SubElement.SetAttribute("backupValue", .BackupValue)
@@ -432,7 +433,7 @@ Namespace Marvel
 
                     _SubElement = Session.CreateElement("uprbnd")
                     With .UprBnd
-                        _SubElement.SetAttribute("value", .Value.ToString)
+                        _SubElement.SetAttribute("value", .Value.ToString(Globalization.CultureInfo.InvariantCulture))
                         _SubElement.SetAttribute("defaultValue", .DefaultValue)
                         If .BackupValue.Length > 0 Then _
                             _SubElement.SetAttribute("backupValue", .BackupValue)

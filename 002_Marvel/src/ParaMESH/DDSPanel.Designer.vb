@@ -81,7 +81,7 @@ Partial Class DDSPanel
         Me.EnhancedTextBox2.DefaultValue = "0.5"
         Me.EnhancedTextBox2.Description = "Specify the perturbation value for each parameter as a fraction of the parameter " & _
             "range.  A typical value is 0.5."
-        Me.EnhancedTextBox2.FieldType = ParaMESH.FieldType.PosInteger
+        Me.EnhancedTextBox2.FieldType = ParaMESH.FieldType.Numeric
         Me.EnhancedTextBox2.Location = New System.Drawing.Point(122, 26)
         Me.EnhancedTextBox2.MaximumSize = New System.Drawing.Size(150, 20)
         Me.EnhancedTextBox2.Name = "EnhancedTextBox2"

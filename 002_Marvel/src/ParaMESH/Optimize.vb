@@ -110,14 +110,14 @@ Public Class Optimize : Inherits PlugIns.Optimize
                                     ' sub-elements.
                                     For Each SubElement As Xml.XmlElement In Element.GetElementsByTagName("initval")
                                         With .InitVal
-                                            If SubElement.HasAttribute("value") AndAlso IsNumeric(SubElement.GetAttribute("value")) Then .Value = Convert.ToDouble(SubElement.GetAttribute("value"))
+                                            If SubElement.HasAttribute("value") AndAlso Double.TryParse(SubElement.GetAttribute("value"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then .Value = Convert.ToDouble(SubElement.GetAttribute("value"), Globalization.CultureInfo.InvariantCulture)
                                             If SubElement.HasAttribute("defaultValue") Then .DefaultValue = SubElement.GetAttribute("defaultValue")
                                             If SubElement.HasAttribute("backupValue") Then .BackupValue = SubElement.GetAttribute("backupValue")
                                         End With
                                     Next
                                     For Each SubElement As Xml.XmlElement In Element.GetElementsByTagName("lowbnd")
                                         With .LowBnd
-                                            If SubElement.HasAttribute("value") AndAlso IsNumeric(SubElement.GetAttribute("value")) Then .Value = Convert.ToDouble(SubElement.GetAttribute("value"))
+                                            If SubElement.HasAttribute("value") AndAlso Double.TryParse(SubElement.GetAttribute("value"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then .Value = Convert.ToDouble(SubElement.GetAttribute("value"), Globalization.CultureInfo.InvariantCulture)
                                             If SubElement.HasAttribute("defaultValue") Then .DefaultValue = SubElement.GetAttribute("defaultValue")
                                             If SubElement.HasAttribute("backupValue") Then .BackupValue = SubElement.GetAttribute("backupValue")
                                         End With
@@ -147,7 +147,7 @@ Public Class Optimize : Inherits PlugIns.Optimize
                                     Next
                                     For Each SubElement As Xml.XmlElement In Element.GetElementsByTagName("uprbnd")
                                         With .UprBnd
-                                            If SubElement.HasAttribute("value") AndAlso IsNumeric(SubElement.GetAttribute("value")) Then .Value = Convert.ToDouble(SubElement.GetAttribute("value"))
+                                            If SubElement.HasAttribute("value") AndAlso Double.TryParse(SubElement.GetAttribute("value"), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then .Value = Convert.ToDouble(SubElement.GetAttribute("value"), Globalization.CultureInfo.InvariantCulture)
                                             If SubElement.HasAttribute("defaultValue") Then .DefaultValue = SubElement.GetAttribute("defaultValue")
                                             If SubElement.HasAttribute("backupValue") Then .BackupValue = SubElement.GetAttribute("backupValue")
                                         End With
@@ -199,9 +199,9 @@ Public Class Optimize : Inherits PlugIns.Optimize
 
         If Session.GetElementsByTagName("paramesh").Count > 0 Then
             With Session.Item("paramesh")
-                ' A new ostrich element is appended on every call, and Item below returns the
-                ' first child named ostrich, so all lists are written into the first such element
-                ' under paramesh.
+                ' An ostrich element of an earlier save is replaced, so Item below returns the
+                ' new one, which the load side reads.
+                If Not IsNothing(.Item("ostrich")) Then .RemoveChild(.Item("ostrich"))
                 .AppendChild(Session.CreateElement("ostrich"))
                 With .Item("ostrich")
 
@@ -278,14 +278,14 @@ Public Class Optimize : Inherits PlugIns.Optimize
                             ' of them once.
                             _SubElement = Session.CreateElement("initval")
                             With .InitVal
-                                _SubElement.SetAttribute("value", .Value.ToString)
+                                _SubElement.SetAttribute("value", .Value.ToString(Globalization.CultureInfo.InvariantCulture))
                                 _SubElement.SetAttribute("defaultValue", .DefaultValue)
                                 If .BackupValue.Length > 0 Then _SubElement.SetAttribute("backupValue", .BackupValue)
                             End With
                             _Element.AppendChild(_SubElement)
                             _SubElement = Session.CreateElement("lowbnd")
                             With .LowBnd
-                                _SubElement.SetAttribute("value", .Value.ToString)
+                                _SubElement.SetAttribute("value", .Value.ToString(Globalization.CultureInfo.InvariantCulture))
                                 _SubElement.SetAttribute("defaultValue", .DefaultValue)
                                 If .BackupValue.Length > 0 Then _SubElement.SetAttribute("backupValue", .BackupValue)
                             End With
@@ -313,7 +313,7 @@ Public Class Optimize : Inherits PlugIns.Optimize
                             _Element.AppendChild(_SubElement)
                             _SubElement = Session.CreateElement("uprbnd")
                             With .UprBnd
-                                _SubElement.SetAttribute("value", .Value.ToString)
+                                _SubElement.SetAttribute("value", .Value.ToString(Globalization.CultureInfo.InvariantCulture))
                                 _SubElement.SetAttribute("defaultValue", .DefaultValue)
                                 If .BackupValue.Length > 0 Then _SubElement.SetAttribute("backupValue", .BackupValue)
                             End With

@@ -84,7 +84,7 @@ Namespace Marvel
                     Using Reader As StreamReader = New StreamReader(FullPath)
                         ' The END_FILE line itself is kept in FileMap, and no line after it is
                         ' read.
-                        Do
+                        Do Until Reader.EndOfStream
                             FileMap.Add(Reader.ReadLine)
                             If FileMap(FileMap.Count - 1).ToUpper.Contains("END_FILE") Then
                                 Reader.Close()
@@ -93,12 +93,12 @@ Namespace Marvel
                         Loop
                     End Using
                 Catch ex As Exception
-                    [Call].Warning("00A18", "Path: " & FullPath)
+                    [Call].Warning("00A18", "Path: " & FullPath) : Exit Sub
                 End Try
 
                 ' Example: when CallType is "SESSION", a first line whose bracketed text is
                 ' "Session" selects the session branch.
-                Select Case ReturnValue(FileMap(0), False).ToUpper
+                Select Case ReturnValue(If(FileMap.Count > 0, FileMap(0), ""), False).ToUpper
                     Case Is = CallType
                         Select Case CallType
                             Case Is = "SESSION"
@@ -449,9 +449,9 @@ Namespace Marvel
                                                                 ' looks for "REAL".
                                                                 Select Case Value.ToUpper
                                                                     Case Is = "BOOLEAN"
-                                                                        CType(Environment.DeveloperList(FieldID), Marvel.Definition.Parameter).Type = [Enum].Type.Boolean
+                                                                        Environment.ParameterList(FieldID).Type = [Enum].Type.Boolean
                                                                     Case Is = "CHAR"
-                                                                        CType(Environment.DeveloperList(FieldID), Marvel.Definition.Parameter).Type = [Enum].Type.[Char]
+                                                                        Environment.ParameterList(FieldID).Type = [Enum].Type.[Char]
                                                                     Case Is = "INTEGER"
                                                                         Environment.ParameterList(FieldID).Type = [Enum].Type.Integer
                                                                     Case Is = "DOUBLE"
@@ -841,7 +841,7 @@ Namespace Marvel
                                                                 End Select
                                                             End If
                                                             If .HasAttribute("bound") Then
-                                                                Select Case Definition.IsInteger(CObj(.GetAttribute("bound")))
+                                                                Select Case .GetAttribute("bound").Split(":"c).All(Function(Bound) Definition.IsInteger(CObj(Bound)))
                                                                     Case True
                                                                         CType(Store.EnvironmentList(EnvironmentID).DeveloperList(.GetAttribute("id")), Marvel.Definition.Field).Bound = _
                                                                             New List(Of String)(.GetAttribute("bound").Split(":".ToCharArray, StringSplitOptions.RemoveEmptyEntries))
@@ -1753,7 +1753,7 @@ Namespace Marvel
                     ' The header is matched case-insensitively as a substring of the first line.
                     ' On a mismatch the user is asked, and declining leaves every value unchanged.
                     If File.Header.Length > 0 Then
-                        If Not FileArray(0).ToUpper.Contains(File.Header.ToUpper) AndAlso Not [Call].YesNo("00B01") Then
+                        If Not (FileArray.Count > 0 AndAlso FileArray(0).ToUpper.Contains(File.Header.ToUpper)) AndAlso Not [Call].YesNo("00B01") Then
                             Exit Sub
                         End If
                     End If

@@ -267,7 +267,7 @@ Partial Class EnvironmentOneForm
         Me.EnhancedTextBox1.AllowContextMenu = False
         Me.EnhancedTextBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.EnhancedTextBox1.Description = "The name used to identify the environment.  The name should be unique."
-        Me.EnhancedTextBox1.FieldType = ParaMESH.Definitions.FieldType.File
+        Me.EnhancedTextBox1.FieldType = ParaMESH.Definitions.FieldType.General
         Me.EnhancedTextBox1.Location = New System.Drawing.Point(122, 2)
         Me.EnhancedTextBox1.MaximumSize = New System.Drawing.Size(300, 20)
         Me.EnhancedTextBox1.Name = "EnhancedTextBox1"
